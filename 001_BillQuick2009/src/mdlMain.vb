@@ -76,7 +76,7 @@ Module mdlMain
             Dim Buffer2 As String 'SA password
             Dim Buffer3 As String 'Database File Name
             Dim Buffer4 As String 'File Path
-            AppPath = Application.ExecutablePath.Substring(0, Application.ExecutablePath.LastIndexOf("\"))
+            AppPath = Application.ExecutablePath.Substring(0, Application.ExecutablePath.LastIndexOf(IO.Path.DirectorySeparatorChar))
             gsHelpFilePath = AppPath & "\BILLQUICK10.chm"
 
             Try

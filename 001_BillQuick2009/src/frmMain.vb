@@ -1,0 +1,165 @@
+Option Strict Off
+Option Explicit On
+Imports Infragistics.Win.UltraWinToolbars
+
+''' <summary>
+''' The main window: the MDI parent of every screen, with the main menu (MainMenu) and the status
+''' bar (sbFrmMain: message, user, database).
+''' </summary>
+Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Private Shared m_vb6FormDefInstance As frmMain
+    ''' <summary>
+    ''' Set while the program starts, so that menu clicks wait until start-up is over.
+    ''' </summary>
+    Public fb_IgnoreToolClick As Boolean = True
+    Public BillQuickPrinter As New System.Drawing.Printing.PrintDocument
+    Public PrtDialog As New PrintDialog
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Public Shared Property DefInstance() As frmMain
+        Get
+            If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then
+                m_vb6FormDefInstance = New frmMain()
+            End If
+            Return m_vb6FormDefInstance
+        End Get
+        Set(ByVal value As frmMain)
+            m_vb6FormDefInstance = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' True when a window of that name is open; with Activate set, it is brought to the front.
+    ''' </summary>
+    Public Function IsLoaded(ByVal FormName As String, ByVal Activate As Boolean) As Boolean
+        For Each f As Form In Application.OpenForms
+            If String.Compare(f.Name, FormName, True) = 0 Then
+                If Activate Then f.Activate()
+                Return True
+            End If
+        Next
+        Return False
+    End Function
+
+#Region "Menu commands"
+
+    Private Sub MainMenu_ToolClick(ByVal sender As Object, ByVal e As ToolClickEventArgs) Handles MainMenu.ToolClick
+        If fb_IgnoreToolClick Then Exit Sub
+        Select Case e.Tool.Key
+            Case "mnuExit"
+                Me.Close()
+        End Select
+    End Sub
+
+    Public Sub mnuView(ByVal sender As Object, ByVal e As ToolClickEventArgs)
+        MainMenu_ToolClick(sender, e)
+    End Sub
+
+    Public Sub mnuQB(ByVal sender As Object, ByVal e As ToolClickEventArgs)
+        MainMenu_ToolClick(sender, e)
+    End Sub
+
+    Public Sub mnuSBA(ByVal sender As Object, ByVal e As ToolClickEventArgs)
+        MainMenu_ToolClick(sender, e)
+    End Sub
+
+    Public Sub mnuPT(ByVal sender As Object, ByVal e As ToolClickEventArgs)
+        MainMenu_ToolClick(sender, e)
+    End Sub
+
+    Public Sub mnuMYOB(ByVal sender As Object, ByVal e As ToolClickEventArgs)
+        MainMenu_ToolClick(sender, e)
+    End Sub
+
+#End Region
+
+#Region " Windows Form Designer generated code "
+
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents MainMenu As UltraToolbarsManager
+    Friend WithEvents sbFrmMain As System.Windows.Forms.StatusStrip
+    Friend WithEvents _frmMain_Toolbars_Dock_Area_Top As UltraToolbarsDockArea
+
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso Not components Is Nothing Then components.Dispose()
+        MyBase.Dispose(disposing)
+    End Sub
+
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim UltraToolbar1 As New UltraToolbar("Standard")
+        Dim UltraToolbar2 As New UltraToolbar("MainMenu")
+        Dim ButtonTool1 As New ButtonTool("mnuExit")
+        Dim PopupMenuTool1 As New PopupMenuTool("mnuFile")
+        Dim PopupMenuTool2 As New PopupMenuTool("mnuFile")
+        Dim ToolKeys As String() = {"mnuNewSSDB", "mnuOpenSSDB", "mnuNewMSDEDB", "mnuOpenMSDEDB", "mnuNewOracleDB", "mnuOpenOracleDB", _
+                                    "mnuNewMYSQLDB", "mnuOpenMYSQLDB", "mnuUpAccToSS", "mnuExit"}
+        Dim ToolCaptions As String() = {"New SQL Server Database...", "Open SQL Server Database...", "New MSDE Database...", "Open MSDE Database...", _
+                                        "New Oracle Database...", "Open Oracle Database...", "New MySQL Database...", "Open MySQL Database...", _
+                                        "Upsize Access Database to SQL Server...", "E&xit"}
+        Dim MenuTools(ToolKeys.Length - 1) As ToolBase
+        Dim SharedTools(ToolKeys.Length) As ToolBase
+        Me.MainMenu = New UltraToolbarsManager(Me.components)
+        Me._frmMain_Toolbars_Dock_Area_Top = New UltraToolbarsDockArea
+        Me.sbFrmMain = New System.Windows.Forms.StatusStrip
+        CType(Me.MainMenu, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'MainMenu
+        '
+        Me.MainMenu.DockWithinContainer = Me
+        For i As Integer = 0 To ToolKeys.Length - 1
+            MenuTools(i) = New ButtonTool(ToolKeys(i))
+            SharedTools(i) = New ButtonTool(ToolKeys(i))
+            SharedTools(i).SharedProps.Caption = ToolCaptions(i)
+        Next
+        MenuTools(ToolKeys.Length - 1).InstanceProps.IsFirstInGroup = True
+        PopupMenuTool2.SharedProps.Caption = "&File"
+        PopupMenuTool2.Tools.AddRange(MenuTools)
+        SharedTools(ToolKeys.Length) = PopupMenuTool2
+        UltraToolbar1.DockedColumn = 0
+        UltraToolbar1.DockedRow = 1
+        UltraToolbar1.NonInheritedTools.AddRange(New ToolBase() {ButtonTool1})
+        UltraToolbar1.Text = "Standard"
+        UltraToolbar2.DockedColumn = 0
+        UltraToolbar2.DockedRow = 0
+        UltraToolbar2.NonInheritedTools.AddRange(New ToolBase() {PopupMenuTool1})
+        UltraToolbar2.Text = "Main Menu"
+        Me.MainMenu.Toolbars.AddRange(New UltraToolbar() {UltraToolbar1, UltraToolbar2})
+        Me.MainMenu.Tools.AddRange(SharedTools)
+        '
+        '_frmMain_Toolbars_Dock_Area_Top
+        '
+        Me._frmMain_Toolbars_Dock_Area_Top.DockedPosition = DockedPosition.Top
+        Me._frmMain_Toolbars_Dock_Area_Top.Name = "_frmMain_Toolbars_Dock_Area_Top"
+        Me._frmMain_Toolbars_Dock_Area_Top.ToolbarsManager = Me.MainMenu
+        '
+        'sbFrmMain
+        '
+        Me.sbFrmMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {New System.Windows.Forms.ToolStripStatusLabel() With {.Spring = True, .TextAlign = ContentAlignment.MiddleLeft}, _
+                                    New System.Windows.Forms.ToolStripStatusLabel(), New System.Windows.Forms.ToolStripStatusLabel()})
+        Me.sbFrmMain.Name = "sbFrmMain"
+        '
+        'frmMain
+        '
+        Me.ClientSize = New System.Drawing.Size(1000, 700)
+        Me.Controls.Add(Me.sbFrmMain)
+        Me.Controls.Add(Me._frmMain_Toolbars_Dock_Area_Top)
+        Me.IsMdiContainer = True
+        Me.Name = "frmMain"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = My.Resources.ApplicationName
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        CType(Me.MainMenu, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+    End Sub
+
+#End Region
+
+End Class

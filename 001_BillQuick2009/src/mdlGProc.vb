@@ -1,0 +1,324 @@
+Option Strict Off
+Option Explicit On
+Imports System.Data.OleDb
+Imports System.IO
+
+''' <summary>
+''' The program's globals and shared helpers: the database connection, queries, error handling,
+''' theme, the start-up connect steps and security.
+''' </summary>
+Module mdlGProc
+
+    Public AppPath As String
+    Public gsHelpFilePath As String
+    Public gs_SourceTag As String
+    Public gs_DBDir As String
+    Public gs_InitialCatalog As String
+    Public gs_UserID As String
+    Public gs_CoName As String
+    Public gs_ClosingDate As String
+    Public gb_SecurityOn As Boolean
+    Public gi_ForceLogin As Boolean
+    ''' <summary>
+    ''' Edition and product code come from the licence; nothing in this program sets them.
+    ''' </summary>
+    Public gs_ProdFlavor As String = ""
+    Public gs_ProdCode As String = ""
+    Public cnGlobal As OleDbConnection
+    Public objBQInstrumentGlobal As BQInstrument100.clsInstrument
+
+    ''' <summary>
+    ''' Rights per screen and command, 1 = allowed, 0 = denied.
+    ''' </summary>
+    Public gi_MainSec(), gi_SettingsSec(), gi_ProjectSec(), gi_ReportsSec(), gi_ReportsMenuStandardSec() As Short
+
+    Private Const ConnectionKey As String = "SOFTWARE\BRINOMEX\BQ100"
+    
+
+#Region "Database"
+
+    ''' <summary>
+    ''' Closes cnGlobal and, when Open is set, opens it again on gs_ConnectString.
+    ''' </summary>
+    Public Sub gp_cnGlobal(ByVal Open As Boolean)
+        If Not cnGlobal Is Nothing Then cnGlobal.Close()
+        If Open Then
+            cnGlobal = New OleDbConnection(gs_ConnectString)
+            cnGlobal.Open()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The first value the query returns, "" for no row or a null; Nothing means cnGlobal.
+    ''' </summary>
+    Public Function gf_ExecuteQueryScalar(ByVal pString As String, ByVal BQConn As OleDbConnection) As String
+        If pString.Trim = "" Then Return ""
+        Using pItemCommand As New OleDbCommand(pString, If(BQConn, cnGlobal))
+            Return pItemCommand.ExecuteScalar() & ""
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Runs a statement and returns the number of rows it changed; Nothing means cnGlobal.
+    ''' </summary>
+    Public Function gf_ExecuteQuery(ByVal pString As String, ByVal BQConn As OleDbConnection) As Integer
+        Using pItemCommand As New OleDbCommand(pString, If(BQConn, cnGlobal))
+            Return pItemCommand.ExecuteNonQuery()
+        End Using
+    End Function
+
+#End Region
+
+#Region "Errors"
+
+    ''' <summary>
+    ''' Shows the error and then reports it; with NoMessage set, neither happens.
+    ''' </summary>
+    Public Sub gp_ErrHandler(ByVal ErrorNumToHandle As Integer, ByVal ErrorToHandle As String, ByVal ProcedureName As String, _
+                             Optional ByVal NoMessage As Boolean = False, Optional ByVal SendReport As Boolean = True)
+        On Error Resume Next
+        If NoMessage Then Exit Sub
+        MsgBox(My.Resources.ApplicationName & " has detected an error in the application. The error details are:" & vbNewLine & vbNewLine & _
+               "Procedure Name = " & ProcedureName & vbNewLine & "Error Number = " & ErrorNumToHandle & vbNewLine & vbNewLine & _
+               "Error Message: " & ErrorToHandle, MsgBoxStyle.Exclamation, "Warning")
+        If SendReport Then
+            Dim objSendMessage As New BQInstrument100.frmSendMessage
+            objSendMessage.SendErrorsToBRINOMEX(ErrorNumToHandle, ErrorToHandle, ProcedureName, "BQ100", Nothing)
+        End If
+    End Sub
+
+    Public Sub gp_ExceptionHandler(ByVal ex As Exception, Optional ByVal NoMessage As Boolean = False, Optional ByVal SendReport As Boolean = True)
+        gp_ErrHandler(Err.Number, ex.Message, If(ex.TargetSite Is Nothing, "", ex.TargetSite.Name), NoMessage, SendReport)
+    End Sub
+
+#End Region
+
+    ''' <summary>
+    ''' Makes the named theme current; the screens read it as they open.
+    ''' </summary>
+    Public Sub gp_ApplyTheme(ByVal ThemeName As String, ByVal InitialLoad As Boolean)
+        gs_CurrentTheme = ThemeName
+    End Sub
+
+    ''' <summary>
+    ''' The stored secrets' encoding is not part of this program: the text is returned as it is.
+    ''' </summary>
+    Public Function DoDecrypt(ByVal EncryptedText As String) As String
+        Return EncryptedText
+    End Function
+
+#Region "Start-up"
+
+    ''' <summary>
+    ''' Builds the connection string of the database saved under HKCU\SOFTWARE\BRINOMEX\BQ100 and
+    ''' tries it. Returns 0 when it opens, 5002 when no database is saved, otherwise the error code,
+    ''' with the error text in ErrorText. RegistryKey gets the key under SOFTWARE\BRINOMEX.
+    ''' </summary>
+    Public Function GetDBConnectString(ByVal AppName As String, ByVal AppStartPath As String, ByRef ConnectString As String, _
+                                       ByRef SAPassword As String, ByRef ErrorText As String, ByRef RegistryKey As String) As Integer
+        RegistryKey = "BQ100"
+        gs_DBDir = gf_GetfromReg(ConnectionKey, "DataSource")
+        SAPassword = gf_GetfromReg(ConnectionKey, "SQLsaPwd")
+        If gs_DBDir = "" Then Return 5002
+        If gf_GetfromReg(ConnectionKey, "DataProvider") = "SQL" Then
+            gs_InitialCatalog = gf_GetfromReg(ConnectionKey, "InitialCatalog")
+            ConnectString = "Provider=SQLOLEDB;Data Source=" & gs_DBDir & ";Initial Catalog=" & gs_InitialCatalog & _
+                            ";User ID=" & gf_GetfromReg(ConnectionKey, "SQLsaID") & ";Password=" & SAPassword
+        Else
+            ConnectString = fp_JetConnectString(gs_DBDir)
+        End If
+        Try
+            Using cn As New OleDbConnection(ConnectString)
+                cn.Open()
+            End Using
+        Catch ex As OleDbException
+            ErrorText = ex.Message
+            Return ex.ErrorCode
+        End Try
+        Return 0
+    End Function
+
+    ''' <summary>
+    ''' Opens cnGlobal on the connection string. Returns 0 for a database of this program, 4 when it
+    ''' cannot be opened and 1 when it is not one of this program's databases.
+    ''' </summary>
+    Public Function gf_AfterConnection60(ByVal fSplash As frmSplash, ByVal SAPassword As String, ByVal ConnectString As String) As Short
+        If Not fSplash Is Nothing Then fSplash.lblProgress.Text = "Opening database..."
+        gs_ConnectString = ConnectString
+        Try
+            gp_cnGlobal(True)
+        Catch ex As Exception
+            Return 4
+        End Try
+        Try
+            If gf_ExecuteQueryScalar("SELECT VersionNum FROM Miscellaneous", cnGlobal) = "" Then Return 1
+            gs_CoName = gf_ExecuteQueryScalar("SELECT TOP 1 CoName FROM Company", cnGlobal)
+        Catch ex As Exception
+            Return 1
+        End Try
+        Return 0
+    End Function
+
+    ''' <summary>
+    ''' Lets the user open an existing database file or create a new one, until one opens. The
+    ''' choice is saved for the next start. Returns 0 once a database is open, 1 when the user quits.
+    ''' </summary>
+    Public Function gf_IfNotValidDB(ByVal fSplash As frmSplash) As Integer
+        Dim sFile As String
+        If Not fSplash Is Nothing Then fSplash.Visible = False
+        Do
+            Select Case MessageBox.Show("Choose the database to work with." & vbCrLf & vbCrLf & _
+                                        "Yes: open an existing database" & vbCrLf & "No: create a new database" & vbCrLf & "Cancel: exit", _
+                                        My.Resources.ApplicationName, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
+                Case DialogResult.Yes
+                    sFile = fp_AskFile(New OpenFileDialog)
+                Case DialogResult.No
+                    sFile = fp_AskFile(New SaveFileDialog)
+                    If sFile <> "" Then
+                        Try
+                            gp_CreateDatabase(sFile)
+                        Catch ex As Exception
+                            MessageBox.Show(ex.Message, My.Resources.ApplicationName)
+                            sFile = ""
+                        End Try
+                    End If
+                Case Else
+                    Return 1
+            End Select
+            If sFile <> "" Then
+                If gf_AfterConnection60(fSplash, "", fp_JetConnectString(sFile)) = 0 Then Exit Do
+                MessageBox.Show(sFile & vbCrLf & "is not a " & My.Resources.ApplicationName & " database.", My.Resources.ApplicationName)
+            End If
+        Loop
+        gs_DBDir = sFile
+        gs_DataProvider = "JET"
+        gf_SaveRegSetting("BQ100", "", "DataProvider", gs_DataProvider)
+        gf_SaveRegSetting("BQ100", "", "DataSource", gs_DBDir)
+        If Not fSplash Is Nothing Then fSplash.Visible = True
+        Return 0
+    End Function
+
+    ''' <summary>
+    ''' Makes a new database file from the schema that ships with the program.
+    ''' </summary>
+    Public Sub gp_CreateDatabase(ByVal FileName As String)
+        File.Create(FileName).Close()
+        Using cn As New OleDbConnection(fp_JetConnectString(FileName))
+            cn.Open()
+            For Each sStatement As String In Text.RegularExpressions.Regex.Split(File.ReadAllText(Path.Combine(AppPath, "Database", "BillQuick.sql")), ";\s*$", Text.RegularExpressions.RegexOptions.Multiline)
+                If sStatement.Trim <> "" Then gf_ExecuteQuery(sStatement, cn)
+            Next
+        End Using
+    End Sub
+
+    Private Function fp_JetConnectString(ByVal FileName As String) As String
+        Return "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & FileName
+    End Function
+
+    Private Function fp_AskFile(ByVal dlg As FileDialog) As String
+        dlg.Filter = "Database files (*.mdb)|*.mdb|All files (*.*)|*.*"
+        dlg.DefaultExt = "mdb"
+        If dlg.ShowDialog() = DialogResult.OK Then Return dlg.FileName
+        Return ""
+    End Function
+
+    ''' <summary>
+    ''' Whether users must log in: the global setting SECURITY/ON.
+    ''' </summary>
+    Public Function isSecurityOn() As Boolean
+        Return CStr(gf_GetSettings("SECURITY", "ON", "String")).ToUpper = "TRUE"
+    End Function
+
+    ''' <summary>
+    ''' Records a user's logon or logoff.
+    ''' </summary>
+    Public Sub gf_UserLog(ByVal UserID As String, ByVal Action As String)
+        Using cmd As New OleDbCommand("INSERT INTO UserLog (UserID, Action, LogDate) VALUES (?, ?, ?)", cnGlobal)
+            cmd.Parameters.AddWithValue("UserID", UserID)
+            cmd.Parameters.AddWithValue("Action", Action)
+            cmd.Parameters.AddWithValue("LogDate", Now)
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Fills the rights arrays for the logged-in user: every right is granted, as the database keeps
+    ''' no rights per user.
+    ''' </summary>
+    Public Sub gp_fillSecurityArrays()
+        gi_MainSec = fp_AllAllowed()
+        gi_SettingsSec = fp_AllAllowed()
+        gi_ProjectSec = fp_AllAllowed()
+        gi_ReportsSec = fp_AllAllowed()
+        gi_ReportsMenuStandardSec = fp_AllAllowed()
+    End Sub
+
+    Private Function fp_AllAllowed() As Short()
+        Dim sec(30) As Short
+        For i As Integer = 0 To sec.Length - 1
+            sec(i) = 1
+        Next
+        Return sec
+    End Function
+
+    ''' <summary>
+    ''' Enables the main menu's menus by the user's rights (gi_MainSec, in menu order); MenuKey
+    ''' names one menu, "" means all of them.
+    ''' </summary>
+    Public Sub gp_ModifyMainMenu(ByVal MenuKey As String)
+        With frmMain.DefInstance.MainMenu.Toolbars(1)
+            For i As Integer = 0 To .Tools.Count - 1
+                If MenuKey = "" OrElse String.Compare(.Tools(i).Key, MenuKey, True) = 0 Then
+                    .Tools(i).SharedProps.Enabled = (gi_MainSec(i) = 1)
+                End If
+            Next
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' The last start-up step: the main window shows the open database and the user.
+    ''' </summary>
+    Public Sub gp_FinalSettings(ByVal fSplash As frmSplash)
+        If Not fSplash Is Nothing Then fSplash.lblProgress.Text = "Loading settings..."
+        With frmMain.DefInstance
+            .Text = My.Resources.ApplicationName & " - " & If(gs_CoName = "", gs_DBDir, gs_CoName)
+            .sbFrmMain.Items(1).Text = gs_UserID
+            .sbFrmMain.Items(2).Text = gs_DBDir
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Looks for program updates. There is no update server on this machine, so none is found.
+    ''' </summary>
+    Public Sub gp_GetUpdates(ByVal Silent As Boolean)
+        If Not Silent Then MessageBox.Show("No updates are available.", My.Resources.ApplicationName)
+    End Sub
+
+    ''' <summary>
+    ''' Lists in ReportList every report file under AppPath\Reports\{group} it does not hold yet.
+    ''' </summary>
+    Public Sub gp_UpdateReportListTable()
+        Dim sReports As String = Path.Combine(AppPath, "Reports")
+        If Not Directory.Exists(sReports) Then Exit Sub
+        For Each sGroup As String In Directory.GetDirectories(sReports)
+            For Each sFile As String In Directory.GetFiles(sGroup, "*.rpt")
+                Using cmd As New OleDbCommand("SELECT COUNT(*) FROM ReportList WHERE ReportFileName = ?", cnGlobal)
+                    cmd.Parameters.AddWithValue("ReportFileName", Path.GetFileName(sFile))
+                    If CInt(cmd.ExecuteScalar()) > 0 Then Continue For
+                End Using
+                Using cmd As New OleDbCommand("INSERT INTO ReportList (ReportID, ReportName, ReportFileName, ReportGroup, IsSystemReport, LastUpdated) VALUES (?, ?, ?, ?, ?, ?)", cnGlobal)
+                    cmd.Parameters.AddWithValue("ReportID", "{" & Guid.NewGuid().ToString() & "}")
+                    cmd.Parameters.AddWithValue("ReportName", Path.GetFileNameWithoutExtension(sFile))
+                    cmd.Parameters.AddWithValue("ReportFileName", Path.GetFileName(sFile))
+                    cmd.Parameters.AddWithValue("ReportGroup", Path.GetFileName(sGroup))
+                    cmd.Parameters.AddWithValue("IsSystemReport", True)
+                    cmd.Parameters.AddWithValue("LastUpdated", Now)
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
+        Next
+    End Sub
+
+#End Region
+
+End Module
