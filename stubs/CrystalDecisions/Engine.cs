@@ -130,15 +130,6 @@ namespace CrystalDecisions.CrystalReports.Engine
         IEnumerable<string> AllContent() => Content().Concat(new[] { "" }).Concat(Objects.SelectMany(o => o is TextObject t
             ? new[] { t.Text } : new[] { "[Subreport " + o.Name + "]" }.Concat(SubreportList[o.Name].AllContent().Select(l => "    " + l))));
 
-        /// <summary>Gives a parameter its value for this run; an unknown name fails as the engine does.</summary>
-        public void SetParameterValue(string name, object val)
-        {
-            var p = ParameterFields.FirstOrDefault(f => string.Equals(f.Name, name.Trim('{', '}', '?'), StringComparison.OrdinalIgnoreCase));
-            if (p == null)
-                throw new ArgumentException("Invalid parameter field name: " + name);
-            p.CurrentValue = val;
-        }
-
         /// <summary>Writes the report's content as plain text to the file named, whatever the format.</summary>
         public void ExportToDisk(ExportFormatType formatType, string fileName) => File.WriteAllLines(Local(fileName), AllContent());
 
