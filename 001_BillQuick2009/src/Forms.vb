@@ -21,3 +21,31 @@ End Class
 Public Class FormsCollection
     Inherits System.Collections.Generic.List(Of System.Windows.Forms.Form)
 End Class
+
+''' <summary>
+''' The currency multiplier screen; mdlDrabevia keeps the open one in fCurMulti.
+''' </summary>
+Public Class frmCurrencyMultiplier
+    Inherits System.Windows.Forms.Form
+End Class
+
+''' <summary>
+''' The event log viewer; mdlDrabevia keeps the open one in fLogView.
+''' </summary>
+Public Class frmLogViewer
+    Inherits System.Windows.Forms.Form
+End Class
+
+''' <summary>
+''' The retainer billing screen; mdlDrabevia keeps the open one in fRetBilling.
+''' </summary>
+Public Class frmRetainerBilling
+    Inherits System.Windows.Forms.Form
+End Class
+
+''' <summary>
+''' The estimate screen; the client picker (gf_GetClientID) is placed against its default instance.
+''' </summary>
+Public Class frmEstimate
+    Inherits System.Windows.Forms.Form
+End Class

@@ -82,8 +82,8 @@ Module mdlDrabevia
         'Purpose    :       Get the No. of Employee and Vendor Users 
         'Vendor query uses IsSub = -1
 
-        gl_VendUser = MySQLExecuteScalar("SELECT EmployeeID FROM Employee WHERE Employee.BQUser = -1 AND IsSub = -1;")
-        gl_EmpUser = MySQLExecuteScalar("SELECT EmployeeID FROM Employee WHERE Employee.BQUser = -1 AND IsSub = 0;")
+        gl_VendUser = MySQLExecuteScalar("SELECT COUNT(EmployeeID) FROM Employee WHERE Employee.BQUser = -1 AND IsSub = -1;")
+        gl_EmpUser = MySQLExecuteScalar("SELECT COUNT(EmployeeID) FROM Employee WHERE Employee.BQUser = -1 AND IsSub = 0;")
 
     End Sub
 
@@ -1087,7 +1087,7 @@ gp_ShowHelp_Err:
                             ' day, decides which week opens the 14-day window. In even weeks, when
                             ' the entry is not on the begin day, the start is moved back a further
                             ' seven days.
-                            WeekNum = DatePart(DateInterval.WeekOfYear, EmpFindDate, strBeginDay)
+                            WeekNum = DatePart(DateInterval.WeekOfYear, EmpFindDate, CType(strBeginDay, FirstDayOfWeek))
                             If WeekNum Mod 2 = 0 Then
                                 EmpFindDate = dtFromDateEntry
                                 If Weekday(EmpFindDate, FirstDayOfWeek.Sunday) <> CInt(strBeginDay) Then
@@ -1259,7 +1259,7 @@ DefaultSplit:
                             EmpFindWkDt = DateAdd("d", 6, EmpFindDate)
                         Case 2 'BiWeekly
                             EmpFindDate = dtFromDateEntry
-                            WeekNum = DatePart(DateInterval.WeekOfYear, EmpFindDate, strBeginDay)
+                            WeekNum = DatePart(DateInterval.WeekOfYear, EmpFindDate, CType(strBeginDay, FirstDayOfWeek))
                             If WeekNum Mod 2 = 0 Then
                                 EmpFindDate = dtFromDateEntry
                                 If Weekday(EmpFindDate, FirstDayOfWeek.Sunday) <> CInt(strBeginDay) Then

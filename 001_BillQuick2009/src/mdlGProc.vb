@@ -280,6 +280,7 @@ Module mdlGProc
     ''' </summary>
     Public Sub gp_FinalSettings(ByVal fSplash As frmSplash)
         If Not fSplash Is Nothing Then fSplash.lblProgress.Text = "Loading settings..."
+        If UCase(gs_DataProvider) = "JET" Then gs_directory = Path.GetDirectoryName(gs_DBDir)
         With frmMain.DefInstance
             .Text = My.Resources.ApplicationName & " - " & If(gs_CoName = "", gs_DBDir, gs_CoName)
             .sbFrmMain.Items(1).Text = gs_UserID
@@ -317,6 +318,86 @@ Module mdlGProc
                 End Using
             Next
         Next
+    End Sub
+
+#End Region
+
+#Region "Time, expense and labels"
+
+    ''' <summary>
+    ''' Whether events are written to the log file (Global Settings, Miscellaneous tab).
+    ''' </summary>
+    Public gb_LogEvents As Boolean
+    ''' <summary>
+    ''' The folder of the open Jet database file.
+    ''' </summary>
+    Public gs_directory As String = ""
+    ''' <summary>
+    ''' The number of paid users of the licence; nothing in this program sets it.
+    ''' </summary>
+    Public gvi_NumOfPaidUsers As Integer
+    ''' <summary>
+    ''' Decimal places of amounts (Global Settings) and the regional decimal separator.
+    ''' </summary>
+    Public DecimalPlaces As Integer = 2
+    Public DecimalSeperator As String = Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
+    ''' <summary>
+    ''' The words the screens show for a client and a project; index 0 is the record's own name,
+    ''' project labels 14 and 15 the words for its code and phase.
+    ''' </summary>
+    Public gs_Client_CusLabels() As String = {"Client"}
+    Public gs_Project_CusLabels() As String = {"Project", "", "", "", "", "", "", "", "", "", "", "", "", "", "Code", "Phase"}
+
+    ''' <summary>
+    ''' The date as US text (MM/dd/yyyy, with HH:mm:ss when WithTime is set), for a #...# Jet
+    ''' literal or a quoted SQL Server one.
+    ''' </summary>
+    Public Function MakeUSDATE(ByVal dDate As Date, ByVal WithTime As Boolean) As String
+        Return dDate.ToString(If(WithTime, "MM/dd/yyyy HH:mm:ss", "MM/dd/yyyy"), Globalization.CultureInfo.InvariantCulture)
+    End Function
+
+    ''' <summary>
+    ''' The date and time as ISO text (yyyy-MM-ddTHH:mm:ss), for a quoted SQL Server literal.
+    ''' </summary>
+    Public Function gf_ConvertDateToISOFormat(ByVal dDate As Date) As String
+        Return dDate.ToString("yyyy-MM-ddTHH:mm:ss", Globalization.CultureInfo.InvariantCulture)
+    End Function
+
+    ''' <summary>
+    ''' The date and time as a Jet decimal date (days since 30 Dec 1899), for an unquoted literal.
+    ''' </summary>
+    Public Function gf_GetDecimalDate(ByVal dDate As Date) As String
+        Return dDate.ToOADate().ToString(Globalization.CultureInfo.InvariantCulture)
+    End Function
+
+    ''' <summary>
+    ''' The first value the query returns on cnGlobal (Nothing for no row).
+    ''' </summary>
+    Public Function MySQLExecuteScalar(ByVal strSQL As String) As Object
+        Using cmd As New OleDbCommand(strSQL, cnGlobal)
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' The bill and cost rates of time on an activity: the activity's rates, its overtime rates when
+    ''' IsOT is set; a rate not set is 0. RateSource tells where they came from.
+    ''' </summary>
+    Public Sub gp_GetCorrectRates(ByVal EmployeeID As String, ByVal ActivityID As String, ByVal ProjectID As String, ByVal IsOT As Boolean, _
+                                  ByRef BillRate As Decimal, ByRef CostRate As Decimal, ByRef RateSource As String)
+        BillRate = 0
+        CostRate = 0
+        RateSource = ""
+        Using cmd As New OleDbCommand(If(IsOT, "SELECT AC_OTBillRate, AC_OTCostRate", "SELECT AC_BillRate, AC_CostRate") & " FROM Activity WHERE ActivityID = ?", cnGlobal)
+            cmd.Parameters.AddWithValue("ActivityID", ActivityID)
+            Using dr As OleDbDataReader = cmd.ExecuteReader()
+                If dr.Read() Then
+                    If Not IsDBNull(dr(0)) Then BillRate = CDec(dr(0))
+                    If Not IsDBNull(dr(1)) Then CostRate = CDec(dr(1))
+                    RateSource = "Activity"
+                End If
+            End Using
+        End Using
     End Sub
 
 #End Region

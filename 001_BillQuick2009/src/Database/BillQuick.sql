@@ -30,7 +30,8 @@ CREATE TABLE Employee (EmployeeID VARCHAR(65) PRIMARY KEY, EmpFName VARCHAR(50),
     LastUpdated DATETIME);
 
 CREATE TABLE Activity (ActivityID VARCHAR(65) PRIMARY KEY, ActivityCode VARCHAR(30), ActivitySub VARCHAR(30),
-    ActivityDescription VARCHAR(255), ActivityBillable SMALLINT, IsInActive SMALLINT, AC_CostRate MONEY, LastUpdated DATETIME);
+    ActivityDescription VARCHAR(255), ActivityBillable SMALLINT, IsInActive SMALLINT, AC_BillRate MONEY, AC_CostRate MONEY,
+    AC_OTBillRate MONEY, AC_OTCostRate MONEY, LastUpdated DATETIME);
 
 CREATE TABLE Expense (ExpID VARCHAR(65) PRIMARY KEY, ExpCode VARCHAR(30), ExpSub VARCHAR(30), ExpDescription VARCHAR(255),
     ExpBillable SMALLINT, IsInActive SMALLINT, ExpCost MONEY, LastUpdated DATETIME);
