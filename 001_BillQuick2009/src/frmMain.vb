@@ -50,10 +50,44 @@ Public Class frmMain
 
     Private Sub MainMenu_ToolClick(ByVal sender As Object, ByVal e As ToolClickEventArgs) Handles MainMenu.ToolClick
         If fb_IgnoreToolClick Then Exit Sub
+        If e.Tool.Key.StartsWith("mnuMemorizedReport") Then fp_ShowReports(e.Tool.SharedProps.Caption)
         Select Case e.Tool.Key
             Case "mnuExit"
                 Me.Close()
+            Case "mnuReportsOpen"
+                fp_ShowReports("")
         End Select
+    End Sub
+
+    ''' <summary>
+    ''' Opens Reports, with the memorized report of that name loaded when one is given. A user who
+    ''' may not read reports gets its message and nothing opens.
+    ''' </summary>
+    Private Sub fp_ShowReports(ByVal QueryName As String)
+        Try
+            With frmReports.DefInstance
+                .MdiParent = Me
+                .Show()
+                .BringToFront()
+                If QueryName <> "" Then .fp_LoadQuery(QueryName)
+            End With
+        Catch ex As CustomException
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Lists the memorized reports (table Query) under Reports, Memorized Reports.
+    ''' </summary>
+    Public Sub fp_AddMemorizedReports()
+        Dim mnuMemorized As PopupMenuTool = CType(MainMenu.Tools("mnuMemorizedReports"), PopupMenuTool)
+        mnuMemorized.Tools.Clear()
+        For Each drQuery As DataRow In gf_GetDataTable("SELECT QueryName FROM Query ORDER BY QueryName", cnGlobal).Rows
+            Dim sKey As String = "mnuMemorizedReport" & mnuMemorized.Tools.Count
+            If MainMenu.Tools(sKey) Is Nothing Then MainMenu.Tools.Add(New ButtonTool(sKey))
+            MainMenu.Tools(sKey).SharedProps.Caption = drQuery("QueryName") & ""
+            mnuMemorized.Tools.Add(New ButtonTool(sKey))
+        Next
+        mnuMemorized.SharedProps.Enabled = mnuMemorized.Tools.Count > 0
     End Sub
 
     Public Sub mnuView(ByVal sender As Object, ByVal e As ToolClickEventArgs)
@@ -132,6 +166,19 @@ Public Class frmMain
         UltraToolbar2.Text = "Main Menu"
         Me.MainMenu.Toolbars.AddRange(New UltraToolbar() {UltraToolbar1, UltraToolbar2})
         Me.MainMenu.Tools.AddRange(SharedTools)
+        '
+        'mnuReports: Reports, and the memorized reports fp_AddMemorizedReports lists
+        '
+        Dim ReportsMenu As New PopupMenuTool("mnuReports")
+        Dim ReportsMenuShared As New PopupMenuTool("mnuReports")
+        Dim MemorizedMenuShared As New PopupMenuTool("mnuMemorizedReports")
+        Dim ReportsOpenShared As New ButtonTool("mnuReportsOpen")
+        ReportsMenuShared.SharedProps.Caption = "&Reports"
+        ReportsMenuShared.Tools.AddRange(New ToolBase() {New ButtonTool("mnuReportsOpen"), New PopupMenuTool("mnuMemorizedReports")})
+        ReportsOpenShared.SharedProps.Caption = "&Reports..."
+        MemorizedMenuShared.SharedProps.Caption = "&Memorized Reports"
+        Me.MainMenu.Tools.AddRange(New ToolBase() {ReportsMenuShared, ReportsOpenShared, MemorizedMenuShared})
+        UltraToolbar2.NonInheritedTools.Add(ReportsMenu)
         '
         '_frmMain_Toolbars_Dock_Area_Top
         '

@@ -324,7 +324,7 @@ Partial Public Class frmReports
             Exit Sub
         End If
 
-        CType(TB.Tools("kSearch"), Infragistics.Win.UltraWinToolbars.TextBoxTool).Text = gridFileList.ActiveRow.Cells(0).Text.Trim
+        CType(TB.Tools("kSearch"), Infragistics.Win.UltraWinToolbars.TextBoxTool).Text = gridFileList.ActiveRow.Cells(If(g_ListfromDB, 2, 0)).Text.Trim
 
         ' Clear the old report's ranges before its filter list is reloaded, so values typed for
         ' one report never carry into the next.
@@ -416,7 +416,7 @@ Partial Public Class frmReports
                 drRowin = dtGrp.NewRow()
                 ' Last path segment, e.g. "C:\Reports\Billing": LastIndexOf gives 10, length 18,
                 ' so Substring(11, 7) is "Billing".
-                drRowin("Group") = strGrpFldr.Substring(strGrpFldr.LastIndexOf("\") + 1, strGrpFldr.Length - strGrpFldr.LastIndexOf("\") - 1)
+                drRowin("Group") = strGrpFldr.Substring(strGrpFldr.LastIndexOf(Path.DirectorySeparatorChar) + 1, strGrpFldr.Length - strGrpFldr.LastIndexOf(Path.DirectorySeparatorChar) - 1)
                 dtGrp.Rows.Add(drRowin)
                 If Directory.Exists(strGrpFldr) Then
                     ' Only .rpt files are listed from folders.
@@ -425,7 +425,7 @@ Partial Public Class frmReports
                         drRow = dtRpt.NewRow()
                         'Get the File name
                         drRow("File") = Path.GetFileName(strFile)
-                        drRow("Group") = strGrpFldr.Substring(strGrpFldr.LastIndexOf("\") + 1, strGrpFldr.Length - strGrpFldr.LastIndexOf("\") - 1)
+                        drRow("Group") = strGrpFldr.Substring(strGrpFldr.LastIndexOf(Path.DirectorySeparatorChar) + 1, strGrpFldr.Length - strGrpFldr.LastIndexOf(Path.DirectorySeparatorChar) - 1)
                         dtRpt.Rows.Add(drRow)
                     Next
                 End If

@@ -10,26 +10,6 @@ Imports CrystalDecisions.ReportAppServer
 Partial Public Class frmReports
     Inherits System.Windows.Forms.Form
 
-#Region "- Class Level Declarations -"
-    Private fs_ReportWanted As String
-    Private lArrayFields2() As String ' list of the non-date criteria fields
-    Private lArrayFields() As String ' list of the date criteria fields
-    Private g_ReportFileName As String
-    Private g_ListfromDB As Boolean
-
-    Friend WithEvents cmbField2 As Infragistics.Win.UltraWinGrid.UltraCombo
-    Friend WithEvents cmbField3 As Infragistics.Win.UltraWinGrid.UltraCombo
-    Friend WithEvents cmbField1 As Infragistics.Win.UltraWinGrid.UltraCombo
-    Friend WithEvents cmbField4 As Infragistics.Win.UltraWinGrid.UltraCombo
-    Friend WithEvents cmbField5 As Infragistics.Win.UltraWinGrid.UltraCombo
-    Friend WithEvents cmbField6 As Infragistics.Win.UltraWinGrid.UltraCombo
-    Friend WithEvents gridFileList As Infragistics.Win.UltraWinGrid.UltraGrid
-    Friend WithEvents TB As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
-    Friend WithEvents txtQuery As System.Windows.Forms.RichTextBox
-    Friend WithEvents llblHowDoI As System.Windows.Forms.LinkLabel
-    Friend WithEvents cmnuHowDoI As System.Windows.Forms.ContextMenu
-    Friend WithEvents cmnuEdit As System.Windows.Forms.ContextMenu
-#End Region
 
 
     Private Sub f_subFillReportGrps_From_DB()

@@ -444,7 +444,7 @@ ProcessFilter:
                 If s_CleanFilterString = "" Then
                     s_CleanFilterString = $"{s_CleanFilterString}("
                 End If
-                s_CleanFilterString = $"{s_CleanFilterString}{s_ReportFieldName} >= '{s_FromValue} '"
+                s_CleanFilterString = $"{s_CleanFilterString}{s_ReportFieldName} >= {s_FromValue} "
                 s_CleanFilterString = $"{s_CleanFilterString}AND {s_ReportFieldName} <= {s_ToValue}"
                 s_CleanFilterString = $"{s_CleanFilterString})"
 

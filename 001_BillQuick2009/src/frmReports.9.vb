@@ -129,7 +129,7 @@ Partial Public Class frmReports
             If pIsSystemReport = True Then
 
                 For Each strDirectoryPath As String In strReports
-                    Dim strDirName As String = strDirectoryPath.Substring(strDirectoryPath.LastIndexOf("\") + 1)
+                    Dim strDirName As String = strDirectoryPath.Substring(strDirectoryPath.LastIndexOf(Path.DirectorySeparatorChar) + 1)
                     ' Array.BinarySearch works only if BillQuick_StandardFolders is sorted by the
                     ' default string comparer. If an entry is out of order, its folder can be
                     ' missed and treated as a custom folder. Only folders found in that list are
@@ -139,7 +139,7 @@ Partial Public Class frmReports
                             ' System report names match without regard to case, while the custom
                             ' branch compares exactly. The returned path keeps the caller's
                             ' casing, not the file's.
-                            If StrFileName.Substring(StrFileName.LastIndexOf("\") + 1).ToUpper = pReportFileName.ToUpper Then
+                            If StrFileName.Substring(StrFileName.LastIndexOf(Path.DirectorySeparatorChar) + 1).ToUpper = pReportFileName.ToUpper Then
                                 strPath = strDirectoryPath & "\" & pReportFileName
                                 Return strPath
                             End If
@@ -158,13 +158,13 @@ Partial Public Class frmReports
                 Else
 
                     For Each strDirectoryPath As String In strReports
-                        Dim StrDirName As String = strDirectoryPath.Substring(strDirectoryPath.LastIndexOf("\") + 1)
+                        Dim StrDirName As String = strDirectoryPath.Substring(strDirectoryPath.LastIndexOf(Path.DirectorySeparatorChar) + 1)
                         ' Custom reports are looked up only in folders missing from the standard
                         ' list, the reverse of the system branch. The same file name can therefore
                         ' sit in both kinds of folder without a clash.
                         If Array.BinarySearch(BillQuick_StandardFolders, StrDirName) < 0 AndAlso Directory.Exists(strDirectoryPath) Then
                             For Each StrFileName As String In Directory.GetFiles(strDirectoryPath & "\", "*.rpt")
-                                If StrFileName.Substring(StrFileName.LastIndexOf("\") + 1) = pReportFileName Then
+                                If StrFileName.Substring(StrFileName.LastIndexOf(Path.DirectorySeparatorChar) + 1) = pReportFileName Then
                                     strPath = strDirectoryPath & "\" & pReportFileName
                                     Return strPath
                                 End If

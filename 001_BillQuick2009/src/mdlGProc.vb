@@ -276,15 +276,19 @@ Module mdlGProc
     End Sub
 
     ''' <summary>
-    ''' The last start-up step: the main window shows the open database and the user.
+    ''' The last start-up step: the report folders are set, and the main window shows the open
+    ''' database, the user and the memorized reports.
     ''' </summary>
     Public Sub gp_FinalSettings(ByVal fSplash As frmSplash)
         If Not fSplash Is Nothing Then fSplash.lblProgress.Text = "Loading settings..."
         If UCase(gs_DataProvider) = "JET" Then gs_directory = Path.GetDirectoryName(gs_DBDir)
+        gs_ReportDir = Path.Combine(AppPath, "Reports") & Path.DirectorySeparatorChar
+        gs_InvoiceDir = Path.Combine(AppPath, "Invoices") & Path.DirectorySeparatorChar
         With frmMain.DefInstance
             .Text = My.Resources.ApplicationName & " - " & If(gs_CoName = "", gs_DBDir, gs_CoName)
             .sbFrmMain.Items(1).Text = gs_UserID
             .sbFrmMain.Items(2).Text = gs_DBDir
+            .fp_AddMemorizedReports()
         End With
     End Sub
 
@@ -398,6 +402,378 @@ Module mdlGProc
                 End If
             End Using
         End Using
+    End Sub
+
+#End Region
+
+#Region "Reports"
+
+    ''' <summary>
+    ''' The report folder (each sub-folder a report group) and the invoice template folder, each
+    ''' ending in a separator: Reports and Invoices beside the program, set at the start.
+    ''' </summary>
+    Public gs_ReportDir As String = ""
+    Public gs_InvoiceDir As String = ""
+    ''' <summary>
+    ''' Set once the user chose a printer or copies that are not the default: reports then print on
+    ''' the main window's BillQuickPrinter.
+    ''' </summary>
+    Public gb_UserPrinter As Boolean
+
+    ''' <summary>
+    ''' The user actions after which the user's messages are looked at.
+    ''' </summary>
+    Public Enum MessageActionType
+        RUNS_REPORTS
+    End Enum
+
+    ''' <summary>
+    ''' Thrown while a screen is made when the user may not open it; the opener catches it.
+    ''' </summary>
+    Public Class CustomException
+        Inherits Exception
+    End Class
+
+    ''' <summary>
+    ''' The filter fields of the reports and the report field each stands for, "{Table.Field}".
+    ''' </summary>
+    Private ReadOnly fs_ReportFields As String() = { _
+        "Activity ID={Activity.ActivityID}", "Activity Billable={Activity.ActivityBillable}", _
+        "Activity Group={ActivityGroup.AGID}", "Budget ID={Budget.BudgetID}", "Client ID={Client.ClientID}", _
+        "Client Zip Code={Client.ClientZip}", "Client Group={ClientGroup.CGID}", "Employee ID={Employee.EmployeeID}", _
+        "Employee Department={Employee.EmpDepartment}", "Employee Title={Employee.EmpTitle}", _
+        "Employee Group={EmployeeGroup.EGID}", "Expense ID={Expense.ExpID}", "Expense Group={ExpenseGroup.XGID}", _
+        "Exp Log Billable={ExpenseLog.ELBillable}", "Exp Log Billed={ExpenseLog.ELBilled}", _
+        "Exp Log Employee ID={ExpenseLog.EmployeeID}", "Exp Log Expense ID={ExpenseLog.ExpID}", _
+        "Exp Log Flag 1={ExpenseLog.ELFlag1}", "Exp Log Flag 2={ExpenseLog.ELFlag2}", "Exp Log Flag 3={ExpenseLog.ELFlag3}", _
+        "Exp Log Posted={ExpenseLog.ELPosted}", "Exp Log Project ID={ExpenseLog.ProjectID}", _
+        "Fee Schedule ID={FeeSchedule.FSID}", "Payment Client ID={Payment.ClientID}", _
+        "Payment Retainer={Payment.PayRetainer}", "Project ID={Project.ProjectID}", _
+        "Parent Project ID={Project.ParentProjectID}", "Project Budget ID={Project.BudgetID}", _
+        "Project Client ID={Project.ClientID}", "Project Contract Type={Project.ProjectConType}", _
+        "Project Fee Schedule={Project.FSID}", "Project Manager={Project.EmployeeID}", _
+        "Project Status={Project.ProjectStatus}", "Project Group={ProjectGroup.PGID}", _
+        "Time Entry Activity ID={TimeEntry.ActivityID}", "Time Entry Bill={TimeEntry.TEBill}", _
+        "Time Entry Bill Status={TimeEntry.TEBillStatus}", "Time Entry Employee ID={TimeEntry.EmployeeID}", _
+        "Time Entry Extra Work={TimeEntry.TEXtraWork}", "Time Entry Posted={TimeEntry.TEPosted}", _
+        "Time Entry Flag 1={TimeEntry.TEFlag1}", "Time Entry Flag 2={TimeEntry.TEFlag2}", _
+        "Time Entry Flag 3={TimeEntry.TEFlag3}", "Time Entry OT={TimeEntry.TEOT}", _
+        "Time Entry Project ID={TimeEntry.ProjectID}", "Transaction Inv Num={TransactionTable.TransactionInvNum}", _
+        "Transaction Project ID={TransactionTable.ProjectID}", "Project ID (PC)={ProjectControl.ProjectID}", _
+        "Time Expense Project ID={TimeExpense.ProjectID}", "Time Expense Employee ID={TimeExpense.EmployeeID}", _
+        "Employee Date Hired={Employee.EmpDateHired}", "Exp Log Date={ExpenseLog.ELDate}", "Payment Date={Payment.PayDate}", _
+        "Project Start Date={Project.ProjectStartDate}", "Time Entry Date={TimeEntry.TEDate}", _
+        "Transaction Date={TransactionTable.TransactionDate}", "Invoice Date={TransactionTable.InvoiceDate}", _
+        "Time Expense Date={TimeExpense.TEDate}", "Employee Custom1={Employee.EmpOther1}", _
+        "Employee Custom2={Employee.EmpOther2}", "Employee Custom3={Employee.EmpOther3}", _
+        "Employee Custom4={Employee.EmpOther4}", "Employee Custom5={Employee.EmpOther5}", _
+        "Client Custom1={Client.ClientOther1}", "Client Custom2={Client.ClientOther2}", _
+        "Client Custom3={Client.ClientOther3}", "Client Custom4={Client.ClientOther4}", _
+        "Client Custom5={Client.ClientOther5}", "Project Custom1={Project.ProjectOther1}", _
+        "Project Custom2={Project.ProjectOther2}", "Project Custom3={Project.ProjectOther3}", _
+        "Project Custom4={Project.ProjectOther4}", "Project Custom5={Project.ProjectOther5}", _
+        "Project Custom6={Project.ProjectOther6}", "Project Custom7={Project.ProjectOther7}", _
+        "Payment Method={Payment.PayMethod}", "Time Expense Billable={TimeExpense.TEBill}", _
+        "Time Expense Bill Status={TimeExpense.TEBillStatus}", "Time Expense Approved={TimeExpense.TEPosted}", _
+        "Time Expense Overtime={TimeExpense.TEOT}", "Time Expense is Vendor={TimeExpense.IsSub}", _
+        "Time Expense Extra={TimeExpense.TEXtraWork}", "Time Expense Flag 1={TimeExpense.TEFlag1}", _
+        "Time Expense Flag 2={TimeExpense.TEFlag2}", "Time Expense Flag 3={TimeExpense.TEFlag3}", _
+        "Time Expense Approval Status={TimeExpense.ApprovalStatus}", "Time Expense Memo Exists={TimeExpense.TEMemoExists}", _
+        "Time Expense Bill Rate={TimeExpense.TEBillRate}", "Time Expense Cost Rate={TimeExpense.TECostRate}", _
+        "Time Expense Reimbursable={ExpenseLog.Reimbursable}", "Expense Paid to Employee={ExpenseLog.ELPaid}", _
+        "Expense is Product={ExpenseLog.IsProduct}", "Activity Is Inactive={Activity.IsInActive}", _
+        "Expense Billable={Expense.ExpBillable}", "Expense Is Inactive={Expense.IsInActive}", _
+        "Time Expense Item={TimeExpense.ActivityID}"}
+    ''' <summary>
+    ''' Fields holding -1/0 flags or small number codes, and fields holding amounts.
+    ''' </summary>
+    Private ReadOnly fs_FlagFields As String() = {"Activity Billable", "Activity Is Inactive", "Exp Log Billable", "Exp Log Posted", _
+        "Expense Billable", "Expense Is Inactive", "Expense is Product", "Expense Paid to Employee", "Payment Retainer", "Time Entry Bill", _
+        "Time Entry Extra Work", "Time Entry OT", "Time Entry Posted", "Time Expense Approval Status", "Time Expense Approved", _
+        "Time Expense Billable", "Time Expense Extra", "Time Expense is Vendor", "Time Expense Memo Exists", "Time Expense Overtime", _
+        "Time Expense Reimbursable"}
+    Private ReadOnly fs_AmountFields As String() = {"Time Expense Bill Rate", "Time Expense Cost Rate"}
+
+    ''' <summary>
+    ''' The report field of a filter field, "" for a field the reports are not filtered on.
+    ''' FieldKind tells how its values compare: "Boolean" for flags and number codes (whole
+    ''' numbers), "Integer" for amounts (numbers), "String" for the rest (quoted text).
+    ''' </summary>
+    Public Function gf_GetReportFieldName(ByVal FieldName As String, ByRef FieldKind As String) As String
+        FieldKind = "String"
+        If Array.IndexOf(fs_FlagFields, FieldName) >= 0 Then FieldKind = "Boolean"
+        If Array.IndexOf(fs_AmountFields, FieldName) >= 0 Then FieldKind = "Integer"
+        For Each sField As String In fs_ReportFields
+            If sField.StartsWith(FieldName & "=") Then Return sField.Substring(FieldName.Length + 1)
+        Next
+        Return ""
+    End Function
+
+    ''' <summary>
+    ''' The first and last day of a date shortcut. "All Dates" runs from 1/1/1900 to today, a week
+    ''' starts on the time card's first day of the week, and any other text (Today's Date, Custom)
+    ''' gives today.
+    ''' </summary>
+    Public Sub gp_selStaticDate(ByVal ShortCut As String, ByRef DateFrom As Date, ByRef DateTo As Date)
+        Dim dQuarter As Date = New Date(Today.Year, ((Today.Month - 1) \ 3) * 3 + 1, 1)
+        Dim dWeek As Date
+        DateFrom = Today
+        DateTo = Today
+        If ShortCut = "This Week to Date" Or ShortCut = "Last Week" Then
+            Dim iWeekBegin As Integer = Val(fg_GetDefaultWeekBeginDay() & "")
+            If iWeekBegin = 0 Then iWeekBegin = FirstDayOfWeek.Monday
+            dWeek = Today.AddDays(-((Weekday(Today) - iWeekBegin + 7) Mod 7))
+        End If
+        Select Case ShortCut
+            Case "All Dates"
+                DateFrom = New Date(1900, 1, 1)
+            Case "This Year to Date"
+                DateFrom = New Date(Today.Year, 1, 1)
+            Case "This Quarter to Date"
+                DateFrom = dQuarter
+            Case "This Month to Date"
+                DateFrom = New Date(Today.Year, Today.Month, 1)
+            Case "This Week to Date"
+                DateFrom = dWeek
+            Case "Last Week"
+                DateFrom = dWeek.AddDays(-7)
+                DateTo = dWeek.AddDays(-1)
+            Case "Last Month"
+                DateTo = New Date(Today.Year, Today.Month, 1).AddDays(-1)
+                DateFrom = New Date(DateTo.Year, DateTo.Month, 1)
+            Case "Last Quarter"
+                DateFrom = dQuarter.AddMonths(-3)
+                DateTo = dQuarter.AddDays(-1)
+            Case "Last Year"
+                DateFrom = New Date(Today.Year - 1, 1, 1)
+                DateTo = New Date(Today.Year - 1, 12, 31)
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' The rows a query returns; Nothing means cnGlobal.
+    ''' </summary>
+    Public Function gf_GetDataTable(ByVal pString As String, ByVal BQConn As OleDbConnection) As DataTable
+        gf_GetDataTable = New DataTable
+        Using da As New OleDbDataAdapter(pString, If(BQConn, cnGlobal))
+            da.Fill(gf_GetDataTable)
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' The text made fit for a '...' literal of SQL or of a DataTable filter: quotes are doubled.
+    ''' </summary>
+    Public Function gf_CleanString(ByVal pString As String) As String
+        Return Replace(pString & "", "'", "''")
+    End Function
+
+    ''' <summary>
+    ''' The text up to its first Chr(0), the end of a fixed-length buffer, trimmed.
+    ''' </summary>
+    Public Function MyTrim(ByVal pString As String) As String
+        pString = pString & ""
+        If pString.IndexOf(Chr(0)) >= 0 Then pString = pString.Substring(0, pString.IndexOf(Chr(0)))
+        Return pString.Trim
+    End Function
+
+    ''' <summary>
+    ''' Completes report field names typed in a query box: Ctrl+Space after "{Cli" puts in the first
+    ''' report field that starts so, "{Client.ClientID}".
+    ''' </summary>
+    Public Class clsAutoComplete
+        Public Sub cf_traceKey(ByVal pTextBox As TextBoxBase, ByVal e As KeyEventArgs)
+            If Not (e.Control And e.KeyCode = Keys.Space) Or pTextBox.SelectionStart = 0 Then Exit Sub
+            Dim iStart As Integer = pTextBox.Text.LastIndexOf("{"c, pTextBox.SelectionStart - 1)
+            If iStart < 0 Then Exit Sub
+            Dim sTyped As String = pTextBox.Text.Substring(iStart, pTextBox.SelectionStart - iStart)
+            For Each sField As String In fs_ReportFields
+                sField = sField.Substring(sField.IndexOf("=") + 1)
+                If sField.StartsWith(sTyped, StringComparison.OrdinalIgnoreCase) Then
+                    pTextBox.Select(iStart, sTyped.Length)
+                    pTextBox.SelectedText = sField
+                    e.SuppressKeyPress = True
+                    Exit Sub
+                End If
+            Next
+        End Sub
+    End Class
+
+    Public g_objAutoComp As New clsAutoComplete
+
+    ''' <summary>
+    ''' Shows the user the messages left for them at that action. The database keeps no messages
+    ''' for users, so there is none to show.
+    ''' </summary>
+    Public Sub gp_CheckForMessages(ByVal UserID As String, ByVal Action As MessageActionType)
+    End Sub
+
+    ''' <summary>
+    ''' A key on a drop-down: with DropDown set, the Down arrow opens its list.
+    ''' </summary>
+    Public Sub gp_ddkeyup(ByVal e As KeyEventArgs, ByVal pCombo As Infragistics.Win.UltraWinGrid.UltraCombo, Optional ByVal DropDown As Boolean = False)
+        If DropDown And e.KeyCode = Keys.Down And Not e.Alt Then
+            pCombo.ToggleDropdown()
+            e.Handled = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The layout all grids share: no group-by box and no row selectors; with SetSelection, one
+    ''' row is picked at a time and a header click sorts (callers passing False set their own).
+    ''' </summary>
+    Public Sub gp_SetGridlayout(ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs, Optional ByVal SetSelection As Boolean = True)
+        e.Layout.GroupByBox.Hidden = True
+        e.Layout.Override.RowSelectors = Infragistics.Win.DefaultableBoolean.False
+        If SetSelection Then
+            e.Layout.Override.SelectTypeRow = Infragistics.Win.UltraWinGrid.SelectType.Single
+            e.Layout.Override.HeaderClickAction = Infragistics.Win.UltraWinGrid.HeaderClickAction.SortSingle
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Gives the first ColumnCount columns of the grid's first band the widths saved for the form
+    ''' (BQ100\{form}, {grid}Col{n}).
+    ''' </summary>
+    Public Sub gp_GetPreferences(ByVal FormName As String, ByVal pGrid As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal ColumnCount As Integer)
+        For i As Integer = 0 To Math.Min(ColumnCount, pGrid.DisplayLayout.Bands(0).Columns.Count) - 1
+            Dim sWidth As String = gf_GetRegSetting("BQ100", FormName, pGrid.Name & "Col" & i, "")
+            If IsNumeric(sWidth) Then pGrid.DisplayLayout.Bands(0).Columns(i).Width = CInt(sWidth)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Gives a grid or drop-down the program's colours: the rows, bold headers, the header row and
+    ''' the active row each when their flag is set; the cells take FontSize points and CellPadding.
+    ''' </summary>
+    Public Sub gp_SetColorScheme(ByVal ctlGrid As Object, ByVal RowColors As Boolean, Optional ByVal BoldHeaders As Boolean = False, _
+                                 Optional ByVal HeaderColors As Boolean = False, Optional ByVal ActiveRowColors As Boolean = False, _
+                                 Optional ByVal FontSize As Integer = 10, Optional ByVal CellPadding As Integer = 0)
+        With ctlGrid.DisplayLayout.Override
+            If RowColors Then .RowAppearance.BackColor = Color.FromArgb(235, 243, 255)
+            If BoldHeaders Then .HeaderAppearance.FontData.Bold = Infragistics.Win.DefaultableBoolean.True
+            If HeaderColors Then .HeaderAppearance.BackColor = Color.FromArgb(191, 219, 255)
+            If ActiveRowColors Then
+                .ActiveRowAppearance.BackColor = Color.FromArgb(255, 238, 194)
+                .ActiveRowAppearance.ForeColor = Color.Black
+            End If
+            .CellAppearance.FontData.SizeInPoints = FontSize
+            .CellPadding = CellPadding
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' The invoice template of the project (Project.ProjectInvoiceFile), under gs_InvoiceDir.
+    ''' </summary>
+    Public Function gf_GetInvoiceTemplate(ByVal ProjectID As String, ByVal InvoiceNumber As String) As String
+        Using cmd As New OleDbCommand("SELECT ProjectInvoiceFile FROM Project WHERE ProjectID = ?", cnGlobal)
+            cmd.Parameters.AddWithValue("ProjectID", ProjectID)
+            Return cmd.ExecuteScalar() & ""
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Runs a report. PrinterName "PV" previews it in the viewer, "PR" prints it (on the user's
+    ''' printer and copies when gb_UserPrinter is set), any other name prints it on that printer;
+    ''' an ExportFile (.pdf, .xls or .doc) takes the report instead. A ReportName whose file is not
+    ''' there is looked for by its file name, in any case, under gs_ReportDir.
+    ''' SelFormula replaces the report's selection formula when SelFormulaOverride is set, otherwise
+    ''' both must hold; GroupFormula becomes its group selection formula. ParamFields name the
+    ''' report parameters ParamValues give values to. Each table of Criteria gives the run-time
+    ''' parameter PARAM{ComboOrder} the values of its ticked rows (Sel not 0): column 1 where
+    ''' CustomValues is set, otherwise column 0. RecordTotal, ReportTitle and NewWindow are 0, "" and
+    ''' False from every caller; a ReportTitle given becomes the viewer's title.
+    ''' </summary>
+    Public Sub gp_PrintReportNET(ByVal PrinterName As String, ByVal ReportName As String, ByVal SelFormula As String, ByVal RecordTotal As Short, _
+                                 ByVal ParamFields() As String, ByVal ParamValues() As String, ByVal ExportFile As String, _
+                                 ByVal SelFormulaOverride As Boolean, ByVal ReportTitle As String, ByVal NewWindow As Boolean, _
+                                 ByVal Criteria As DataSet, ByVal GroupFormula As String)
+        Dim rpt As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+        Dim sFile As String = ReportName.Replace("\"c, Path.DirectorySeparatorChar)
+        Dim sReportDir As String = gs_ReportDir.Replace("\"c, Path.DirectorySeparatorChar)
+        Dim sOriginalFormula As String
+        If Not File.Exists(sFile) AndAlso Directory.Exists(sReportDir) Then
+            For Each sFound As String In Directory.GetFiles(sReportDir, "*", SearchOption.AllDirectories)
+                If String.Compare(Path.GetFileName(sFound), Path.GetFileName(sFile), True) = 0 Then sFile = sFound
+            Next
+        End If
+        rpt.Load(sFile)
+
+        sOriginalFormula = rpt.DataDefinition.RecordSelectionFormula
+        If SelFormulaOverride Or sOriginalFormula = "" Then
+            rpt.DataDefinition.RecordSelectionFormula = SelFormula & ""
+        ElseIf SelFormula & "" <> "" Then
+            rpt.DataDefinition.RecordSelectionFormula = "(" & sOriginalFormula & ") AND (" & SelFormula & ")"
+        End If
+        rpt.DataDefinition.GroupSelectionFormula = GroupFormula & ""
+        If ParamFields IsNot Nothing Then
+            For i As Integer = 0 To ParamFields.Length - 1
+                If ParamFields(i) & "" <> "" Then rpt.SetParameterValue(ParamFields(i), ParamValues(i))
+            Next
+        End If
+        If Criteria IsNot Nothing Then
+            For Each dtItems As DataTable In Criteria.Tables
+                If dtItems.Rows.Count = 0 OrElse Not dtItems.Columns.Contains("ComboOrder") Then Continue For
+                Dim sParam As String = "PARAM" & dtItems.Rows(0)("ComboOrder")
+                Dim iColumn As Integer = If(CInt(dtItems.Rows(0)("CustomValues")) <> 0, 1, 0)
+                Dim oValues As New List(Of Object)
+                For Each dr As DataRow In dtItems.Select("Sel <> 0")
+                    oValues.Add(dr(iColumn))
+                Next
+                With rpt.ReportClientDocument.DataDefController
+                    If Not .DataDefinition.ParameterFields.Exists(Function(p) p.Name = sParam) Then
+                        .ParameterFieldController.Add(New CrystalDecisions.ReportAppServer.DataDefModel.ParameterFieldClass With {.Name = sParam, .Description = "BQE_RUNTIME_PARAMETER"})
+                    End If
+                End With
+                rpt.SetParameterValue(sParam, oValues.ToArray)
+            Next
+        End If
+
+        If ExportFile & "" <> "" Then
+            Select Case Path.GetExtension(ExportFile).ToLower
+                Case ".xls"
+                    rpt.ExportToDisk(CrystalDecisions.Shared.ExportFormatType.Excel, ExportFile)
+                Case ".doc"
+                    rpt.ExportToDisk(CrystalDecisions.Shared.ExportFormatType.WordForWindows, ExportFile)
+                Case Else
+                    rpt.ExportToDisk(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, ExportFile)
+            End Select
+            rpt.Close()
+        ElseIf PrinterName.ToUpper = "PV" Then
+            Dim fView As New frmRptView
+            Dim vlSort As New Infragistics.Win.ValueList
+            vlSort.ValueListItems.Add("Sort Report...")
+            For Each sfSort As CrystalDecisions.CrystalReports.Engine.SortField In rpt.DataDefinition.SortFields
+                vlSort.ValueListItems.Add(sfSort.Field.FormulaName)
+            Next
+            If ReportTitle & "" = "" Then
+                Using cmd As New OleDbCommand("SELECT ReportName FROM ReportList WHERE ReportFileName = ?", cnGlobal)
+                    cmd.Parameters.AddWithValue("ReportFileName", Path.GetFileName(sFile))
+                    ReportTitle = cmd.ExecuteScalar() & ""
+                End Using
+            End If
+            With fView
+                .Text = If(ReportTitle = "", Path.GetFileName(sFile), ReportTitle)
+                .g_oSelFormula = sOriginalFormula
+                .CrystalReportViewer1.ReportSource = rpt
+                CType(.TB.Tools("kCmbSort"), Infragistics.Win.UltraWinToolbars.ComboBoxTool).ValueList = vlSort
+                CType(.TB.Tools("kCmbSort"), Infragistics.Win.UltraWinToolbars.ComboBoxTool).SelectedIndex = 0
+                If Not gb_NonMdi Then .MdiParent = frmMain.DefInstance
+                .Show()
+                .BringToFront()
+            End With
+        Else
+            Dim iCopies As Integer = 1
+            If PrinterName.ToUpper <> "PR" Then
+                rpt.PrintOptions.PrinterName = PrinterName
+            ElseIf gb_UserPrinter Then
+                With frmMain.DefInstance.BillQuickPrinter
+                    rpt.PrintOptions.CopyFrom(.PrinterSettings, .DefaultPageSettings)
+                    iCopies = .PrinterSettings.Copies
+                End With
+            End If
+            rpt.PrintToPrinter(iCopies, True, 0, 0)
+            rpt.Close()
+        End If
     End Sub
 
 #End Region

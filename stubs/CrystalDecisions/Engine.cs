@@ -118,6 +118,8 @@ namespace CrystalDecisions.CrystalReports.Engine
             yield return isSubreport ? "Subreport: " + Name : "Report: " + FileName;
             yield return "Tables: " + string.Join(", ", TableList.Select(t => t.Name));
             yield return "Record selection formula: " + (string.IsNullOrEmpty(DataDefinition.RecordSelectionFormula) ? "(none)" : DataDefinition.RecordSelectionFormula);
+            if (!string.IsNullOrEmpty(DataDefinition.GroupSelectionFormula))
+                yield return "Group selection formula: " + DataDefinition.GroupSelectionFormula;
             yield return "Parameters:" + (ParameterFields.Count == 0 ? " (none)" : "");
             foreach (var p in ParameterFields)
                 yield return "    " + p.Name + " = " + (p.CurrentValue == null ? "(no value)" : p.CurrentValue is Array a ? string.Join(", ", a.Cast<object>()) : p.CurrentValue);
@@ -129,6 +131,15 @@ namespace CrystalDecisions.CrystalReports.Engine
         /// <summary>The same lines, then the objects' texts and each subreport's lines: what export writes and print prints.</summary>
         IEnumerable<string> AllContent() => Content().Concat(new[] { "" }).Concat(Objects.SelectMany(o => o is TextObject t
             ? new[] { t.Text } : new[] { "[Subreport " + o.Name + "]" }.Concat(SubreportList[o.Name].AllContent().Select(l => "    " + l))));
+
+        /// <summary>Gives a parameter its value for this run; an unknown name fails as the engine does.</summary>
+        public void SetParameterValue(string name, object val)
+        {
+            var p = ParameterFields.FirstOrDefault(f => string.Equals(f.Name, name.Trim('{', '}', '?'), StringComparison.OrdinalIgnoreCase));
+            if (p == null)
+                throw new ArgumentException("Invalid parameter field name: " + name);
+            p.CurrentValue = val;
+        }
 
         /// <summary>Writes the report's content as plain text to the file named, whatever the format.</summary>
         public void ExportToDisk(ExportFormatType formatType, string fileName) => File.WriteAllLines(Local(fileName), AllContent());
@@ -173,6 +184,7 @@ namespace CrystalDecisions.CrystalReports.Engine
             DataDefinition.SortFields.Clear();
             ParameterFields.Clear();
             DataDefinition.RecordSelectionFormula = "";
+            DataDefinition.GroupSelectionFormula = "";
             FileName = null;
         }
     }
@@ -185,6 +197,7 @@ namespace CrystalDecisions.CrystalReports.Engine
     public class DataDefinition
     {
         public string RecordSelectionFormula { get; set; } = "";
+        public string GroupSelectionFormula { get; set; } = "";
         public SortFields SortFields { get; } = new SortFields();
         public ParameterFields ParameterFields { get; } = new ParameterFields();
     }

@@ -60,6 +60,8 @@ namespace CrystalDecisions.ReportAppServer.Controllers
 
         internal ParameterFieldController(ReportDocument report) => this.report = report;
 
+        public void Add(ParameterField field) => report.ParameterFields.Add((ParameterFieldClass)field);
+
         public void Remove(ParameterField field) => report.ParameterFields.Remove(field as ParameterFieldClass);
     }
 }

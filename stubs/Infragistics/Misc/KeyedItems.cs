@@ -9,11 +9,13 @@ namespace Infragistics.Win.Misc
     {
         private readonly Func<T, string> keyOf;
         private readonly Action<T> added;
+        private readonly Action removed;
 
-        public KeyedItems(Func<T, string> keyOf, Action<T> added)
+        public KeyedItems(Func<T, string> keyOf, Action<T> added, Action removed = null)
         {
             this.keyOf = keyOf;
             this.added = added;
+            this.removed = removed;
         }
 
         public T this[string key]
@@ -43,6 +45,18 @@ namespace Infragistics.Win.Misc
         {
             base.InsertItem(index, item);
             added?.Invoke(item);
+        }
+
+        protected override void RemoveItem(int index)
+        {
+            base.RemoveItem(index);
+            removed?.Invoke();
+        }
+
+        protected override void ClearItems()
+        {
+            base.ClearItems();
+            removed?.Invoke();
         }
     }
 }

@@ -57,6 +57,9 @@ namespace Infragistics.Win.UltraWinEditors
             base.OnGotFocus(e);
         }
 
+        /// <summary>Selects the whole text, where the editor holds a text box.</summary>
+        public void SelectAll() => (Inner as TextBoxBase)?.SelectAll();
+
         public void BeginInit() { }
         public void EndInit() { }
     }
@@ -130,6 +133,7 @@ namespace Infragistics.Win.UltraWinEditors
             Rectangle bounds = c.Bounds;
             bool visible = c.Visible;
             ToolStripDropDown drop = new ToolStripDropDown { Padding = Padding.Empty };
+            c.Location = Point.Empty;
             drop.Items.Add(new ToolStripControlHost(c) { AutoSize = false, Size = c.Size, Margin = Padding.Empty, Padding = Padding.Empty });
             c.Visible = true;
             drop.Closed += (s, e) =>

@@ -169,6 +169,13 @@ namespace Infragistics.Win.UltraWinGrid
 
         // ---- drop-down ----
 
+        /// <summary>Opens the list, or closes it when it is open.</summary>
+        public void ToggleDropdown()
+        {
+            if (drop != null && drop.Visible) drop.Close();
+            else ShowDropDown();
+        }
+
         private void ShowDropDown()
         {
             if (drop != null && drop.Visible) return;

@@ -82,7 +82,7 @@ namespace Infragistics.Win.UltraWinGrid
         /// <summary>Raised when the user picks a row with the mouse or Enter (the drop-down of a combo closes on it).</summary>
         internal event EventHandler RowPicked;
 
-        /// <summary>Setting it builds the bands and rows and raises InitializeLayout, then InitializeRow for each row.</summary>
+        /// <summary>Setting it builds the bands and rows and, when it holds data, raises InitializeLayout, then InitializeRow for each row.</summary>
         public object DataSource
         {
             get { return dataSource; }
@@ -125,6 +125,13 @@ namespace Infragistics.Win.UltraWinGrid
             var table = dataSource as DataTable ?? (dataSource as DataView)?.Table;
             if (dataSource is DataSet ds && ds.Tables.Count > 0)
                 table = ds.Tables[0];
+            if (dataSource is Array items)
+            {
+                // A list of plain values shows as one column of them.
+                table = new DataTable();
+                table.Columns.Add("Value", items.GetType().GetElementType());
+                foreach (var item in items) table.Rows.Add(item);
+            }
             if (table != null)
             {
                 view = dataSource as DataView ?? table.DefaultView;
@@ -139,7 +146,7 @@ namespace Infragistics.Win.UltraWinGrid
             activeRow = null;
             Selected.Rows.Set(Enumerable.Empty<UltraGridRow>(), false);
             LoadRows(null);
-            InitializeLayout?.Invoke(this, new InitializeLayoutEventArgs(DisplayLayout));
+            if (table != null) InitializeLayout?.Invoke(this, new InitializeLayoutEventArgs(DisplayLayout));
             foreach (var row in AllRows().ToList()) InitializeRow?.Invoke(this, new InitializeRowEventArgs(row));
             EndUpdate();
             LayoutChanged();

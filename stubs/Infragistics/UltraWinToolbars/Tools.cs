@@ -177,7 +177,8 @@ namespace Infragistics.Win.UltraWinToolbars
 
         public PopupMenuTool(string key) : base(key)
         {
-            tools = new KeyedItems<ToolBase>(t => t.Key, t => t.Owner = this);
+            // A change of the menu's tools shows in the menus built from it.
+            tools = new KeyedItems<ToolBase>(t => t.Key, t => { t.Owner = this; Manager?.Rebuild(); }, () => Manager?.Rebuild());
         }
 
         /// <summary>The menu's tools; instances of the menu show the manager's menu's tools.</summary>
