@@ -72,6 +72,20 @@ Module GetRegistrySettings
         End Using
     End Function
 
+    ''' <summary>
+    ''' Stores Value, as text, as the global setting Section &amp; Key in BQSTable.
+    ''' </summary>
+    Public Sub gf_WriteSettings(ByVal SectionName As String, ByVal KeyName As String, ByVal Value As Object)
+        Using cmd As New OleDb.OleDbCommand("UPDATE BQSTable SET ParamValue = ? WHERE ParamName = ?", cnGlobal)
+            cmd.Parameters.AddWithValue("ParamValue", Value & "")
+            cmd.Parameters.AddWithValue("ParamName", SectionName & KeyName)
+            If cmd.ExecuteNonQuery() = 0 Then
+                cmd.CommandText = "INSERT INTO BQSTable (ParamValue, ParamName) VALUES (?, ?)"
+                cmd.ExecuteNonQuery()
+            End If
+        End Using
+    End Sub
+
     Private Function fp_RegPath(ByVal AppName As String, ByVal SectionName As String) As String
         fp_RegPath = RegRoot & "\" & AppName
         If Trim$(SectionName) <> "" Then fp_RegPath &= "\" & Trim$(SectionName)

@@ -53,6 +53,19 @@ Public Class frmMain
         Select Case e.Tool.Key
             Case "mnuExit"
                 Me.Close()
+            Case "mnuGlobalSettings"
+                ' Global Settings need the Settings menu's right and its Global Settings right.
+                If gb_SecurityOn And Not gs_UserID.ToUpper = "SUPERVISOR" Then
+                    If Not (gi_MainSec(20) = 1 And gi_SettingsSec(1) = 1) Then
+                        MessageBox.Show("You do not have the rights to change the Global Settings.", My.Resources.ApplicationName)
+                        Exit Sub
+                    End If
+                End If
+                If Not IsLoaded("frmSettings", True) Then
+                    Dim fSettings As New frmSettings
+                    fSettings.MdiParent = Me
+                    fSettings.Show()
+                End If
         End Select
     End Sub
 
@@ -132,6 +145,16 @@ Public Class frmMain
         UltraToolbar2.Text = "Main Menu"
         Me.MainMenu.Toolbars.AddRange(New UltraToolbar() {UltraToolbar1, UltraToolbar2})
         Me.MainMenu.Tools.AddRange(SharedTools)
+        '
+        'mnuSettings: Global Settings
+        '
+        Dim GlobalSettings As New ButtonTool("mnuGlobalSettings")
+        Dim SettingsMenu As New PopupMenuTool("mnuSettings")
+        GlobalSettings.SharedProps.Caption = "&Global Settings..."
+        SettingsMenu.SharedProps.Caption = "&Settings"
+        SettingsMenu.Tools.AddRange(New ToolBase() {New ButtonTool("mnuGlobalSettings")})
+        UltraToolbar2.NonInheritedTools.AddRange(New ToolBase() {New PopupMenuTool("mnuSettings")})
+        Me.MainMenu.Tools.AddRange(New ToolBase() {GlobalSettings, SettingsMenu})
         '
         '_frmMain_Toolbars_Dock_Area_Top
         '

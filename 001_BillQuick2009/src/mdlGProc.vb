@@ -125,6 +125,7 @@ Module mdlGProc
             ConnectString = "Provider=SQLOLEDB;Data Source=" & gs_DBDir & ";Initial Catalog=" & gs_InitialCatalog & _
                             ";User ID=" & gf_GetfromReg(ConnectionKey, "SQLsaID") & ";Password=" & SAPassword
         Else
+            gs_DBPwd = gf_GetfromReg(ConnectionKey, "DBPwd")
             ConnectString = fp_JetConnectString(gs_DBDir)
         End If
         Try
@@ -166,6 +167,7 @@ Module mdlGProc
     Public Function gf_IfNotValidDB(ByVal fSplash As frmSplash) As Integer
         Dim sFile As String
         If Not fSplash Is Nothing Then fSplash.Visible = False
+        gs_DBPwd = ""
         Do
             Select Case MessageBox.Show("Choose the database to work with." & vbCrLf & vbCrLf & _
                                         "Yes: open an existing database" & vbCrLf & "No: create a new database" & vbCrLf & "Cancel: exit", _
@@ -194,6 +196,7 @@ Module mdlGProc
         gs_DataProvider = "JET"
         gf_SaveRegSetting("BQ100", "", "DataProvider", gs_DataProvider)
         gf_SaveRegSetting("BQ100", "", "DataSource", gs_DBDir)
+        gf_SaveRegSetting("BQ100", "", "DBPwd", gs_DBPwd)
         If Not fSplash Is Nothing Then fSplash.Visible = True
         Return 0
     End Function
@@ -211,8 +214,11 @@ Module mdlGProc
         End Using
     End Sub
 
-    Private Function fp_JetConnectString(ByVal FileName As String) As String
-        Return "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & FileName
+    ''' <summary>
+    ''' A Jet connection to the file, with the database password when there is one.
+    ''' </summary>
+    Friend Function fp_JetConnectString(ByVal FileName As String) As String
+        Return "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & FileName & If(gs_DBPwd = "", "", ";Jet OLEDB:Database Password=" & gs_DBPwd)
     End Function
 
     Private Function fp_AskFile(ByVal dlg As FileDialog) As String
@@ -280,6 +286,7 @@ Module mdlGProc
     ''' </summary>
     Public Sub gp_FinalSettings(ByVal fSplash As frmSplash)
         If Not fSplash Is Nothing Then fSplash.lblProgress.Text = "Loading settings..."
+        gp_LoadGlobalSettings()
         If UCase(gs_DataProvider) = "JET" Then gs_directory = Path.GetDirectoryName(gs_DBDir)
         With frmMain.DefInstance
             .Text = My.Resources.ApplicationName & " - " & If(gs_CoName = "", gs_DBDir, gs_CoName)
@@ -398,6 +405,63 @@ Module mdlGProc
                 End If
             End Using
         End Using
+    End Sub
+
+#End Region
+
+#Region "Global Settings"
+
+    ''' <summary>
+    ''' Reads the Global Settings the program keeps in globals: event logging (the log folder is read
+    ''' again on the next entry), decimal places and the default leave activities.
+    ''' </summary>
+    Public Sub gp_LoadGlobalSettings()
+        Dim sDecimals As String = gf_GetSettings("OPTIONS", "DECIMAL", "String")
+        gb_LogEvents = (UCase(gf_GetSettings("MISC", "LOGEVENTS", "String")) = "TRUE")
+        gs_NetLogPath = ""
+        If IsNumeric(sDecimals) Then DecimalPlaces = CInt(sDecimals)
+        gs_DefaultGENVAC = fp_SettingOr("DEFAULTACVAC", "GEN:VAC")
+        gs_DefaultGENSICK = fp_SettingOr("DEFAULTACSICK", "GEN:SICK")
+        gs_DefaultGENHOL = fp_SettingOr("DEFAULTACHOL", "GEN:HOL")
+        gs_DefaultGENCOMP = fp_SettingOr("DEFAULTACCOMP", "GEN:COMP")
+    End Sub
+
+    Private Function fp_SettingOr(ByVal KeyName As String, ByVal DefaultValue As String) As String
+        fp_SettingOr = gf_GetSettings("ACTIVITY", KeyName, "String")
+        If fp_SettingOr = "" Then fp_SettingOr = DefaultValue
+    End Function
+
+    ''' <summary>
+    ''' Gives a grid or combo (sender) the font and colours Global Settings hold for its screen: the
+    ''' Grid scheme when GridScheme is set, else the Dropdown scheme; the rows take the colours and the
+    ''' control the font, FontSize points when no size is set. BoldHeaders, HeaderColors and
+    ''' ActiveRowColors add the program's bold headers, header colour and active-row colour;
+    ''' CellPadding pads the cells.
+    ''' </summary>
+    Public Sub gp_SetColorScheme(ByVal sender As Object, ByVal GridScheme As Boolean, Optional ByVal BoldHeaders As Boolean = False, _
+                                 Optional ByVal HeaderColors As Boolean = False, Optional ByVal ActiveRowColors As Boolean = False, _
+                                 Optional ByVal FontSize As Integer = 10, Optional ByVal CellPadding As Integer = 0)
+        Dim ctl As Control = sender
+        Dim sSection As String = If(GridScheme, "GRID", "DROPDOWN")
+        Dim sScreen As String = If(ctl.FindForm() Is Nothing, "", ctl.FindForm().Name.ToUpper) & "_"
+        Dim sFont As String = gf_GetSettings(sSection, sScreen & "FONTNAME", "String")
+        Dim sSize As String = gf_GetSettings(sSection, sScreen & "FONTSIZE", "String")
+        Dim sStyle As String = gf_GetSettings(sSection, sScreen & "FONTSTYLE", "String")
+        Dim sBack As String = gf_GetSettings(sSection, sScreen & "BACKCOLOR", "String")
+        Dim sFore As String = gf_GetSettings(sSection, sScreen & "FORECOLOR", "String")
+        ctl.Font = New Font(If(sFont = "", ctl.Font.FontFamily.Name, sFont), If(IsNumeric(sSize), CSng(sSize), FontSize), _
+                            If(sStyle = "", FontStyle.Regular, CType([Enum].Parse(GetType(FontStyle), sStyle), FontStyle)))
+        With sender.DisplayLayout.Override
+            .RowAppearance.BackColor = If(sBack = "", Color.Empty, ColorTranslator.FromHtml(sBack))
+            .RowAppearance.ForeColor = If(sFore = "", Color.Empty, ColorTranslator.FromHtml(sFore))
+            If BoldHeaders Then .HeaderAppearance.FontData.Bold = Infragistics.Win.DefaultableBoolean.True
+            If HeaderColors Then .HeaderAppearance.BackColor = Color.FromArgb(191, 219, 255)
+            If ActiveRowColors Then
+                .ActiveRowAppearance.BackColor = Color.FromArgb(255, 238, 194)
+                .ActiveRowAppearance.ForeColor = Color.Black
+            End If
+            .CellPadding = CellPadding
+        End With
     End Sub
 
 #End Region

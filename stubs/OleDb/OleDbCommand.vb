@@ -68,10 +68,12 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Private Shared ReadOnly CreateDatabase As New Regex("^\s*CREATE\s+DATABASE\s+\[?([^\];\s]+)\]?\s*;?\s*$", RegexOptions.IgnoreCase)
+        Private Shared ReadOnly AlterPassword As New Regex("^\s*ALTER\s+DATABASE\s+PASSWORD\s+(\[[^\]]*\]|\S+)\s+(\[[^\]]*\]|\S+)\s*;?\s*$", RegexOptions.IgnoreCase)
         Private Shared ReadOnly AlterColumn As New Regex("^\s*ALTER\s+TABLE\s+\[?(\w+)\]?\s+ALTER\s+COLUMN\s+\[?(\w+)\]?\s+[^;]+;?\s*$", RegexOptions.IgnoreCase)
 
         ''' <summary>The SQLite command for this text and these parameters. CREATE DATABASE (server connection) makes a
-        ''' catalog file; ALTER COLUMN keeps the column (SQLite types are not enforced), failing if it is missing.</summary>
+        ''' catalog file; ALTER COLUMN keeps the column (SQLite types are not enforced), failing if it is missing;
+        ''' ALTER DATABASE PASSWORD new old (? for a parameter, NULL for none) sets a Jet file's password when old is its password.</summary>
         Private Function Build() As SqliteCommand
             If Connection Is Nothing OrElse Connection.State <> ConnectionState.Open Then
                 Throw New InvalidOperationException("The command requires an open and available Connection.")
@@ -82,6 +84,24 @@ Namespace Global.System.Data.OleDb
                 If Connection.CatalogFile(m.Groups(1).Value) IsNot Nothing Then Throw New OleDbException("Database '" & m.Groups(1).Value & "' already exists.")
                 SqliteConnection.CreateFile(Path.Combine(Connection.ServerFolder, m.Groups(1).Value & ".db"))
                 sql = "SELECT NULL WHERE 0"
+            End If
+            m = AlterPassword.Match(sql)
+            If m.Success AndAlso Connection.IsJet Then
+                Dim pwd(1) As String
+                Dim p As Integer = 0
+                For g As Integer = 1 To 2
+                    pwd(g - 1) = m.Groups(g).Value.Trim("["c, "]"c)
+                    If pwd(g - 1) = "?" Then
+                        pwd(g - 1) = Convert.ToString(_parameters(p).Value)
+                        p += 1
+                    ElseIf pwd(g - 1).ToUpperInvariant() = "NULL" Then
+                        pwd(g - 1) = ""
+                    End If
+                Next
+                If Connection.JetPassword() <> pwd(1) Then Throw New OleDbException("Not a valid password.")
+                Dim cmdPwd As New SqliteCommand("CREATE TABLE IF NOT EXISTS MSysPassword (Pwd TEXT); DELETE FROM MSysPassword; INSERT INTO MSysPassword VALUES (@p)", Connection.Sqlite)
+                cmdPwd.Parameters.AddWithValue("@p", pwd(0))
+                Return cmdPwd
             End If
             m = AlterColumn.Match(sql)
             If m.Success Then sql = "SELECT [" & m.Groups(2).Value & "] FROM [" & m.Groups(1).Value & "] WHERE 0"

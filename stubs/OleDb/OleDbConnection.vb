@@ -8,7 +8,8 @@ Namespace Global.System.Data.OleDb
 
     ''' <summary>A Jet data source is a SQLite file at its path, which must exist as for Jet. A SQL Server catalog is the file
     ''' &lt;catalog&gt;.db in the folder &lt;BQ_SQLDATA&gt;/&lt;SERVER&gt; (BQ_SQLDATA defaults to ~/.local/share/BQ100/SQLServer);
-    ''' without a catalog the connection reaches the server only. Passwords are not checked.</summary>
+    ''' without a catalog the connection reaches the server only. A Jet file opens only with its database password
+    ''' (Jet OLEDB:Database Password; ALTER DATABASE PASSWORD sets it); SQL Server logins are not checked.</summary>
     Public Class OleDbConnection
         Inherits DbConnection
 
@@ -121,12 +122,23 @@ Namespace Global.System.Data.OleDb
             Try
                 Sqlite = New SqliteConnection("Data Source=" & file)
                 Sqlite.Open()
+                If IsJet AndAlso JetPassword() <> Part("Jet OLEDB:Database Password") Then Throw New OleDbException("Not a valid password.")
             Catch ex As Exception
+                Close()
                 Throw New OleDbException(ex.Message, ex)
             End Try
             _dateColumns = Nothing
             _state = ConnectionState.Open
         End Sub
+
+        ''' <summary>The database password of the Jet file ("" for none), kept in its table MSysPassword.</summary>
+        Friend Function JetPassword() As String
+            Using cmd As New SqliteCommand("SELECT name FROM sqlite_master WHERE type='table' AND name='MSysPassword'", Sqlite)
+                If cmd.ExecuteScalar() Is Nothing Then Return ""
+                cmd.CommandText = "SELECT Pwd FROM MSysPassword"
+                Return Convert.ToString(cmd.ExecuteScalar())
+            End Using
+        End Function
 
         Public Overrides Sub Close()
             If Sqlite IsNot Nothing Then Sqlite.Dispose()
@@ -203,7 +215,7 @@ Namespace Global.System.Data.OleDb
                     conn = other
                 End If
                 Try
-                    Using cmd As New SqliteCommand("SELECT name FROM sqlite_master WHERE type='table' AND (@t IS NULL OR name = @t COLLATE NOCASE)", conn)
+                    Using cmd As New SqliteCommand("SELECT name FROM sqlite_master WHERE type='table' AND name NOT LIKE 'MSys%' AND (@t IS NULL OR name = @t COLLATE NOCASE)", conn)
                         cmd.Parameters.AddWithValue("@t", If(table, DBNull.Value))
                         Using r As SqliteDataReader = cmd.ExecuteReader()
                             While r.Read()

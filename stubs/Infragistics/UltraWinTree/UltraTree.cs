@@ -29,6 +29,14 @@ namespace Infragistics.Win.UltraWinTree
         }
 
         public Infragistics.Win.Appearance Appearance { get; set; }
+
+        /// <summary>The node with the focus (the selected node).</summary>
+        public UltraTreeNode ActiveNode
+        {
+            get { return SelectedNode as UltraTreeNode; }
+            set { SelectedNode = value; }
+        }
+
         public Color ImageTransparentColor { get; set; }
         public Override Override { get; set; } = new Override();
 
