@@ -53,6 +53,12 @@ Public Class frmMain
         Select Case e.Tool.Key
             Case "mnuExit"
                 Me.Close()
+            Case "mnuLedesExport"
+                Dim fLedes As New BQInvoicesToLedesExportWiz100.frmBilllQuickInvoicesToLedesExportMainWiz
+                fLedes.gs_ConnectString = gs_ConnectString
+                fLedes.gs_DataProvider = gs_DataProvider
+                fLedes.gs_DBDir = gs_DBDir
+                fLedes.StartWizard()
         End Select
     End Sub
 
@@ -132,6 +138,16 @@ Public Class frmMain
         UltraToolbar2.Text = "Main Menu"
         Me.MainMenu.Toolbars.AddRange(New UltraToolbar() {UltraToolbar1, UltraToolbar2})
         Me.MainMenu.Tools.AddRange(SharedTools)
+        '
+        'mnuTools: the add-ins' commands
+        '
+        Dim ToolsMenu As New PopupMenuTool("mnuTools")
+        Dim LedesExport As New ButtonTool("mnuLedesExport")
+        LedesExport.SharedProps.Caption = "Export Invoices to &LEDES..."
+        ToolsMenu.SharedProps.Caption = "&Tools"
+        ToolsMenu.Tools.AddRange(New ToolBase() {New ButtonTool("mnuLedesExport")})
+        UltraToolbar2.NonInheritedTools.AddRange(New ToolBase() {New PopupMenuTool("mnuTools")})
+        Me.MainMenu.Tools.AddRange(New ToolBase() {LedesExport, ToolsMenu})
         '
         '_frmMain_Toolbars_Dock_Area_Top
         '

@@ -413,7 +413,7 @@ Public Class ccLEDES
     Private Function ff_MSTExcludeItemTax(ByVal ProjectID As String, ByVal strConnBQ As String) As Boolean
         Dim lresult As Object
         Dim sSql As String = ""
-        sSql = "Select METNoItemTax from Project where ProjectID='" & cf_SqlText(ProjectID) & "'"
+        sSql = "Select MSTNoItemTax from Project where ProjectID='" & cf_SqlText(ProjectID) & "'"
         lresult = gf_genericScalarExecute(sSql, strConnBQ)
 
         ' A NULL column value means the project does not exclude item tax.
@@ -427,7 +427,7 @@ Public Class ccLEDES
     Private Function ff_METExcludeItemTax(ByVal ProjectID As String, ByVal strConnBQ As String) As Boolean
         Dim lresult As Object
         Dim sSql As String = ""
-        sSql = "Select MSTNoItemTax from Project where ProjectID='" & cf_SqlText(ProjectID) & "'"
+        sSql = "Select METNoItemTax from Project where ProjectID='" & cf_SqlText(ProjectID) & "'"
         lresult = gf_genericScalarExecute(sSql, strConnBQ)
 
         If lresult Is DBNull.Value Then
@@ -559,7 +559,7 @@ Public Class ccLEDES
                     LINE_ITEM_ADJUSTMENT_AMOUNT = otheramt + total
 
                     bMSTExcludeItemTax = False
-                    bMSTExcludeItemTax = ff_MSTExcludeItemTax(lds.Rows.Item(liLoop).Item("ProjectID"), strConnBQ)
+                    bMSTExcludeItemTax = ff_METExcludeItemTax(lds.Rows.Item(liLoop).Item("ProjectID"), strConnBQ)
                     If bMSTExcludeItemTax = True Then
                         linetot = CDbl(LINE_ITEM_UNIT_COST) * CDbl(LINE_ITEM_NUMBER_OF_UNITS) + otheramt
                     Else

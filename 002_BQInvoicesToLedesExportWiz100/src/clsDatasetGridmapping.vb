@@ -69,7 +69,7 @@ Public Class clsDatasetGridmapping
     End Function
     Private Sub setPK()
         Try
-            Dim pk(2) As DataColumn
+            Dim pk(1) As DataColumn
             pk(0) = Tables(0).Columns("ActivityID")
             pk(1) = Tables(0).Columns("ClientID")
             Tables(0).PrimaryKey = pk
@@ -121,10 +121,10 @@ Public Class clsDatasetGridmapping
     End Function
     Private Sub setPKExpense()
         Try
-            Dim pk(2) As DataColumn
-            pk(0) = Tables(0).Columns("ExpenseID")
-            pk(1) = Tables(0).Columns("ClientID")
-            Tables(0).PrimaryKey = pk
+            Dim pk(1) As DataColumn
+            pk(0) = Tables(1).Columns("ExpenseID")
+            pk(1) = Tables(1).Columns("ClientID")
+            Tables(1).PrimaryKey = pk
         Catch ex As Exception
 
         End Try

@@ -94,8 +94,8 @@ Partial Public Class frmBilllQuickInvoicesToLedesExportMainWiz
 
     Public Sub StartWizard()
         Try
-            ' Folder of the running executable, without the trailing backslash.
-            APP_PATH = Application.ExecutablePath.Substring(0, Application.ExecutablePath.LastIndexOf("\"))
+            ' Folder of the running executable, without the trailing separator.
+            APP_PATH = Application.ExecutablePath.Substring(0, Application.ExecutablePath.LastIndexOf(IO.Path.DirectorySeparatorChar))
             gsHelpFilePath = APP_PATH & "\BILLQUICK10.chm"
             ' Opened once for the form's lifetime and disposed in FormClosed.
             cnGlobal = New OleDb.OleDbConnection(gs_ConnectString)
@@ -105,13 +105,13 @@ Partial Public Class frmBilllQuickInvoicesToLedesExportMainWiz
 
             strBQExpFile = APP_PATH & "\BQInvoicesToLedesExportData_" & Format(Now.Date, "MMddyyyy") & ".LDS"
             ' A file name saved earlier in the registry replaces the default built above.
-            strBQExpFile = gf_GetRegSetting("BQ100", "BQInvoicesExport", "BQExportFileName", strBQExpFile)
+            strBQExpFile = gf_GetRegSetting("BQ100", "BQLEDES", "BQExportFileName", strBQExpFile)
 
-            ' Everything from the first "_" in the full path is replaced by "_", today's MMddyyyy
+            ' Everything from the last "_" in the full path is replaced by "_", today's MMddyyyy
             ' date and ".lds". For example, "X\Data_old.lds" becomes "X\Data_" + today + ".lds".
-            ' If a folder name contains "_", the cut starts there. A stored name with no "_" makes
-            ' Remove throw, and the catch shows the message without showing the form.
-            strBQExpFile = strBQExpFile.Remove(strBQExpFile.IndexOf("_"), strBQExpFile.Length - strBQExpFile.IndexOf("_")) & "_" & Format(Now.Date, "MMddyyyy") & ".lds"
+            ' A stored name with no "_" makes Remove throw, and the catch shows the message without
+            ' showing the form.
+            strBQExpFile = strBQExpFile.Remove(strBQExpFile.LastIndexOf("_"), strBQExpFile.Length - strBQExpFile.LastIndexOf("_")) & "_" & Format(Now.Date, "MMddyyyy") & ".lds"
             txtLedesExportDatafile.Text = strBQExpFile
 
             Me.Show()

@@ -404,8 +404,8 @@ Partial Public Class frmBilllQuickInvoicesToLedesExportMainWiz
         sTempString = gs_InvoiceString.Split(gs_Seperator)
         iLastCount = sTempString.Length
         iFirstCount = gridInvoices.Rows.Count
-        For i As Integer = 0 To iFirstCount
-            For j As Integer = 0 To iLastCount
+        For i As Integer = 0 To iFirstCount - 1
+            For j As Integer = 0 To iLastCount - 1
                 If sTempString.GetValue(j).ToString = "" Then
                     Continue For
                 End If

@@ -113,7 +113,7 @@ Partial Public Class frmBilllQuickInvoicesToLedesExportMainWiz
             If dsMapping.Tables("Project").Rows.Count > 0 Then
                 drResult = dsMapping.Tables("Project").Select("ProjectID='" & cmbProjectID.SelectedRow.Cells("ProjectID").Value & "'")
             End If
-            If drResult.Length = 0 Then
+            If drResult Is Nothing OrElse drResult.Length = 0 Then
                 drResult = Nothing
             End If
 
@@ -313,16 +313,19 @@ Partial Public Class frmBilllQuickInvoicesToLedesExportMainWiz
                 msgForm.DefInstance.cmdCancel.Visible = False
                 k = intCnt
 
-                For i = 0 To dt.Rows.Count - 1
+                i = 0
+                For Each dtRow As DataRow In dt.Select()
+                    ' Rows of a client built earlier have been removed; they are skipped.
+                    If dtRow.RowState = DataRowState.Detached Then Continue For
                     Try
                         ' All selected rows for this row's ClientID go into one Client element.
                         ' That element holds all of that client's chosen invoices.
-                        drResult = dt.Select("ClientID='" & dt.Rows(i)("ClientID") & "'")
-                        Client = New clsLEDES2KXML.Client(xmlDoc, dt.Rows(i)("ClientID"), drResult)
+                        drResult = dt.Select("ClientID='" & dtRow("ClientID") & "'")
+                        Client = New clsLEDES2KXML.Client(xmlDoc, dtRow("ClientID"), drResult)
                         If drResult.Length > 1 Then
                             Dim dr As DataRow
                             ' Once a client with several invoices is built, its rows are removed.
-                            ' Later iterations then find no rows for it and build no second Client
+                            ' Later rows then find no rows for it and build no second Client
                             ' element for the same ClientID.
                             For Each dr In drResult
                                 dt.Rows.Remove(dr)
@@ -333,7 +336,7 @@ Partial Public Class frmBilllQuickInvoicesToLedesExportMainWiz
                         ' A client that fails to build shows its invoice number, is left out of
                         ' the file, and the loop goes on to the next row.
                         Try
-                            System.Windows.Forms.MessageBox.Show(dt.Rows(i)("Invoice").ToString)
+                            System.Windows.Forms.MessageBox.Show(dtRow("Invoice").ToString)
                         Catch ex1 As Exception
                         End Try
                     End Try
@@ -342,6 +345,7 @@ Partial Public Class frmBilllQuickInvoicesToLedesExportMainWiz
                     msgForm.DefInstance.txtProg.Text = "" & k & "/" & j
                     msgForm.DefInstance.pbProg.Value = j
                     Application.DoEvents()
+                    i = i + 1
                     j = i
                 Next
 

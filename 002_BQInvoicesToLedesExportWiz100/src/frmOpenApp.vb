@@ -59,7 +59,7 @@ Public Class frmOpenApp
                     gp_WritetoReg(REGKEY, "ChkDef", "1")
                     chkDefault.Checked = True
                 End If
-                strSplit = strApp.Split("\")
+                strSplit = strval.Split(IO.Path.DirectorySeparatorChar)
                 chkDefault.Text = "Open file using " & strSplit(strSplit.Length - 1)
                 Application.DoEvents()
                 strApp = strval
@@ -128,9 +128,9 @@ Public Class frmOpenApp
         If strApp = String.Empty Then
             chkDefault.Text &= " Notepad"
         Else
-            ' Shows only the file name after the last backslash, e.g. "C:\Apps\view.exe" gives
+            ' Shows only the file name after the last separator, e.g. "C:\Apps\view.exe" gives
             ' "view.exe".
-            strSplit = strApp.Split("\")
+            strSplit = strApp.Split(IO.Path.DirectorySeparatorChar)
             chkDefault.Text = "Open file using " & strSplit(strSplit.Length - 1)
         End If
     End Sub

@@ -39,6 +39,9 @@ namespace Infragistics.Win.UltraWinGrid
         private const int ExpanderWidth = 16, ChildIndent = 20;
         private object dataSource;
         private DataView view;
+        /// <summary>The add-row's new row, as in the real control: shown, but in the table only once committed.</summary>
+        private DataRowView pendingAdd;
+        private bool pendingEdited;
         private DataRelation relation;
         private UltraGridRow activeRow;
         private UltraGridColumn sortColumn;
@@ -101,6 +104,7 @@ namespace Infragistics.Win.UltraWinGrid
                     if (!rebuilding) BeforeCellDeactivate?.Invoke(this, e);
                     if (e.Cancel) return;
                     EndEdit(true);
+                    if (pendingAdd != null && activeRow.DataRow == pendingAdd.Row) CommitAdd();
                 }
                 activeRow = value;
                 if (value != null) ScrollIntoView(value);
@@ -116,6 +120,7 @@ namespace Infragistics.Win.UltraWinGrid
         private void Bind()
         {
             EndEdit(false);
+            pendingAdd = null;
             updateDepth++;
             if (view != null) view.ListChanged -= OnListChanged;
             view = null;
@@ -139,7 +144,8 @@ namespace Infragistics.Win.UltraWinGrid
             activeRow = null;
             Selected.Rows.Set(Enumerable.Empty<UltraGridRow>(), false);
             LoadRows(null);
-            InitializeLayout?.Invoke(this, new InitializeLayoutEventArgs(DisplayLayout));
+            // Nothing to lay out without data (a DataSource set to null raises no InitializeLayout).
+            if (table != null) InitializeLayout?.Invoke(this, new InitializeLayoutEventArgs(DisplayLayout));
             foreach (var row in AllRows().ToList()) InitializeRow?.Invoke(this, new InitializeRowEventArgs(row));
             EndUpdate();
             LayoutChanged();
@@ -511,7 +517,9 @@ namespace Infragistics.Win.UltraWinGrid
             }
             ActiveRow = row;
             if (activeRow != row) return;
-            bool extended = line.Band.Setting(o => o.SelectTypeRow) == SelectType.Extended;
+            // A grid's rows select extended (Ctrl, Shift) unless the layout says otherwise, as in the real control; a combo's list picks one.
+            var selectType = line.Band.Setting(o => o.SelectTypeRow);
+            bool extended = selectType == SelectType.Extended || (selectType == SelectType.Default && RowPicked == null);
             if (extended && (ModifierKeys & Keys.Control) != 0) row.Selected = !row.Selected;
             else if (extended && (ModifierKeys & Keys.Shift) != 0 && Selected.Rows.Count > 0)
             {
@@ -546,10 +554,13 @@ namespace Infragistics.Win.UltraWinGrid
             var e = new BeforeRowInsertEventArgs(band);
             BeforeRowInsert?.Invoke(this, e);
             if (e.Cancel) return;
-            var data = view.Table.NewRow();
+            CommitAdd();
+            var data = view.AddNew();
             foreach (var c in band.Columns.Where(c => c.IsBound && c.DefaultCellValue != null)) data[c.Key] = c.DefaultCellValue;
-            view.Table.Rows.Add(data);
-            var row = Rows.FirstOrDefault(r => r.DataRow == data);
+            pendingAdd = data;
+            pendingEdited = false;
+            LayoutChanged();
+            var row = Rows.FirstOrDefault(r => r.DataRow == data.Row);
             if (row == null) return;
             ActiveRow = row;
             var first = band.VisibleColumns.FirstOrDefault(c => CanEdit(row.Cells[c]) && !c.IsCheckBox);
@@ -645,8 +656,32 @@ namespace Infragistics.Win.UltraWinGrid
 
         private void SetCellValue(UltraGridCell cell, object value)
         {
+            if (pendingAdd != null && cell.Row.DataRow == pendingAdd.Row) pendingEdited = true;
             cell.Value = value;
             AfterCellUpdate?.Invoke(this, new CellEventArgs(cell));
+        }
+
+        /// <summary>Adds the add-row's new row to the table once the user has entered a value (else it is dropped);
+        /// a row the table refuses is dropped with its message.</summary>
+        private void CommitAdd()
+        {
+            var add = pendingAdd;
+            pendingAdd = null;
+            if (add == null) return;
+            if (!pendingEdited) { add.CancelEdit(); return; }
+            try { add.EndEdit(); }
+            catch (Exception ex)
+            {
+                add.CancelEdit();
+                MessageBox.Show(ex.Message, "Data Error", MessageBoxButtons.OK, MessageBoxIcon.Error);
+            }
+        }
+
+        /// <summary>Focus leaving the grid (not for its cell editor) ends the edit and commits a new row, as the real control does.</summary>
+        protected override void OnLeave(EventArgs e)
+        {
+            base.OnLeave(e);
+            if (IsHandleCreated) BeginInvoke(new Action(() => { if (!ContainsFocus) { EndEdit(true); CommitAdd(); } }));
         }
 
         protected override void OnScroll(ScrollEventArgs se)
