@@ -53,6 +53,8 @@ Public Class frmMain
         Select Case e.Tool.Key
             Case "mnuExit"
                 Me.Close()
+            Case "mnuPTSyncSettings"
+                BQPTIntegration100.BQPTMain.gp_ShowSyncSettings(gs_ConnectString, gs_DBDir, AppPath)
         End Select
     End Sub
 
@@ -132,6 +134,16 @@ Public Class frmMain
         UltraToolbar2.Text = "Main Menu"
         Me.MainMenu.Toolbars.AddRange(New UltraToolbar() {UltraToolbar1, UltraToolbar2})
         Me.MainMenu.Tools.AddRange(SharedTools)
+        '
+        'Peachtree menu: the accounting-program sync settings
+        '
+        Dim PTSyncSettings As New ButtonTool("mnuPTSyncSettings")
+        Dim PTMenu As New PopupMenuTool("mnuPeachtree")
+        PTSyncSettings.SharedProps.Caption = "Peachtree &Sync Settings..."
+        PTMenu.SharedProps.Caption = "&Peachtree"
+        PTMenu.Tools.AddRange(New ToolBase() {New ButtonTool("mnuPTSyncSettings")})
+        UltraToolbar2.NonInheritedTools.AddRange(New ToolBase() {New PopupMenuTool("mnuPeachtree")})
+        Me.MainMenu.Tools.AddRange(New ToolBase() {PTSyncSettings, PTMenu})
         '
         '_frmMain_Toolbars_Dock_Area_Top
         '

@@ -24,7 +24,7 @@ Partial Public Class clsSyncSettings
         On Error Resume Next
         ' Tab is ignored so moving through the form does not open each dropdown.
         If e.KeyCode = Keys.Tab Then Exit Sub
-        gp_ddkeyup(e, cmb2a)        'Activate dropdown list.
+        gp_ddkeyup(e, sender)        'Activate dropdown list.
     End Sub
 
     Private Sub cmb2b_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cmb2b.KeyUp
@@ -331,8 +331,8 @@ Partial Public Class clsSyncSettings
                 fs_SendItemList(7) = "INV"
                 fs_SendItemList(8) = "PAYMENT"
                 fs_SendItemList(9) = "EL"
-                fs_SendItemList(9) = "ACCOUNTS"
-                fs_SendItemList(9) = "VENDORBILL"
+                fs_SendItemList(10) = "ACCOUNTS"
+                fs_SendItemList(11) = "VENDORBILL"
 
                 ' The Get order differs from the Send order: "EL" is at 7, and "INV" and "PAYMENT"
                 ' move up by one.
@@ -346,8 +346,8 @@ Partial Public Class clsSyncSettings
                 fs_GetItemList(7) = "EL"
                 fs_GetItemList(8) = "INV"
                 fs_GetItemList(9) = "PAYMENT"
-                fs_GetItemList(9) = "ACCOUNTS"
-                fs_GetItemList(9) = "VENDORBILL"
+                fs_GetItemList(10) = "ACCOUNTS"
+                fs_GetItemList(11) = "VENDORBILL"
 
                 ' Both connections are closed once the company list and item lists are loaded.
                 OpenConnection.CloseBQConnection()

@@ -169,6 +169,14 @@ namespace Infragistics.Win.UltraWinGrid
 
         // ---- drop-down ----
 
+        public bool IsDroppedDown => drop != null && drop.Visible;
+
+        public void ToggleDropdown()
+        {
+            if (IsDroppedDown) drop.Close();
+            else ShowDropDown();
+        }
+
         private void ShowDropDown()
         {
             if (drop != null && drop.Visible) return;

@@ -82,7 +82,7 @@ namespace Infragistics.Win.UltraWinGrid
         /// <summary>Raised when the user picks a row with the mouse or Enter (the drop-down of a combo closes on it).</summary>
         internal event EventHandler RowPicked;
 
-        /// <summary>Setting it builds the bands and rows and raises InitializeLayout, then InitializeRow for each row.</summary>
+        /// <summary>Setting it builds the bands and rows and, for a table, raises InitializeLayout, then InitializeRow for each row.</summary>
         public object DataSource
         {
             get { return dataSource; }
@@ -139,7 +139,7 @@ namespace Infragistics.Win.UltraWinGrid
             activeRow = null;
             Selected.Rows.Set(Enumerable.Empty<UltraGridRow>(), false);
             LoadRows(null);
-            InitializeLayout?.Invoke(this, new InitializeLayoutEventArgs(DisplayLayout));
+            if (table != null) InitializeLayout?.Invoke(this, new InitializeLayoutEventArgs(DisplayLayout));
             foreach (var row in AllRows().ToList()) InitializeRow?.Invoke(this, new InitializeRowEventArgs(row));
             EndUpdate();
             LayoutChanged();
