@@ -428,7 +428,7 @@ namespace Infragistics.Win.UltraWinGrid
         private void PaintCell(Graphics g, Line line, UltraGridColumn column, Rectangle rect)
         {
             var p = new UIElementDrawParams(new CellUIElement(rect), g, SystemColors.ControlLight);
-            if (!Filter(DrawPhase.BeforeDrawElement, ref p))
+            if (Filter(DrawPhase.BeforeDrawElement, ref p)) return;  // the filter drew the whole cell
             {
                 bool selected = line.Row != null && line.Row.Selected, active = line.Row != null && line.Row == activeRow;
                 var band = line.Band;
