@@ -53,7 +53,29 @@ Public Class frmMain
         Select Case e.Tool.Key
             Case "mnuExit"
                 Me.Close()
+            Case "mnuPhasedInv"
+                mnuPhasedInv()
         End Select
+    End Sub
+
+    ''' <summary>
+    ''' Shows the phased (joint) invoice wizard on the open database, with the closing date, the
+    ''' user's invoice rights and the tax ceilings (global settings TAX MSTCEILING / METCEILING).
+    ''' Cancelling the wizard closes the connection it was handed, so it is opened again.
+    ''' </summary>
+    Private Sub mnuPhasedInv()
+        Dim bAllowInvoice As Boolean = Not gb_SecurityOn OrElse gs_UserID.ToUpper = "SUPERVISOR" OrElse (gi_MainSec(16) = 1 And gi_ProjectSec(1) = 1)
+        Dim fPhasedInv As New BQPhasedInv100.FrmPhasedInv
+        BQPhasedInv100.mdlGProc.cnGlobal = cnGlobal
+        BQPhasedInv100.mdlGProc.gs_ClosingDate = gs_ClosingDate
+        fPhasedInv.fb_AllowToBill = bAllowInvoice
+        fPhasedInv.fb_AllowRetainer = bAllowInvoice
+        fPhasedInv.fb_AllowApplyDisc = bAllowInvoice
+        fPhasedInv.decMSTCeil = CDec(Val(gf_GetSettings("TAX", "MSTCEILING", "String")))
+        fPhasedInv.decMETCeil = CDec(Val(gf_GetSettings("TAX", "METCEILING", "String")))
+        AddHandler fPhasedInv.Disposed, Sub() If cnGlobal.State <> ConnectionState.Open Then gp_cnGlobal(True)
+        fPhasedInv.MdiParent = Me
+        fPhasedInv.Show()
     End Sub
 
     Public Sub mnuView(ByVal sender As Object, ByVal e As ToolClickEventArgs)
@@ -97,6 +119,10 @@ Public Class frmMain
         Dim ButtonTool1 As New ButtonTool("mnuExit")
         Dim PopupMenuTool1 As New PopupMenuTool("mnuFile")
         Dim PopupMenuTool2 As New PopupMenuTool("mnuFile")
+        Dim PopupMenuTool3 As New PopupMenuTool("mnuInvoice")
+        Dim PopupMenuTool4 As New PopupMenuTool("mnuInvoice")
+        Dim ButtonTool2 As New ButtonTool("mnuPhasedInv")
+        Dim ButtonTool3 As New ButtonTool("mnuPhasedInv")
         Dim ToolKeys As String() = {"mnuNewSSDB", "mnuOpenSSDB", "mnuNewMSDEDB", "mnuOpenMSDEDB", "mnuNewOracleDB", "mnuOpenOracleDB", _
                                     "mnuNewMYSQLDB", "mnuOpenMYSQLDB", "mnuUpAccToSS", "mnuExit"}
         Dim ToolCaptions As String() = {"New SQL Server Database...", "Open SQL Server Database...", "New MSDE Database...", "Open MSDE Database...", _
@@ -130,8 +156,13 @@ Public Class frmMain
         UltraToolbar2.DockedRow = 0
         UltraToolbar2.NonInheritedTools.AddRange(New ToolBase() {PopupMenuTool1})
         UltraToolbar2.Text = "Main Menu"
+        ButtonTool3.SharedProps.Caption = "&Phased Invoice Wizard..."
+        PopupMenuTool4.SharedProps.Caption = "&Invoice"
+        PopupMenuTool4.Tools.AddRange(New ToolBase() {ButtonTool2})
+        UltraToolbar2.NonInheritedTools.AddRange(New ToolBase() {PopupMenuTool3})
         Me.MainMenu.Toolbars.AddRange(New UltraToolbar() {UltraToolbar1, UltraToolbar2})
         Me.MainMenu.Tools.AddRange(SharedTools)
+        Me.MainMenu.Tools.AddRange(New ToolBase() {PopupMenuTool4, ButtonTool3})
         '
         '_frmMain_Toolbars_Dock_Area_Top
         '

@@ -216,6 +216,7 @@ namespace BQPhasedInv100
                     numberOfBills = 0;
                     System.Windows.Forms.MessageBox.Show("Please select at least two phased projects to create the phased joint Invoice", "Warning", System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Warning);
                     TabPhasedInv.SelectedTab = TabPhasedInv.Tabs["TabPage3"];
+                    return;
                 }
 
                 PhasedGrid.Refresh();
@@ -414,7 +415,7 @@ namespace BQPhasedInv100
             {
                 // The help file is looked up in the folder that holds the running executable,
                 // opened at topic id 281.
-                string programDirectory = System.Windows.Forms.Application.ExecutablePath.Substring(0, System.Windows.Forms.Application.ExecutablePath.LastIndexOf("\\"));
+                string programDirectory = System.Windows.Forms.Application.ExecutablePath.Substring(0, System.Windows.Forms.Application.ExecutablePath.LastIndexOf(System.IO.Path.DirectorySeparatorChar));
                 string helpFilePath = programDirectory + "\\BILLQUICK10.chm";
                 System.Windows.Forms.Help.ShowHelp(this.ActiveControl, helpFilePath, System.Windows.Forms.HelpNavigator.TopicId, "281");
             }

@@ -21,7 +21,8 @@ CREATE TABLE Project (ProjectID VARCHAR(65) PRIMARY KEY, ProjectName VARCHAR(100
     FSID VARCHAR(65), ProjectStartDate DATETIME, DueDate DATETIME, NoTax SMALLINT, METNoItemTax BIT, MSTNoItemTax BIT,
     ProjectOther1 VARCHAR(255), ProjectOther2 VARCHAR(255), ProjectOther3 VARCHAR(255), ProjectOther4 VARCHAR(255),
     ProjectOther5 VARCHAR(255), ProjectOther6 VARCHAR(255), ProjectOther7 VARCHAR(255), ProjectStatementFile VARCHAR(255),
-    ProjectInvoiceFile VARCHAR(255), ProjectMIFile VARCHAR(255), ProjectJointInvFile VARCHAR(255), LastUpdated DATETIME);
+    ProjectInvoiceFile VARCHAR(255), ProjectMIFile VARCHAR(255), ProjectJointInvFile VARCHAR(255), LastUpdated DATETIME,
+    MainServiceTax DOUBLE, MainExpenseTax DOUBLE);
 
 CREATE TABLE Employee (EmployeeID VARCHAR(65) PRIMARY KEY, EmpFName VARCHAR(50), EmpMI VARCHAR(5), EmpLName VARCHAR(50),
     EmpTitle VARCHAR(50), EmpDepartment VARCHAR(50), EmpDateHired DATETIME, Status VARCHAR(20), IsSub SMALLINT, BQUser SMALLINT,
