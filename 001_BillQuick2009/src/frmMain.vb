@@ -60,7 +60,7 @@ Public Class frmMain
 
     ''' <summary>
     ''' Shows the phased (joint) invoice wizard on the open database, with the closing date, the
-    ''' user's invoice rights and the tax ceilings (global settings TAX MSTCEILING / METCEILING).
+    ''' project labels, the user's invoice rights and the tax ceilings (global settings TAX MSTCEILING / METCEILING).
     ''' Cancelling the wizard closes the connection it was handed, so it is opened again.
     ''' </summary>
     Private Sub mnuPhasedInv()
@@ -68,6 +68,7 @@ Public Class frmMain
         Dim fPhasedInv As New BQPhasedInv100.FrmPhasedInv
         BQPhasedInv100.mdlGProc.cnGlobal = cnGlobal
         BQPhasedInv100.mdlGProc.gs_ClosingDate = gs_ClosingDate
+        fPhasedInv.gs_Project_NewLabels = gs_Project_CusLabels
         fPhasedInv.fb_AllowToBill = bAllowInvoice
         fPhasedInv.fb_AllowRetainer = bAllowInvoice
         fPhasedInv.fb_AllowApplyDisc = bAllowInvoice
