@@ -39,8 +39,8 @@ Public Class frmClone
     End Sub
 
     Private Sub frmClone_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Top = dialogTop
-        Me.Left = dialogLeft
+        ' The position the caller asks for, kept on the screen.
+        Me.Location = New System.Drawing.Point(Math.Max(0, dialogLeft), Math.Max(0, dialogTop))
         Dim dt As DataTable = dataSource.Tables(tableSource)
         cmbClone.ValueMember = dt.Columns(0).ColumnName
         cmbClone.DisplayMember = dt.Columns(0).ColumnName

@@ -27,6 +27,7 @@ Namespace Global.System.Data.OleDb
         Private Shared ReadOnly GuidText As New Regex("^\{?([0-9A-F]{8}-[0-9A-F]{4}-[0-9A-F]{4}-[0-9A-F]{4}-[0-9A-F]{12})\}?$", RegexOptions.IgnoreCase)
         Private Shared ReadOnly IsoDate As New Regex("^\d{4}-\d{1,2}-\d{1,2}(?:[ T]\d{1,2}:\d{2}(?::\d{2}(?:\.\d+)?)?)?$")
         Private Shared ReadOnly StoredDate As New Regex("^\d{4}-\d\d-\d\d \d\d:\d\d:\d\d$")
+        Private Shared ReadOnly UsDate As New Regex("^\d{1,2}/\d{1,2}/\d{4}(?: \d{1,2}:\d{2}(?::\d{2})?)?$")
         Private Shared ReadOnly TypeMap As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase) From {
             {"SHORT", "SMALLINT"}, {"LONG", "INT"}, {"SINGLE", "FLOAT"}, {"UNIQUEIDENTIFIER", "GUID"}, {"COUNTER", "INTEGER"},
             {"AUTOINCREMENT", "INTEGER"}, {"YESNO", "BIT"}, {"DATE", "DATETIME"}, {"SMALLDATETIME", "DATETIME"}, {"CURRENCY", "MONEY"},
@@ -130,13 +131,21 @@ Namespace Global.System.Data.OleDb
                     Next
                 End If
             End If
+            ' A value compared with a date column, or given for one in a Jet INSERT.
+            Dim DatePlace As Func(Of Integer, Boolean) =
+                Function(k) insertDates.Contains(k) OrElse
+                    (Comparisons.Contains(W(k - 1)) OrElse W(k - 1) = "BETWEEN") AndAlso IsDateColumn(k - 2) OrElse
+                    W(k - 1) = "AND" AndAlso W(k - 3) = "BETWEEN" AndAlso IsDateColumn(k - 4)
             For k As Integer = 0 To s.Count - 1
                 Dim tok As Token = t(s(k))
                 Select Case tok.Kind
                     Case "dstr"
                         If conn.IsJet Then tok.Text = Quote(NormalizeText(tok.Text.Substring(1, tok.Text.Length - 2).Replace("""""", """")))
                     Case "str"
-                        tok.Text = Quote(NormalizeText(tok.Text.Substring(1, tok.Text.Length - 2).Replace("''", "'")))
+                        Dim text As String = tok.Text.Substring(1, tok.Text.Length - 2).Replace("''", "'")
+                        ' T-SQL: a US date text (MM/dd/yyyy) compared with a date column.
+                        If Not conn.IsJet AndAlso UsDate.IsMatch(text) AndAlso DatePlace(k) Then text = Canonical(Date.Parse(text, CultureInfo.InvariantCulture))
+                        tok.Text = Quote(NormalizeText(text))
                     Case "date"
                         tok.Text = Quote(Canonical(Date.Parse(tok.Text.Trim("#"c), CultureInfo.InvariantCulture)))
                     Case "guid"
@@ -147,10 +156,7 @@ Namespace Global.System.Data.OleDb
                     Case "op"
                         If tok.Text = "&" AndAlso conn.IsJet Then tok.Text = "||"
                     Case "num"
-                        Dim datePlace As Boolean = insertDates.Contains(k) OrElse
-                            (Comparisons.Contains(W(k - 1)) OrElse W(k - 1) = "BETWEEN") AndAlso IsDateColumn(k - 2) OrElse
-                            W(k - 1) = "AND" AndAlso W(k - 3) = "BETWEEN" AndAlso IsDateColumn(k - 4)
-                        If conn.IsJet AndAlso datePlace Then tok.Text = Quote(Canonical(Date.FromOADate(Double.Parse(tok.Text, CultureInfo.InvariantCulture))))
+                        If conn.IsJet AndAlso DatePlace(k) Then tok.Text = Quote(Canonical(Date.FromOADate(Double.Parse(tok.Text, CultureInfo.InvariantCulture))))
                     Case "id"
                         Dim word As String = W(k)
                         If (word = "TRUE" OrElse word = "FALSE") AndAlso W(k - 1) <> "." AndAlso W(k + 1) <> "(" Then
