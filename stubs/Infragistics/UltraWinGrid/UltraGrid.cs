@@ -85,7 +85,7 @@ namespace Infragistics.Win.UltraWinGrid
         /// <summary>Raised when the user picks a row with the mouse or Enter (the drop-down of a combo closes on it).</summary>
         internal event EventHandler RowPicked;
 
-        /// <summary>Setting it builds the bands and rows and raises InitializeLayout, then InitializeRow for each row.</summary>
+        /// <summary>Setting it builds the bands and rows and, for a table, raises InitializeLayout, then InitializeRow for each row.</summary>
         public object DataSource
         {
             get { return dataSource; }
@@ -144,7 +144,6 @@ namespace Infragistics.Win.UltraWinGrid
             activeRow = null;
             Selected.Rows.Set(Enumerable.Empty<UltraGridRow>(), false);
             LoadRows(null);
-            // Nothing to lay out without data (a DataSource set to null raises no InitializeLayout).
             if (table != null) InitializeLayout?.Invoke(this, new InitializeLayoutEventArgs(DisplayLayout));
             foreach (var row in AllRows().ToList()) InitializeRow?.Invoke(this, new InitializeRowEventArgs(row));
             EndUpdate();
@@ -434,7 +433,7 @@ namespace Infragistics.Win.UltraWinGrid
         private void PaintCell(Graphics g, Line line, UltraGridColumn column, Rectangle rect)
         {
             var p = new UIElementDrawParams(new CellUIElement(rect), g, SystemColors.ControlLight);
-            if (!Filter(DrawPhase.BeforeDrawElement, ref p))
+            if (Filter(DrawPhase.BeforeDrawElement, ref p)) return;  // the filter drew the whole cell
             {
                 bool selected = line.Row != null && line.Row.Selected, active = line.Row != null && line.Row == activeRow;
                 var band = line.Band;
