@@ -66,7 +66,38 @@ Public Class frmMain
                     fSettings.MdiParent = Me
                     fSettings.Show()
                 End If
+            Case "mnuLedesExport"
+                Dim fLedes As New BQInvoicesToLedesExportWiz100.frmBilllQuickInvoicesToLedesExportMainWiz
+                fLedes.gs_ConnectString = gs_ConnectString
+                fLedes.gs_DataProvider = gs_DataProvider
+                fLedes.gs_DBDir = gs_DBDir
+                fLedes.StartWizard()
+            Case "mnuPhasedInv"
+                mnuPhasedInv()
+            Case "mnuPTSyncSettings"
+                BQPTIntegration100.BQPTMain.gp_ShowSyncSettings(gs_ConnectString, gs_DBDir, AppPath)
         End Select
+    End Sub
+
+    ''' <summary>
+    ''' Shows the phased (joint) invoice wizard on the open database, with the closing date, the
+    ''' project labels, the user's invoice rights and the tax ceilings (global settings TAX MSTCEILING / METCEILING).
+    ''' Cancelling the wizard closes the connection it was handed, so it is opened again.
+    ''' </summary>
+    Private Sub mnuPhasedInv()
+        Dim bAllowInvoice As Boolean = Not gb_SecurityOn OrElse gs_UserID.ToUpper = "SUPERVISOR" OrElse (gi_MainSec(16) = 1 And gi_ProjectSec(1) = 1)
+        Dim fPhasedInv As New BQPhasedInv100.FrmPhasedInv
+        BQPhasedInv100.mdlGProc.cnGlobal = cnGlobal
+        BQPhasedInv100.mdlGProc.gs_ClosingDate = gs_ClosingDate
+        fPhasedInv.gs_Project_NewLabels = gs_Project_CusLabels
+        fPhasedInv.fb_AllowToBill = bAllowInvoice
+        fPhasedInv.fb_AllowRetainer = bAllowInvoice
+        fPhasedInv.fb_AllowApplyDisc = bAllowInvoice
+        fPhasedInv.decMSTCeil = CDec(Val(gf_GetSettings("TAX", "MSTCEILING", "String")))
+        fPhasedInv.decMETCeil = CDec(Val(gf_GetSettings("TAX", "METCEILING", "String")))
+        AddHandler fPhasedInv.Disposed, Sub() If cnGlobal.State <> ConnectionState.Open Then gp_cnGlobal(True)
+        fPhasedInv.MdiParent = Me
+        fPhasedInv.Show()
     End Sub
 
     Public Sub mnuView(ByVal sender As Object, ByVal e As ToolClickEventArgs)
@@ -110,6 +141,14 @@ Public Class frmMain
         Dim ButtonTool1 As New ButtonTool("mnuExit")
         Dim PopupMenuTool1 As New PopupMenuTool("mnuFile")
         Dim PopupMenuTool2 As New PopupMenuTool("mnuFile")
+        Dim PopupMenuTool3 As New PopupMenuTool("mnuInvoice")
+        Dim PopupMenuTool4 As New PopupMenuTool("mnuInvoice")
+        Dim ButtonTool2 As New ButtonTool("mnuPhasedInv")
+        Dim ButtonTool3 As New ButtonTool("mnuPhasedInv")
+        Dim PopupMenuTool5 As New PopupMenuTool("mnuPeachtree")
+        Dim PopupMenuTool6 As New PopupMenuTool("mnuPeachtree")
+        Dim ButtonTool4 As New ButtonTool("mnuPTSyncSettings")
+        Dim ButtonTool5 As New ButtonTool("mnuPTSyncSettings")
         Dim ToolKeys As String() = {"mnuNewSSDB", "mnuOpenSSDB", "mnuNewMSDEDB", "mnuOpenMSDEDB", "mnuNewOracleDB", "mnuOpenOracleDB", _
                                     "mnuNewMYSQLDB", "mnuOpenMYSQLDB", "mnuUpAccToSS", "mnuExit"}
         Dim ToolCaptions As String() = {"New SQL Server Database...", "Open SQL Server Database...", "New MSDE Database...", "Open MSDE Database...", _
@@ -143,8 +182,25 @@ Public Class frmMain
         UltraToolbar2.DockedRow = 0
         UltraToolbar2.NonInheritedTools.AddRange(New ToolBase() {PopupMenuTool1})
         UltraToolbar2.Text = "Main Menu"
+        ButtonTool3.SharedProps.Caption = "&Phased Invoice Wizard..."
+        PopupMenuTool4.SharedProps.Caption = "&Invoice"
+        PopupMenuTool4.Tools.AddRange(New ToolBase() {ButtonTool2})
+        UltraToolbar2.NonInheritedTools.AddRange(New ToolBase() {PopupMenuTool3})
+        ButtonTool5.SharedProps.Caption = "Peachtree &Sync Settings..."
+        PopupMenuTool6.SharedProps.Caption = "&Peachtree"
+        PopupMenuTool6.Tools.AddRange(New ToolBase() {ButtonTool4})
+        UltraToolbar2.NonInheritedTools.AddRange(New ToolBase() {PopupMenuTool5})
         Me.MainMenu.Toolbars.AddRange(New UltraToolbar() {UltraToolbar1, UltraToolbar2})
         Me.MainMenu.Tools.AddRange(SharedTools)
+        Me.MainMenu.Tools.AddRange(New ToolBase() {PopupMenuTool4, ButtonTool3})
+        Me.MainMenu.Tools.AddRange(New ToolBase() {PopupMenuTool6, ButtonTool5})
+        '
+        'mnuLedesExport: Invoice > Export Invoices to LEDES...
+        '
+        Dim LedesExport As New ButtonTool("mnuLedesExport")
+        LedesExport.SharedProps.Caption = "Export Invoices to &LEDES..."
+        PopupMenuTool4.Tools.AddRange(New ToolBase() {New ButtonTool("mnuLedesExport")})
+        Me.MainMenu.Tools.AddRange(New ToolBase() {LedesExport})
         '
         'mnuSettings: Global Settings
         '

@@ -3,8 +3,6 @@ Imports Microsoft.Win32
 Imports Xunit
 Imports BillQuick2009
 
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ''' <summary>
 ''' Global Settings (frmSettings): values saved in BQSTable and read by the rest of the program,
 ''' Restore, the screens' colours and the database password.
@@ -38,6 +36,7 @@ Public Class SettingsTests
         gp_cnGlobal(False)
         gs_DBPwd = ""
         gb_LogEvents = False
+        gs_NetLogPath = ""
         Using key As RegistryKey = Registry.CurrentUser.CreateSubKey(ConnectionKey)
             For Each item As KeyValuePair(Of String, Object) In saved
                 If item.Value Is Nothing Then key.DeleteValue(item.Key, False) Else key.SetValue(item.Key, item.Value)
