@@ -169,10 +169,11 @@ namespace Infragistics.Win.UltraWinGrid
 
         // ---- drop-down ----
 
-        /// <summary>Opens the list, or closes it when it is open.</summary>
+        public bool IsDroppedDown => drop != null && drop.Visible;
+
         public void ToggleDropdown()
         {
-            if (drop != null && drop.Visible) drop.Close();
+            if (IsDroppedDown) drop.Close();
             else ShowDropDown();
         }
 
