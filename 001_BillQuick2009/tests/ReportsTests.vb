@@ -183,8 +183,7 @@ Public Class ReportsTests
         Assert.Equal({New Date(Today.Year, Today.Month, 1), Today}, {dFrom, dTo})
         gf_ExecuteQuery("INSERT INTO BQSTable (ParamName, ParamValue) VALUES ('WEEKWEEKBEGINDAY', 'SUNDAY')", Nothing)
         gp_selStaticDate("Last Week", dFrom, dTo)
-        Assert.Equal(DayOfWeek.Sunday, dFrom.DayOfWeek)
-        Assert.Equal({dFrom.AddDays(6), Today.AddDays(-CInt(Today.DayOfWeek) - 1)}, {dTo, dTo})
+        Assert.Equal({Today.AddDays(-CInt(Today.DayOfWeek) - 7), Today.AddDays(-CInt(Today.DayOfWeek) - 1)}, {dFrom, dTo})
     End Sub
 
 End Class
