@@ -112,7 +112,7 @@ Public Class frmFileAttachment
                         ' intEntryType holds the number as text and is appended without quotes.
                         strSQL = strSQL & intEntryType & ","
                         strSQL = strSQL & "'" & strFileURL & "',"
-                        strSQL = strSQL & "'" & gf_CleanString(strDesc) & "',"
+                        strSQL = strSQL & "'" & strDesc & "',"
                         ' The SQL provider gets a quoted ISO date string; any other provider gets
                         ' the unquoted value from gf_GetDecimalDate.
                         If (gs_DataProvider = "SQL") Then
@@ -134,7 +134,7 @@ Public Class frmFileAttachment
                         End Try
                     Else
                         strSQL = "UPDATE LinkedFiles SET "
-                        strSQL = strSQL & "Description = '" & gf_CleanString(strDesc) & "',"
+                        strSQL = strSQL & "Description = '" & strDesc & "',"
                         If (gs_DataProvider = "SQL") Then
                             strSQL = strSQL & "LastUpdated = '" & gf_ConvertDateToISOFormat(strNow) & "'"
                         Else
@@ -231,7 +231,7 @@ ErrorHandler:
         If gf_GetRegSetting("BQ100", Me.Name, "State", "0") <> "2" Then
             ' Position falls back to gp_GetDefaultXY, and size falls back to 600 x 300 when
             ' nothing is stored.
-            Me.SetBounds(gf_GetRegSetting("BQ100", Me.Name, "Left", dLeft), gf_GetRegSetting("BQ100", Me.Name, "Top", dTop), gf_GetRegSetting("BQ100", Me.Name, "Width", "600"), gf_GetRegSetting("BQ100", Me.Name, "height", "300"))
+            Me.SetBounds(gf_GetRegSetting("BQ100", Me.Name, "Left", dLeft), gf_GetRegSetting("BQ100", Me.Name, "Top", dTop), gf_GetRegSetting("BQ100", Me.Name, "Width", "600"), gf_GetRegSetting("BQ100", Me.Name, "Height", "300"))
             Application.DoEvents()
         Else
             Me.WindowState = FormWindowState.Maximized
@@ -289,11 +289,11 @@ ErrorHandler:
                     blncopytoshared = True
                     If chkUseSharedFolder.Checked And Not gs_SharedFolder = "" Then
                         ' This appends to the global gs_SharedFolder itself, so later readers of
-                        ' it see the trailing backslash too.
-                        If Not gs_SharedFolder.EndsWith("\") Then gs_SharedFolder = gs_SharedFolder + "\"
+                        ' it see the trailing separator too.
+                        If Not gs_SharedFolder.EndsWith(Path.DirectorySeparatorChar) Then gs_SharedFolder = gs_SharedFolder + Path.DirectorySeparatorChar
                         drNew("FileURL") = strFileName
                         If Not strFileName = "" Then
-                            drNew("FileName") = strFileName.Substring(strFileName.LastIndexOf("\") + 1)
+                            drNew("FileName") = strFileName.Substring(strFileName.LastIndexOf(Path.DirectorySeparatorChar) + 1)
                             drNew("Location") = gs_SharedFolder
                             drNew("Description") = "File - " & drNew("FileName")
                         End If
@@ -332,12 +332,12 @@ ErrorHandler:
 
                         drNew("FileURL") = strFileName
                         If Not strFileName = "" Then
-                            drNew("FileName") = strFileName.Substring(strFileName.LastIndexOf("\") + 1)
+                            drNew("FileName") = strFileName.Substring(strFileName.LastIndexOf(Path.DirectorySeparatorChar) + 1)
                             ' For example, C:\Docs\a.txt gives FileName a.txt and Location
-                            ' C:\Docs, without the trailing backslash that the shared-folder
+                            ' C:\Docs, without the trailing separator that the shared-folder
                             ' branch keeps.
-                            drNew("Location") = strFileName.Substring(0, strFileName.LastIndexOf("\"))
-                            drNew("Description") = "File - " & strFileName.Substring(strFileName.LastIndexOf("\") + 1)
+                            drNew("Location") = strFileName.Substring(0, strFileName.LastIndexOf(Path.DirectorySeparatorChar))
+                            drNew("Description") = "File - " & strFileName.Substring(strFileName.LastIndexOf(Path.DirectorySeparatorChar) + 1)
                         End If
                     End If
                     drNew.Item("LastUpdated") = Now()
@@ -417,8 +417,8 @@ ErrorHandler:
             drTemp("FileURL") = strFileName
             If Not strFileName = "" Then
                 ' For example, \\srv\share\x.doc gives FileName x.doc and Location \\srv\share.
-                drTemp("FileName") = strFileName.Substring(strFileName.LastIndexOf("\") + 1)
-                drTemp("Location") = strFileName.Substring(0, strFileName.LastIndexOf("\"))
+                drTemp("FileName") = strFileName.Substring(strFileName.LastIndexOf(Path.DirectorySeparatorChar) + 1)
+                drTemp("Location") = strFileName.Substring(0, strFileName.LastIndexOf(Path.DirectorySeparatorChar))
             End If
             drTemp("IsDirty") = 0
             dtNew.Rows.Add(drTemp)
@@ -493,9 +493,9 @@ ErrorHandler:
             Case "FileName"
                 strFileName = e.Cell.Row.Cells("FileURL").Text
                 If Not System.IO.File.Exists(strFileName) Then
-                    strFile = strFileName.Substring(strFileName.LastIndexOf("\") + 1)
+                    strFile = strFileName.Substring(strFileName.LastIndexOf(Path.DirectorySeparatorChar) + 1)
                     If gs_SharedFolder <> "" Then
-                        If Not gs_SharedFolder.EndsWith("\") Then gs_SharedFolder = gs_SharedFolder + "\"
+                        If Not gs_SharedFolder.EndsWith(Path.DirectorySeparatorChar) Then gs_SharedFolder = gs_SharedFolder + Path.DirectorySeparatorChar
                         If System.IO.File.Exists(gs_SharedFolder & strFile) Then
                             Try
                                 ' Process.Start opens the file with the program associated with

@@ -55,6 +55,17 @@ Public Class frmMain
                 Me.Close()
             Case "mnuPhasedInv"
                 mnuPhasedInv()
+            Case "mnuLinkFiles"
+                Dim fLinks As New frmFileAttachment
+                fLinks.MdiParent = Me
+                fLinks.Show()
+            Case "mnuBatchChangePO"
+                mnuBatchChange(frmPOVBBatchChng._OpenAs.PO, "")
+            Case "mnuBatchChangeVB"
+                mnuBatchChange(frmPOVBBatchChng._OpenAs.VB, "")
+            Case "mnuUnbilledTE"
+                Dim sVendor As String = fp_PickVendor()
+                If sVendor <> "" Then mnuBatchChange(frmPOVBBatchChng._OpenAs.UNBILLEDTE, sVendor)
         End Select
     End Sub
 
@@ -78,6 +89,62 @@ Public Class frmMain
         fPhasedInv.MdiParent = Me
         fPhasedInv.Show()
     End Sub
+
+    ''' <summary>
+    ''' Shows the batch change dialog in that mode on the open database. What it returns is for the
+    ''' purchase order and vendor bill screens, which this program does not hold, so the status bar
+    ''' shows it.
+    ''' </summary>
+    Private Sub mnuBatchChange(ByVal OpenAs As frmPOVBBatchChng._OpenAs, ByVal Vendor As String)
+        Using fBatch As New frmPOVBBatchChng
+            fBatch.myConn = cnGlobal
+            fBatch.OpenFrom = OpenAs
+            fBatch.Vendor = Vendor
+            fBatch.ShowDialog(Me)
+            Dim sChosen As New List(Of String)
+            If OpenAs = frmPOVBBatchChng._OpenAs.UNBILLEDTE Then
+                If fBatch._TEIDsSelected & "" <> "" Then sChosen.Add("time entries: " & fBatch._TEIDsSelected.Split(","c).Length)
+                If fBatch._ELIDsSelected & "" <> "" Then sChosen.Add("expenses: " & fBatch._ELIDsSelected.Split(","c).Length)
+            ElseIf fBatch.bChg Then
+                If fBatch.sProjectChg <> "" Then sChosen.Add(gs_Project_CusLabels(0) & " " & fBatch.sProjectChg)
+                If fBatch.sitemChg <> "" Then sChosen.Add("item " & fBatch.sitemChg)
+                If fBatch.sDescChg <> "" Then sChosen.Add("description " & fBatch.sDescChg)
+                If fBatch.sUnitsChg <> 0 Then sChosen.Add("units " & fBatch.sUnitsChg)
+                If fBatch.sRateChg <> 0 Then sChosen.Add("rate " & fBatch.sRateChg)
+                If fBatch.sMemo <> "" Then sChosen.Add("memo")
+                If fBatch.bXtraChange Then sChosen.Add("extra work " & fBatch.bXtraValue)
+            End If
+            sbFrmMain.Items(0).Text = "Chosen: " & If(sChosen.Count = 0, "nothing", String.Join(", ", sChosen))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Lets the user pick a vendor (an employee marked IsSub) and returns its ID, "" when none.
+    ''' </summary>
+    Private Function fp_PickVendor() As String
+        Dim dsVendors As New DataSet
+        dsVendors.Tables.Add(gf_GetDataTable("SELECT EmployeeID, EmpLName, EmpFName FROM Employee WHERE IsSub = -1 ORDER BY EmployeeID;", cnGlobal))
+        dsVendors.Tables(0).TableName = "Vendors"
+        If dsVendors.Tables(0).Rows.Count = 0 Then
+            MessageBox.Show("There are no " & gs_Vendor_CusLabels(0) & "s in the file", My.Resources.ApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Return ""
+        End If
+        Using fPick As New frmClone
+            fPick.dataSource = dsVendors
+            fPick.tableSource = "Vendors"
+            fPick.errMessage = "Select " & gs_Vendor_CusLabels(0) & " ID from " & gs_Vendor_CusLabels(0) & " list"
+            fPick.dialogTop = Me.Top + Me.Height \ 3
+            fPick.dialogLeft = Me.Left + (Me.Width - fPick.Width) \ 2
+            fPick.lblClone.Text = gs_Vendor_CusLabels(0) & " :"
+            fPick.Text = "Select " & gs_Vendor_CusLabels(0)
+            fPick.TB.Tools("kOK").SharedProps.Caption = "&OK"
+            fPick.lblNew.Visible = False
+            fPick.txtCloneID.Visible = False
+            fPick.ShowDialog(Me)
+            If fPick.OKSelected Then Return fPick.selectedID
+        End Using
+        Return ""
+    End Function
 
     Public Sub mnuView(ByVal sender As Object, ByVal e As ToolClickEventArgs)
         MainMenu_ToolClick(sender, e)
@@ -164,6 +231,20 @@ Public Class frmMain
         Me.MainMenu.Toolbars.AddRange(New UltraToolbar() {UltraToolbar1, UltraToolbar2})
         Me.MainMenu.Tools.AddRange(SharedTools)
         Me.MainMenu.Tools.AddRange(New ToolBase() {PopupMenuTool4, ButtonTool3})
+        '
+        'mnuRecords: file links and batch change
+        '
+        Dim RecordKeys As String() = {"mnuLinkFiles", "mnuBatchChangePO", "mnuBatchChangeVB", "mnuUnbilledTE"}
+        Dim RecordCaptions As String() = {"&Link Files...", "Batch Change (&Purchase Order)...", "Batch Change (&Vendor Bill)...", "&Unbilled Time and Expense..."}
+        Dim RecordsMenu As New PopupMenuTool("mnuRecords")
+        RecordsMenu.SharedProps.Caption = "&Records"
+        For i As Integer = 0 To RecordKeys.Length - 1
+            RecordsMenu.Tools.Add(New ButtonTool(RecordKeys(i)))
+            Me.MainMenu.Tools.Add(New ButtonTool(RecordKeys(i)))
+            Me.MainMenu.Tools(RecordKeys(i)).SharedProps.Caption = RecordCaptions(i)
+        Next
+        Me.MainMenu.Tools.Add(RecordsMenu)
+        UltraToolbar2.NonInheritedTools.Add(New PopupMenuTool("mnuRecords"))
         '
         '_frmMain_Toolbars_Dock_Area_Top
         '

@@ -74,7 +74,7 @@ Module mdlGProc
     ''' <summary>
     ''' Shows the error and then reports it; with NoMessage set, neither happens.
     ''' </summary>
-    Public Sub gp_ErrHandler(ByVal ErrorNumToHandle As Integer, ByVal ErrorToHandle As String, ByVal ProcedureName As String, _
+    Public Sub gp_ErrHandler(ByVal ErrorNumToHandle As Integer, ByVal ErrorToHandle As String, Optional ByVal ProcedureName As String = "", _
                              Optional ByVal NoMessage As Boolean = False, Optional ByVal SendReport As Boolean = True)
         On Error Resume Next
         If NoMessage Then Exit Sub
@@ -281,6 +281,7 @@ Module mdlGProc
     Public Sub gp_FinalSettings(ByVal fSplash As frmSplash)
         If Not fSplash Is Nothing Then fSplash.lblProgress.Text = "Loading settings..."
         If UCase(gs_DataProvider) = "JET" Then gs_directory = Path.GetDirectoryName(gs_DBDir)
+        gs_SharedFolder = gs_directory
         With frmMain.DefInstance
             .Text = My.Resources.ApplicationName & " - " & If(gs_CoName = "", gs_DBDir, gs_CoName)
             .sbFrmMain.Items(1).Text = gs_UserID
@@ -398,6 +399,191 @@ Module mdlGProc
                 End If
             End Using
         End Using
+    End Sub
+
+#End Region
+
+#Region "File links and batch change"
+
+    ''' <summary>
+    ''' The folder that linked files are copied to, so that every machine reaches them: the open Jet
+    ''' database's folder (set with gs_directory at start-up).
+    ''' </summary>
+    Public gs_SharedFolder As String = ""
+    ''' <summary>
+    ''' The words the screens show for a vendor; index 0 is the record's own name.
+    ''' </summary>
+    Public gs_Vendor_CusLabels() As String = {"Vendor"}
+    ''' <summary>
+    ''' The back colour of the panels of the dialogs.
+    ''' </summary>
+    Public gc_FormColor As Color = SystemColors.Control
+
+    ''' <summary>
+    ''' Selects the grid's active row when no row is selected, so that a command on the selected rows
+    ''' works on the row the user is on.
+    ''' </summary>
+    Public Sub gp_AutoSelectActiveRow(ByVal grdList As Infragistics.Win.UltraWinGrid.UltraGrid)
+        If grdList.Selected.Rows.Count = 0 AndAlso Not grdList.ActiveRow Is Nothing Then grdList.ActiveRow.Selected = True
+    End Sub
+
+    ''' <summary>
+    ''' Tells the user that a command has been carried out; with Information set as information,
+    ''' otherwise as a warning.
+    ''' </summary>
+    Public Sub gp_ShowConfirmMessage(ByVal Message As String, ByVal Information As Boolean)
+        MessageBox.Show(Message, My.Resources.ApplicationName, MessageBoxButtons.OK, If(Information, MessageBoxIcon.Information, MessageBoxIcon.Exclamation))
+    End Sub
+
+    ''' <summary>
+    ''' The place that centres a window of that size in the main window, or on the screen when the
+    ''' main window is not open.
+    ''' </summary>
+    Public Sub gp_GetDefaultXY(ByVal pWidth As Integer, ByVal pHeight As Integer, ByRef pLeft As Integer, ByRef pTop As Integer)
+        Dim fMain As Form = Application.OpenForms("frmMain")
+        Dim rArea As Rectangle = If(fMain Is Nothing, Screen.PrimaryScreen.WorkingArea, fMain.ClientRectangle)
+        pLeft = rArea.Left + Math.Max(0, (rArea.Width - pWidth) \ 2)
+        pTop = rArea.Top + Math.Max(0, (rArea.Height - pHeight) \ 2)
+    End Sub
+
+    ''' <summary>
+    ''' Gives a memo the default memo font of the global settings (MEMO cmbFontList and cmbFontSize,
+    ''' Arial 10 where they are not set) and shows it in the memo toolbar's font tools, which MEMO
+    ''' chkMemoFont = TRUE locks.
+    ''' </summary>
+    Public Sub gp_GlobalMemoFontSettings(ByVal rtbMemo As RichTextBox, ByVal TBMemo As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)
+        Dim sFontName As String = gf_GetSettings("MEMO", "cmbFontList", "String")
+        Dim iFontSize As Integer = Val(gf_GetSettings("MEMO", "cmbFontSize", "String"))
+        If sFontName = "" Then sFontName = "Arial"
+        If iFontSize <= 0 Then iFontSize = 10
+        rtbMemo.Font = New Font(sFontName, iFontSize)
+        Dim tFontSize As Infragistics.Win.UltraWinToolbars.ComboBoxTool = TBMemo.Tools("kFontSize")
+        tFontSize.SelectedIndex = tFontSize.ValueList.ValueListItems.FindIndex(Function(v) CStr(v.DataValue) = CStr(iFontSize))
+        CType(TBMemo.Tools("kFontList"), Infragistics.Win.UltraWinToolbars.FontListTool).Text = sFontName
+        Dim bLocked As Boolean = CStr(gf_GetSettings("MEMO", "chkMemoFont", "String")).ToUpper = "TRUE"
+        TBMemo.Tools("kFontList").SharedProps.Enabled = Not bLocked
+        TBMemo.Tools("kFontSize").SharedProps.Enabled = Not bLocked
+    End Sub
+
+    ''' <summary>
+    ''' The memo toolbar's commands on its RichTextBox: spelling (kSpell), the clipboard and undo,
+    ''' bold, italics, underline and strikeout as their buttons are checked, alignment, bullets, and
+    ''' the font and size chosen in kFontList and kFontSize. The style, font name and size are the
+    ''' caller's, kept between clicks, and apply to the selection.
+    ''' </summary>
+    Public Sub gp_SpellCheckToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs, ByVal rtbMemo As RichTextBox, _
+                                      ByVal TBMemo As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager, ByRef fntStyle As FontStyle, _
+                                      ByRef fontName As String, ByRef fontSize As Short)
+        Select Case e.Tool.Key
+            Case "kSpell"
+                Using oSpell As New C1.Win.C1Spell.C1Spell
+                    oSpell.CheckControl(rtbMemo)
+                End Using
+            Case "kCut" : rtbMemo.Cut()
+            Case "kCopy" : rtbMemo.Copy()
+            Case "kPaste" : rtbMemo.Paste()
+            Case "kUndo" : rtbMemo.Undo()
+            Case "kRedo" : rtbMemo.Redo()
+            Case "kLeft" : rtbMemo.SelectionAlignment = HorizontalAlignment.Left
+            Case "kCenter" : rtbMemo.SelectionAlignment = HorizontalAlignment.Center
+            Case "kRight" : rtbMemo.SelectionAlignment = HorizontalAlignment.Right
+            Case "kBullet" : rtbMemo.SelectionBullet = Not rtbMemo.SelectionBullet
+            Case "kBold", "kItalics", "kUnderline", "kStrikeout"
+                fntStyle = FontStyle.Regular
+                For Each oStyle As KeyValuePair(Of String, FontStyle) In New Dictionary(Of String, FontStyle) From { _
+                        {"kBold", FontStyle.Bold}, {"kItalics", FontStyle.Italic}, {"kUnderline", FontStyle.Underline}, {"kStrikeout", FontStyle.Strikeout}}
+                    If CType(TBMemo.Tools(oStyle.Key), Infragistics.Win.UltraWinToolbars.StateButtonTool).Checked Then fntStyle = fntStyle Or oStyle.Value
+                Next
+                rtbMemo.SelectionFont = New Font(fontName, fontSize, fntStyle)
+            Case "kFontList"
+                If CType(e.Tool, Infragistics.Win.UltraWinToolbars.FontListTool).Text & "" = "" Then Exit Sub
+                fontName = CType(e.Tool, Infragistics.Win.UltraWinToolbars.FontListTool).Text
+                rtbMemo.SelectionFont = New Font(fontName, fontSize, fntStyle)
+            Case "kFontSize"
+                If Val(CType(e.Tool, Infragistics.Win.UltraWinToolbars.ComboBoxTool).Text) <= 0 Then Exit Sub
+                fontSize = Val(CType(e.Tool, Infragistics.Win.UltraWinToolbars.ComboBoxTool).Text)
+                rtbMemo.SelectionFont = New Font(fontName, fontSize, fntStyle)
+        End Select
+        rtbMemo.Focus()
+    End Sub
+
+#End Region
+
+#Region "Pending shared helpers (issue 16)"
+
+    ''' <summary>
+    ''' The rows the query returns; Nothing means cnGlobal. Returns Nothing when the query fails.
+    ''' </summary>
+    Public Function gf_GetDataTable(ByVal pString As String, ByVal BQConn As OleDbConnection) As DataTable
+        Dim dt As New DataTable
+        Try
+            Using da As New OleDbDataAdapter(pString, If(BQConn, cnGlobal))
+                da.Fill(dt)
+            End Using
+        Catch ex As Exception
+            Return Nothing
+        End Try
+        Return dt
+    End Function
+
+    ''' <summary>
+    ''' The text made ready to stand between quotes in SQL or a filter: trimmed, with each quote doubled.
+    ''' </summary>
+    Public Function gf_CleanString(ByVal pString As String) As String
+        Return Replace(Trim(pString & ""), "'", "''")
+    End Function
+
+    ''' <summary>
+    ''' Up and Down step a drop-down's choice to the row before or after it; with Handled set, the key
+    ''' goes no further.
+    ''' </summary>
+    Public Sub gp_ddkeyup(ByVal e As KeyEventArgs, ByVal cmbDropDown As Object, Optional ByVal Handled As Boolean = False)
+        If e.Alt OrElse (e.KeyCode <> Keys.Down And e.KeyCode <> Keys.Up) OrElse cmbDropDown.Rows.Count = 0 Then Exit Sub
+        Dim i As Integer = Array.IndexOf(cmbDropDown.Rows.All, cmbDropDown.ActiveRow) + If(e.KeyCode = Keys.Down, 1, -1)
+        cmbDropDown.ActiveRow = cmbDropDown.Rows(Math.Max(0, Math.Min(cmbDropDown.Rows.Count - 1, i)))
+        e.Handled = Handled
+    End Sub
+
+    ''' <summary>
+    ''' The program's grid behaviour: scrolling is immediate and stops at the last row, and, with
+    ''' SortOnHeaderClick, a header click sorts by that column.
+    ''' </summary>
+    Public Sub gp_SetGridlayout(ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs, Optional ByVal SortOnHeaderClick As Boolean = True)
+        If SortOnHeaderClick Then e.Layout.Override.HeaderClickAction = Infragistics.Win.UltraWinGrid.HeaderClickAction.SortSingle
+        e.Layout.ScrollBounds = Infragistics.Win.UltraWinGrid.ScrollBounds.ScrollToFill
+        e.Layout.ScrollStyle = Infragistics.Win.UltraWinGrid.ScrollStyle.Immediate
+    End Sub
+
+    ''' <summary>
+    ''' Lets a number box take digits, one decimal separator, a leading minus and the editing keys;
+    ''' any other key is refused by setting KeyAscii to 0.
+    ''' </summary>
+    Public Sub gp_DoNumKeyPress(ByVal txtBox As Object, ByRef KeyAscii As Short)
+        Dim sKey As String = ChrW(KeyAscii)
+        If Char.IsDigit(sKey) OrElse Char.IsControl(sKey) Then Exit Sub
+        If sKey = DecimalSeperator AndAlso InStr(txtBox.Text, DecimalSeperator) = 0 Then Exit Sub
+        If sKey = "-" AndAlso txtBox.SelectionStart = 0 AndAlso InStr(txtBox.Text, "-") = 0 Then Exit Sub
+        KeyAscii = 0
+    End Sub
+
+    ''' <summary>
+    ''' Gives a grid or drop-down the program's blue colours: the rows, bold headers, the header row
+    ''' and the active row each when their flag is set; the cells take FontSize points and CellPadding.
+    ''' </summary>
+    Public Sub gp_SetColorScheme(ByVal ctlGrid As Object, ByVal RowColors As Boolean, Optional ByVal BoldHeaders As Boolean = False, _
+                                 Optional ByVal HeaderColors As Boolean = False, Optional ByVal ActiveRowColors As Boolean = False, _
+                                 Optional ByVal FontSize As Integer = 10, Optional ByVal CellPadding As Integer = 0)
+        With ctlGrid.DisplayLayout.Override
+            If RowColors Then .RowAppearance.BackColor = Color.FromArgb(235, 243, 255)
+            If BoldHeaders Then .HeaderAppearance.FontData.Bold = Infragistics.Win.DefaultableBoolean.True
+            If HeaderColors Then .HeaderAppearance.BackColor = Color.FromArgb(191, 219, 255)
+            If ActiveRowColors Then
+                .ActiveRowAppearance.BackColor = Color.FromArgb(255, 238, 194)
+                .ActiveRowAppearance.ForeColor = Color.Black
+            End If
+            .CellAppearance.FontData.SizeInPoints = FontSize
+            .CellPadding = CellPadding
+        End With
     End Sub
 
 #End Region

@@ -97,7 +97,7 @@ namespace Infragistics.Win
         public object DataValue { get; set; }
         public string DisplayText { get; set; }
         public Appearance Appearance { get; set; } = new Appearance();
-        public override string ToString() { return DisplayText ?? Convert.ToString(DataValue); }
+        public override string ToString() { return string.IsNullOrEmpty(DisplayText) ? Convert.ToString(DataValue) : DisplayText; }
     }
 
     public class ValueListItemsCollection : List<ValueListItem>
