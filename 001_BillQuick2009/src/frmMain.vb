@@ -53,8 +53,29 @@ Public Class frmMain
         Select Case e.Tool.Key
             Case "mnuExit"
                 Me.Close()
+            Case "mnuGlobalSettings"
+                ' Global Settings need the Settings menu's right and its Global Settings right.
+                If gb_SecurityOn And Not gs_UserID.ToUpper = "SUPERVISOR" Then
+                    If Not (gi_MainSec(20) = 1 And gi_SettingsSec(1) = 1) Then
+                        MessageBox.Show("You do not have the rights to change the Global Settings.", My.Resources.ApplicationName)
+                        Exit Sub
+                    End If
+                End If
+                If Not IsLoaded("frmSettings", True) Then
+                    Dim fSettings As New frmSettings
+                    fSettings.MdiParent = Me
+                    fSettings.Show()
+                End If
+            Case "mnuLedesExport"
+                Dim fLedes As New BQInvoicesToLedesExportWiz100.frmBilllQuickInvoicesToLedesExportMainWiz
+                fLedes.gs_ConnectString = gs_ConnectString
+                fLedes.gs_DataProvider = gs_DataProvider
+                fLedes.gs_DBDir = gs_DBDir
+                fLedes.StartWizard()
             Case "mnuPhasedInv"
                 mnuPhasedInv()
+            Case "mnuPTSyncSettings"
+                BQPTIntegration100.BQPTMain.gp_ShowSyncSettings(gs_ConnectString, gs_DBDir, AppPath)
             Case "mnuLinkFiles"
                 Dim fLinks As New frmFileAttachment
                 fLinks.MdiParent = Me
@@ -191,6 +212,10 @@ Public Class frmMain
         Dim PopupMenuTool4 As New PopupMenuTool("mnuInvoice")
         Dim ButtonTool2 As New ButtonTool("mnuPhasedInv")
         Dim ButtonTool3 As New ButtonTool("mnuPhasedInv")
+        Dim PopupMenuTool5 As New PopupMenuTool("mnuPeachtree")
+        Dim PopupMenuTool6 As New PopupMenuTool("mnuPeachtree")
+        Dim ButtonTool4 As New ButtonTool("mnuPTSyncSettings")
+        Dim ButtonTool5 As New ButtonTool("mnuPTSyncSettings")
         Dim ToolKeys As String() = {"mnuNewSSDB", "mnuOpenSSDB", "mnuNewMSDEDB", "mnuOpenMSDEDB", "mnuNewOracleDB", "mnuOpenOracleDB", _
                                     "mnuNewMYSQLDB", "mnuOpenMYSQLDB", "mnuUpAccToSS", "mnuExit"}
         Dim ToolCaptions As String() = {"New SQL Server Database...", "Open SQL Server Database...", "New MSDE Database...", "Open MSDE Database...", _
@@ -228,9 +253,31 @@ Public Class frmMain
         PopupMenuTool4.SharedProps.Caption = "&Invoice"
         PopupMenuTool4.Tools.AddRange(New ToolBase() {ButtonTool2})
         UltraToolbar2.NonInheritedTools.AddRange(New ToolBase() {PopupMenuTool3})
+        ButtonTool5.SharedProps.Caption = "Peachtree &Sync Settings..."
+        PopupMenuTool6.SharedProps.Caption = "&Peachtree"
+        PopupMenuTool6.Tools.AddRange(New ToolBase() {ButtonTool4})
+        UltraToolbar2.NonInheritedTools.AddRange(New ToolBase() {PopupMenuTool5})
         Me.MainMenu.Toolbars.AddRange(New UltraToolbar() {UltraToolbar1, UltraToolbar2})
         Me.MainMenu.Tools.AddRange(SharedTools)
         Me.MainMenu.Tools.AddRange(New ToolBase() {PopupMenuTool4, ButtonTool3})
+        Me.MainMenu.Tools.AddRange(New ToolBase() {PopupMenuTool6, ButtonTool5})
+        '
+        'mnuLedesExport: Invoice > Export Invoices to LEDES...
+        '
+        Dim LedesExport As New ButtonTool("mnuLedesExport")
+        LedesExport.SharedProps.Caption = "Export Invoices to &LEDES..."
+        PopupMenuTool4.Tools.AddRange(New ToolBase() {New ButtonTool("mnuLedesExport")})
+        Me.MainMenu.Tools.AddRange(New ToolBase() {LedesExport})
+        '
+        'mnuSettings: Global Settings
+        '
+        Dim GlobalSettings As New ButtonTool("mnuGlobalSettings")
+        Dim SettingsMenu As New PopupMenuTool("mnuSettings")
+        GlobalSettings.SharedProps.Caption = "&Global Settings..."
+        SettingsMenu.SharedProps.Caption = "&Settings"
+        SettingsMenu.Tools.AddRange(New ToolBase() {New ButtonTool("mnuGlobalSettings")})
+        UltraToolbar2.NonInheritedTools.AddRange(New ToolBase() {New PopupMenuTool("mnuSettings")})
+        Me.MainMenu.Tools.AddRange(New ToolBase() {GlobalSettings, SettingsMenu})
         '
         'mnuRecords: file links and batch change
         '
