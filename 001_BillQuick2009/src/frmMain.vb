@@ -53,6 +53,11 @@ Public Class frmMain
         Select Case e.Tool.Key
             Case "mnuExit"
                 Me.Close()
+            Case "mnuImportExport"
+                Dim fImport As New prjImport.frmImportExport
+                fImport.gs_ConnectString = gs_ConnectString
+                fImport.MdiParent = Me
+                fImport.Show()
         End Select
     End Sub
 
@@ -132,6 +137,21 @@ Public Class frmMain
         UltraToolbar2.Text = "Main Menu"
         Me.MainMenu.Toolbars.AddRange(New UltraToolbar() {UltraToolbar1, UltraToolbar2})
         Me.MainMenu.Tools.AddRange(SharedTools)
+        '
+        'mnuTools: the add-ins' commands
+        '
+        Dim AddInKeys As String() = {"mnuImportExport"}
+        Dim AddInCaptions As String() = {"&Import/Export..."}
+        Dim PopupMenuTool3 As New PopupMenuTool("mnuTools")
+        Dim PopupMenuTool4 As New PopupMenuTool("mnuTools")
+        PopupMenuTool4.SharedProps.Caption = "&Tools"
+        For i As Integer = 0 To AddInKeys.Length - 1
+            PopupMenuTool4.Tools.Add(New ButtonTool(AddInKeys(i)))
+            Me.MainMenu.Tools.Add(New ButtonTool(AddInKeys(i)))
+            Me.MainMenu.Tools(AddInKeys(i)).SharedProps.Caption = AddInCaptions(i)
+        Next
+        Me.MainMenu.Tools.Add(PopupMenuTool4)
+        UltraToolbar2.NonInheritedTools.Add(PopupMenuTool3)
         '
         '_frmMain_Toolbars_Dock_Area_Top
         '

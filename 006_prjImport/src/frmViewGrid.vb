@@ -88,7 +88,7 @@ Public Class frmViewGrid
             Me.SetBounds(intLeft, intTop, intWidth, intHeight)
             Application.DoEvents()
         Else
-            Me.WindowState = FormWindowState.Normal
+            Me.WindowState = FormWindowState.Maximized
         End If
         Tool = CType(TB.Tools("kAutoFit"), Infragistics.Win.UltraWinToolbars.StateButtonTool)
         Tool.Checked = gf_GetRegSetting("BQ100", "frmImportExport\" & Me.Name, "kAutoFit", False)
