@@ -58,6 +58,12 @@ Public Class frmMain
                 fImport.gs_ConnectString = gs_ConnectString
                 fImport.MdiParent = Me
                 fImport.Show()
+            Case "mnuInitialSetup"
+                With BQInitialSetupWizard100.frmBQInitialSetupWizard.DefInstance
+                    .gs_ConnectString = gs_ConnectString
+                    ' Modeless: its Close disposes it first, which under Mono leaves a modal loop running.
+                    .LaunchMe(False)
+                End With
         End Select
     End Sub
 
@@ -140,8 +146,8 @@ Public Class frmMain
         '
         'mnuTools: the add-ins' commands
         '
-        Dim AddInKeys As String() = {"mnuImportExport"}
-        Dim AddInCaptions As String() = {"&Import/Export..."}
+        Dim AddInKeys As String() = {"mnuImportExport", "mnuInitialSetup"}
+        Dim AddInCaptions As String() = {"&Import/Export...", "Initial &Setup Checklist..."}
         Dim PopupMenuTool3 As New PopupMenuTool("mnuTools")
         Dim PopupMenuTool4 As New PopupMenuTool("mnuTools")
         PopupMenuTool4.SharedProps.Caption = "&Tools"
