@@ -39,6 +39,9 @@ namespace Infragistics.Win.UltraWinGrid
         private const int ExpanderWidth = 16, ChildIndent = 20;
         private object dataSource;
         private DataView view;
+        /// <summary>The add-row's new row, as in the real control: shown, but in the table only once committed.</summary>
+        private DataRowView pendingAdd;
+        private bool pendingEdited;
         private DataRelation relation;
         private UltraGridRow activeRow;
         private UltraGridColumn sortColumn;
@@ -82,7 +85,7 @@ namespace Infragistics.Win.UltraWinGrid
         /// <summary>Raised when the user picks a row with the mouse or Enter (the drop-down of a combo closes on it).</summary>
         internal event EventHandler RowPicked;
 
-        /// <summary>Setting it builds the bands and rows and raises InitializeLayout, then InitializeRow for each row.</summary>
+        /// <summary>Setting it builds the bands and rows and, for a table, raises InitializeLayout, then InitializeRow for each row.</summary>
         public object DataSource
         {
             get { return dataSource; }
@@ -101,6 +104,7 @@ namespace Infragistics.Win.UltraWinGrid
                     if (!rebuilding) BeforeCellDeactivate?.Invoke(this, e);
                     if (e.Cancel) return;
                     EndEdit(true);
+                    if (pendingAdd != null && activeRow.DataRow == pendingAdd.Row) CommitAdd();
                 }
                 activeRow = value;
                 if (value != null) ScrollIntoView(value);
@@ -116,6 +120,7 @@ namespace Infragistics.Win.UltraWinGrid
         private void Bind()
         {
             EndEdit(false);
+            pendingAdd = null;
             updateDepth++;
             if (view != null) view.ListChanged -= OnListChanged;
             view = null;
@@ -139,7 +144,7 @@ namespace Infragistics.Win.UltraWinGrid
             activeRow = null;
             Selected.Rows.Set(Enumerable.Empty<UltraGridRow>(), false);
             LoadRows(null);
-            InitializeLayout?.Invoke(this, new InitializeLayoutEventArgs(DisplayLayout));
+            if (table != null) InitializeLayout?.Invoke(this, new InitializeLayoutEventArgs(DisplayLayout));
             foreach (var row in AllRows().ToList()) InitializeRow?.Invoke(this, new InitializeRowEventArgs(row));
             EndUpdate();
             LayoutChanged();
@@ -428,7 +433,7 @@ namespace Infragistics.Win.UltraWinGrid
         private void PaintCell(Graphics g, Line line, UltraGridColumn column, Rectangle rect)
         {
             var p = new UIElementDrawParams(new CellUIElement(rect), g, SystemColors.ControlLight);
-            if (!Filter(DrawPhase.BeforeDrawElement, ref p))
+            if (Filter(DrawPhase.BeforeDrawElement, ref p)) return;  // the filter drew the whole cell
             {
                 bool selected = line.Row != null && line.Row.Selected, active = line.Row != null && line.Row == activeRow;
                 var band = line.Band;
@@ -511,7 +516,9 @@ namespace Infragistics.Win.UltraWinGrid
             }
             ActiveRow = row;
             if (activeRow != row) return;
-            bool extended = line.Band.Setting(o => o.SelectTypeRow) == SelectType.Extended;
+            // A grid's rows select extended (Ctrl, Shift) unless the layout says otherwise, as in the real control; a combo's list picks one.
+            var selectType = line.Band.Setting(o => o.SelectTypeRow);
+            bool extended = selectType == SelectType.Extended || (selectType == SelectType.Default && RowPicked == null);
             if (extended && (ModifierKeys & Keys.Control) != 0) row.Selected = !row.Selected;
             else if (extended && (ModifierKeys & Keys.Shift) != 0 && Selected.Rows.Count > 0)
             {
@@ -546,10 +553,13 @@ namespace Infragistics.Win.UltraWinGrid
             var e = new BeforeRowInsertEventArgs(band);
             BeforeRowInsert?.Invoke(this, e);
             if (e.Cancel) return;
-            var data = view.Table.NewRow();
+            CommitAdd();
+            var data = view.AddNew();
             foreach (var c in band.Columns.Where(c => c.IsBound && c.DefaultCellValue != null)) data[c.Key] = c.DefaultCellValue;
-            view.Table.Rows.Add(data);
-            var row = Rows.FirstOrDefault(r => r.DataRow == data);
+            pendingAdd = data;
+            pendingEdited = false;
+            LayoutChanged();
+            var row = Rows.FirstOrDefault(r => r.DataRow == data.Row);
             if (row == null) return;
             ActiveRow = row;
             var first = band.VisibleColumns.FirstOrDefault(c => CanEdit(row.Cells[c]) && !c.IsCheckBox);
@@ -645,8 +655,32 @@ namespace Infragistics.Win.UltraWinGrid
 
         private void SetCellValue(UltraGridCell cell, object value)
         {
+            if (pendingAdd != null && cell.Row.DataRow == pendingAdd.Row) pendingEdited = true;
             cell.Value = value;
             AfterCellUpdate?.Invoke(this, new CellEventArgs(cell));
+        }
+
+        /// <summary>Adds the add-row's new row to the table once the user has entered a value (else it is dropped);
+        /// a row the table refuses is dropped with its message.</summary>
+        private void CommitAdd()
+        {
+            var add = pendingAdd;
+            pendingAdd = null;
+            if (add == null) return;
+            if (!pendingEdited) { add.CancelEdit(); return; }
+            try { add.EndEdit(); }
+            catch (Exception ex)
+            {
+                add.CancelEdit();
+                MessageBox.Show(ex.Message, "Data Error", MessageBoxButtons.OK, MessageBoxIcon.Error);
+            }
+        }
+
+        /// <summary>Focus leaving the grid (not for its cell editor) ends the edit and commits a new row, as the real control does.</summary>
+        protected override void OnLeave(EventArgs e)
+        {
+            base.OnLeave(e);
+            if (IsHandleCreated) BeginInvoke(new Action(() => { if (!ContainsFocus) { EndEdit(true); CommitAdd(); } }));
         }
 
         protected override void OnScroll(ScrollEventArgs se)
