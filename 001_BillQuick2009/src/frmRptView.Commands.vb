@@ -1,111 +1,96 @@
 Option Strict Off
 Option Explicit On
 
-' What the report viewer's own commands (change one object's font or item, e-mail, drill-down to
-' the expense log and time card, saving a changed report) call and the source lacks, declared with
-' the members frmRptView sets and reads, so that the viewer builds and shows reports. The commands
-' themselves are not joined to these yet: each of these does nothing more than hold its members.
+Imports CrystalDecisions.CrystalReports.Engine
+Imports CrystalDecisions.Shared
+
+' The report viewer's commands on one report object (Modify Item Font, Modify Item): they act on
+' the object last clicked, in the main report or in the subreport shown (g_SRName).
 
 Partial Public Class frmRptView
 
-    Private Sub fp_ModifyReportFont(ByVal objName As String)
+    ''' <summary>
+    ''' The object the font dialog changes: kept apart from g_ReportObject, which the refresh after
+    ''' each Apply clears.
+    ''' </summary>
+    Private mo_FontItem As Object
+
+    ''' <summary>
+    ''' The object of that name in the report shown: the subreport g_SRName, else the main report.
+    ''' </summary>
+    Private Function fp_GetReportItem(ByVal objName As String) As ReportObject
+        Dim oReportDocument As ReportDocument = CrystalReportViewer1.ReportSource
+        If g_SRName IsNot Nothing Then oReportDocument = oReportDocument.Subreports(g_SRName)
+        Return oReportDocument.ReportDefinition.ReportObjects(objName)
+    End Function
+
+    ''' <summary>
+    ''' Shows the report again, scrolled back to the changed object with the pointer on it (on the
+    ''' main report, where ClickPage took the place), and marks the report changed.
+    ''' </summary>
+    Private Sub fp_RefreshAtItem()
+        g_ReportModified = True
+        CrystalReportViewer1.RefreshReport()
+        If Not _InSR Then
+            fp_SetScroll()
+            fp_ShowPointer()
+        End If
     End Sub
 
-    Private Sub fp_ModifyReportItem(ByVal objName As String)
+    ''' <summary>
+    ''' The font dialog, seeded with the clicked object's font and colour; OK or Apply gives them to
+    ''' the object.
+    ''' </summary>
+    Private Sub fp_ModifyReportFont(ByVal objName As String)
+        If objName = "" Then
+            MessageBox.Show("Please click the item on the report whose font you want to change.", My.Resources.ApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+        Try
+            mo_FontItem = fp_GetReportItem(objName)
+            FontDialog1.Font = mo_FontItem.Font
+            FontDialog1.Color = mo_FontItem.Color
+        Catch ex As Exception
+            MessageBox.Show("The font of this item cannot be changed.", My.Resources.ApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End Try
+        FontDialog1.AllowScriptChange = False
+        FontDialog1.ShowColor = True
+        FontDialog1.ShowEffects = True
+        FontDialog1.ShowApply = True
+        If FontDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then FontDialog1_Apply(FontDialog1, EventArgs.Empty)
+        FontDialog1.ShowApply = False
     End Sub
 
     Private Sub FontDialog1_Apply(ByVal sender As Object, ByVal e As EventArgs)
+        Try
+            mo_FontItem.ApplyFont(FontDialog1.Font)
+            mo_FontItem.Color = FontDialog1.Color
+            fp_RefreshAtItem()
+        Catch ex As Exception
+            gp_ExceptionHandler(ex, False, True)
+        End Try
     End Sub
 
-End Class
-
-''' <summary>
-''' Saving a changed report: overwrite it or save it under a new name. Closing it without a choice
-''' cancels.
-''' </summary>
-Public Class frmSaveReport
-    Inherits System.Windows.Forms.Form
-
-    Public g_ReportFileName As String
-    Public g_ReportName As String
-    Public b_IsInvoice As Boolean
-    Public g_Cancel As Boolean = True
-    Friend optSave As New RadioButton
-    Friend optSaveAs As New RadioButton
-    Friend lblInfo As New Label
-End Class
-
-''' <summary>
-''' Sending the report, exported as PDF, Excel or Word, by e-mail.
-''' </summary>
-Public Class frmGlobalEmail
-    Inherits System.Windows.Forms.Form
-
-    Public g_MailFormat As String
-    Public g_ReportObject As CrystalDecisions.CrystalReports.Engine.ReportDocument
-    Friend utxtSubject As New Infragistics.Win.UltraWinEditors.UltraTextEditor
-    Private ms_FileName As String
-
-    Public Sub New(ByVal FileName As String)
-        MyBase.New()
-        ms_FileName = FileName
+    ''' <summary>
+    ''' Edits the text of the clicked text object.
+    ''' </summary>
+    Private Sub fp_ModifyReportItem(ByVal objName As String)
+        Dim oItem As ReportObject
+        Dim sText As String
+        If objName = "" Then
+            MessageBox.Show("Please click the item on the report you want to modify.", My.Resources.ApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+        oItem = fp_GetReportItem(objName)
+        If Not TypeOf oItem Is TextObject Then
+            MessageBox.Show("Only a text item can be modified.", My.Resources.ApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+        sText = InputBox("Text of the item:", My.Resources.ApplicationName, CType(oItem, TextObject).Text)
+        If sText = "" Then Exit Sub
+        CType(oItem, TextObject).Text = sText
+        fp_RefreshAtItem()
     End Sub
-End Class
 
-''' <summary>
-''' The expense log, filtered by project, dates and invoice.
-''' </summary>
-Public Class frmExpLog
-    Inherits System.Windows.Forms.Form
-
-    Private Shared m_vb6FormDefInstance As frmExpLog
-    Friend TB As New Infragistics.Win.UltraWinToolbars.UltraToolbarsManager(New System.ComponentModel.Container)
-    Friend cmbViewBy As New ComboBox, cmbTimeFrame1 As New ComboBox
-    Friend dateFrom As New DateTimePicker, dateTo As New DateTimePicker
-    Friend cmbProj As New Infragistics.Win.UltraWinGrid.UltraCombo
-    Friend chkExpense As New CheckBox, chkPS As New CheckBox, chkEmp As New CheckBox, chkEG As New CheckBox, chkProj As New CheckBox, _
-        chkPG As New CheckBox, chkEmpMgr As New CheckBox, chkSubmitStatus As New CheckBox, chkBillable As New CheckBox, _
-        chkBillableNo As New CheckBox, chkBilled As New CheckBox, chkBilledNo As New CheckBox, chkApproved As New CheckBox, _
-        chkApprovedNo As New CheckBox, chkPT As New CheckBox
-    Friend optSubmittedB As New RadioButton, optSubmittedN As New RadioButton
-    Friend gridEl As New Infragistics.Win.UltraWinGrid.UltraGrid
-
-    Public Shared ReadOnly Property DefInstance() As frmExpLog
-        Get
-            If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then m_vb6FormDefInstance = New frmExpLog
-            Return m_vb6FormDefInstance
-        End Get
-    End Property
-
-    Friend Sub cmdRefresh_Click()
-    End Sub
-End Class
-
-''' <summary>
-''' The time card, filtered by project, dates and invoice.
-''' </summary>
-Public Class frmTimeCard
-    Inherits System.Windows.Forms.Form
-
-    Private Shared m_vb6FormDefInstance As frmTimeCard
-    Friend TB As New Infragistics.Win.UltraWinToolbars.UltraToolbarsManager(New System.ComponentModel.Container)
-    Friend cmbViewBy As New ComboBox, cmbTimeFrame As New ComboBox
-    Friend dateFrom As New DateTimePicker, dateTo As New DateTimePicker
-    Friend cmbProj As New Infragistics.Win.UltraWinGrid.UltraCombo
-    Friend chkActivity As New CheckBox, chkAG As New CheckBox, chkEmp As New CheckBox, chkEG As New CheckBox, chkProj As New CheckBox, _
-        chkPG As New CheckBox, chkEmpMgr As New CheckBox, chkSubmitStatus As New CheckBox, chkBillable As New CheckBox, _
-        chkBillableNo As New CheckBox, chkBilled As New CheckBox, chkBilledNo As New CheckBox, chkApproved As New CheckBox, _
-        chkApprovedNo As New CheckBox, chkPT As New CheckBox
-    Friend optSubmittedB As New RadioButton, optSubmittedN As New RadioButton
-    Friend gridTE As New Infragistics.Win.UltraWinGrid.UltraGrid
-
-    Public Shared ReadOnly Property DefInstance() As frmTimeCard
-        Get
-            If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then m_vb6FormDefInstance = New frmTimeCard
-            Return m_vb6FormDefInstance
-        End Get
-    End Property
-
-    Friend Sub cmdRefresh_Click()
-    End Sub
 End Class

@@ -726,7 +726,7 @@ ErrHandler:
                 If msg = Windows.Forms.DialogResult.Yes Then
                     Dim fSaveReport As New frmSaveReport
 
-                    Dim strRptName As String = CrystalReportViewer1.ReportSource.FileName.ToString.Substring(CrystalReportViewer1.ReportSource.FileName.ToString.LastIndexOf("\") + 1)
+                    Dim strRptName As String = CrystalReportViewer1.ReportSource.FileName.ToString.Substring(CrystalReportViewer1.ReportSource.FileName.ToString.LastIndexOf(Path.DirectorySeparatorChar) + 1)
                     Dim strDirectory As String
                     Dim strSQL As String
                     Dim strReportID As String
@@ -744,7 +744,7 @@ ErrHandler:
                         IsInvoice = True
 
                         Try
-                            If g_Name.Contains("\Hourly Invoices") Or g_Name.Contains("\Fixed Invoices") Or g_Name.Contains("\Joint Invoices") Or g_Name.Contains("\Phased Invoices") Or g_Name.Contains("\Manual Invoices") Or g_Name.Contains("\Cost Plus Invoices") Then
+                            If g_Name.Contains(Path.DirectorySeparatorChar & "Hourly Invoices") Or g_Name.Contains(Path.DirectorySeparatorChar & "Fixed Invoices") Or g_Name.Contains(Path.DirectorySeparatorChar & "Joint Invoices") Or g_Name.Contains(Path.DirectorySeparatorChar & "Phased Invoices") Or g_Name.Contains(Path.DirectorySeparatorChar & "Manual Invoices") Or g_Name.Contains(Path.DirectorySeparatorChar & "Cost Plus Invoices") Then
                                 IsSytsemReport = False
 
                             Else
@@ -819,7 +819,7 @@ ErrHandler:
                             gf_ExecuteQuery(strSQL, Nothing)
                             ' END Entry to ReportList in the case of Save as -> Report only
 
-                            strTempID = g_Name.Substring(g_Name.LastIndexOf("\") + 1)
+                            strTempID = g_Name.Substring(g_Name.LastIndexOf(Path.DirectorySeparatorChar) + 1)
                             strSQLD = "SELECT ReportID FROM ReportList WHERE ReportFileName='" & fp_SqlText(strTempID) & "'"
 
                             strTempID = gf_ExecuteQueryScalar(strSQLD, Nothing)
@@ -862,7 +862,7 @@ ErrHandler:
                             Try
                                 CrystalReportViewer1.ReportSource.SaveAs(CrystalReportViewer1.ReportSource.FileName)
 
-                                strInvID = CrystalReportViewer1.ReportSource.FileName.ToString.Substring(CrystalReportViewer1.ReportSource.FileName.ToString.LastIndexOf("\") + 1)
+                                strInvID = CrystalReportViewer1.ReportSource.FileName.ToString.Substring(CrystalReportViewer1.ReportSource.FileName.ToString.LastIndexOf(Path.DirectorySeparatorChar) + 1)
                                 Fromfile = New FileInfo(gs_InvoiceDir & "\Saved Invoices\" & strInvID)
                                 Fromfile.Delete()
                                 Fromfile = New FileInfo(gs_InvoiceDir & "\Saved Invoices\" & strInvID & ".rpt")
@@ -1102,14 +1102,14 @@ ErrHandler:
             Dim rsTemp As OleDbDataReader
 
 
-            strReportName = objRptDoc.FileName.Substring(objRptDoc.FileName.LastIndexOf("\") + 1)
+            strReportName = objRptDoc.FileName.Substring(objRptDoc.FileName.LastIndexOf(Path.DirectorySeparatorChar) + 1)
 
             If pFormat = "PDF" Then
-                strFileName = objRptDoc.FileName.Substring(objRptDoc.FileName.LastIndexOf("\") + 1, objRptDoc.FileName.LastIndexOf(".") - 1 - objRptDoc.FileName.LastIndexOf("\")) & ".pdf"
+                strFileName = objRptDoc.FileName.Substring(objRptDoc.FileName.LastIndexOf(Path.DirectorySeparatorChar) + 1, objRptDoc.FileName.LastIndexOf(".") - 1 - objRptDoc.FileName.LastIndexOf(Path.DirectorySeparatorChar)) & ".pdf"
             ElseIf pFormat = "EXCEL" Then
-                strFileName = objRptDoc.FileName.Substring(objRptDoc.FileName.LastIndexOf("\") + 1, objRptDoc.FileName.LastIndexOf(".") - 1 - objRptDoc.FileName.LastIndexOf("\")) & ".xls"
+                strFileName = objRptDoc.FileName.Substring(objRptDoc.FileName.LastIndexOf(Path.DirectorySeparatorChar) + 1, objRptDoc.FileName.LastIndexOf(".") - 1 - objRptDoc.FileName.LastIndexOf(Path.DirectorySeparatorChar)) & ".xls"
             Else
-                strFileName = objRptDoc.FileName.Substring(objRptDoc.FileName.LastIndexOf("\") + 1, objRptDoc.FileName.LastIndexOf(".") - 1 - objRptDoc.FileName.LastIndexOf("\")) & ".doc"
+                strFileName = objRptDoc.FileName.Substring(objRptDoc.FileName.LastIndexOf(Path.DirectorySeparatorChar) + 1, objRptDoc.FileName.LastIndexOf(".") - 1 - objRptDoc.FileName.LastIndexOf(Path.DirectorySeparatorChar)) & ".doc"
             End If
 
             Dim fEmail As New frmGlobalEmail(strFileName)
@@ -1353,7 +1353,7 @@ ErrHandler:
                 ' For reports, the project check works on bare file names. "Project\X.rpt" becomes
                 ' "X.rpt", and the new value is stored without the Saved Reports folder. Invoices
                 ' keep the "Saved Invoices\" prefix.
-                pTemplateName = pTemplateName.Substring(pTemplateName.LastIndexOf("\") + 1)
+                pTemplateName = pTemplateName.Substring(pTemplateName.LastIndexOf(Path.DirectorySeparatorChar) + 1)
                 pNewTemplateName = pNewTemplateName.Substring(pNewTemplateName.LastIndexOf("\") + 1)
 
             End If

@@ -49,12 +49,14 @@ Module mdlGProc
     End Sub
 
     ''' <summary>
-    ''' The first value the query returns, "" for no row or a null; Nothing means cnGlobal.
+    ''' The first value the query returns, "" for no row or a null, a GUID as its text; Nothing means
+    ''' cnGlobal.
     ''' </summary>
     Public Function gf_ExecuteQueryScalar(ByVal pString As String, ByVal BQConn As OleDbConnection) As String
         If pString.Trim = "" Then Return ""
         Using pItemCommand As New OleDbCommand(pString, If(BQConn, cnGlobal))
-            Return pItemCommand.ExecuteScalar() & ""
+            Dim oValue As Object = pItemCommand.ExecuteScalar()
+            Return If(TypeOf oValue Is Guid, oValue.ToString(), oValue & "")
         End Using
     End Function
 

@@ -7,6 +7,9 @@ using System.Drawing.Printing;
 using System.Globalization;
 using System.IO;
 using System.Linq;
+using System.Net.Mail;
+using System.Text;
+using System.Text.RegularExpressions;
 using CrystalDecisions.ReportAppServer.ClientDoc;
 using CrystalDecisions.ReportAppServer.DataDefModel;
 using CrystalDecisions.Shared;
@@ -35,6 +38,7 @@ namespace CrystalDecisions.CrystalReports.Engine
         public ReportDefinition ReportDefinition => new ReportDefinition(Objects);
         public Subreports Subreports => SubreportList;
         public ISCDReportClientDocument ReportClientDocument => new ISCDReportClientDocument(this);
+        public ExportOptions ExportOptions { get; } = new ExportOptions();
 
         internal static string Local(string path) => Path.DirectorySeparatorChar == '/' ? path.Replace('\\', '/') : path;
 
@@ -126,11 +130,36 @@ namespace CrystalDecisions.CrystalReports.Engine
             yield return "Sort fields:" + (DataDefinition.SortFields.Count == 0 ? " (none)" : "");
             foreach (var s in DataDefinition.SortFields)
                 yield return "    " + s.Field.FormulaName + (s.SortDirection == SortDirection.DescendingOrder ? " descending" : " ascending");
+            if (!isSubreport)
+                yield return "Page setup: " + PrintOptions;
+        }
+
+        /// <summary>
+        /// The text with each field "{Table.Field}" in it replaced by the value the record selection formula gives that
+        /// field (compared with =, &gt;= or IN [...], the first value; or IN a parameter, its first value); null when a
+        /// field has none. A placeholder report holds no data: this is the one group its formula picks.
+        /// </summary>
+        internal string WithFormulaValues(string text)
+        {
+            if (text == null)
+                return null;
+            bool all = true;
+            string formula = DataDefinition.RecordSelectionFormula ?? "";
+            string result = Regex.Replace(text, @"\{\w+\.\w+\}", f =>
+            {
+                var m = Regex.Match(formula, Regex.Escape(f.Value) + @"\s*(?:=|>=|in\s*\[)\s*'([^']*)'", RegexOptions.IgnoreCase);
+                var p = Regex.Match(formula, Regex.Escape(f.Value) + @"\s*in\s*\{\?(\w+)\}", RegexOptions.IgnoreCase);
+                var param = p.Success ? ParameterFields.FirstOrDefault(x => x.Name.Equals(p.Groups[1].Value, StringComparison.OrdinalIgnoreCase)) : null;
+                string value = m.Success ? m.Groups[1].Value : (param?.CurrentValue as Array)?.Cast<object>().Select(Convert.ToString).FirstOrDefault();
+                all &= value != null;
+                return value ?? f.Value;
+            });
+            return all ? result : null;
         }
 
         /// <summary>The same lines, then the objects' texts and each subreport's lines: what export writes and print prints.</summary>
         IEnumerable<string> AllContent() => Content().Concat(new[] { "" }).Concat(Objects.SelectMany(o => o is TextObject t
-            ? new[] { t.Text } : new[] { "[Subreport " + o.Name + "]" }.Concat(SubreportList[o.Name].AllContent().Select(l => "    " + l))));
+            ? new[] { WithFormulaValues(t.Text) ?? t.Text } : new[] { "[Subreport " + o.Name + "]" }.Concat(SubreportList[o.Name].AllContent().Select(l => "    " + l))));
 
         /// <summary>Gives a parameter its value for this run; an unknown name fails as the engine does.</summary>
         public void SetParameterValue(string name, object val)
@@ -143,6 +172,32 @@ namespace CrystalDecisions.CrystalReports.Engine
 
         /// <summary>Writes the report's content as plain text to the file named, whatever the format.</summary>
         public void ExportToDisk(ExportFormatType formatType, string fileName) => File.WriteAllLines(Local(fileName), AllContent());
+
+        /// <summary>
+        /// Exports as ExportOptions say. The mail destination is plain: the message, with the report's content attached
+        /// as a file named after the report in the format's extension, is left as a .eml file in the local outbox
+        /// (Outbox under the user's local application data).
+        /// </summary>
+        public void Export()
+        {
+            var mail = ExportOptions.DestinationOptions as MicrosoftMailDestinationOptions;
+            if (ExportOptions.ExportDestinationType != ExportDestinationType.MicrosoftMail || mail == null)
+                throw new ArgumentException("Export destination not supported: " + ExportOptions.ExportDestinationType);
+            string ext = ExportOptions.ExportFormatType == ExportFormatType.Excel ? ".xls" : ExportOptions.ExportFormatType == ExportFormatType.WordForWindows ? ".doc" : ".pdf";
+            string outbox = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "Outbox");
+            Directory.CreateDirectory(outbox);
+            var body = new MemoryStream(Encoding.UTF8.GetBytes(string.Join(Environment.NewLine, AllContent())));
+            using (var message = new MailMessage { From = new MailAddress(Environment.UserName + "@localhost"), Subject = mail.MailSubject ?? "", Body = mail.MailMessage ?? "" })
+            using (var client = new SmtpClient { DeliveryMethod = SmtpDeliveryMethod.SpecifiedPickupDirectory, PickupDirectoryLocation = outbox })
+            {
+                foreach (var to in (mail.MailToList ?? "").Split(';').Where(a => a.Trim().Length > 0))
+                    message.To.Add(to.Trim());
+                foreach (var cc in (mail.MailCCList ?? "").Split(';').Where(a => a.Trim().Length > 0))
+                    message.CC.Add(cc.Trim());
+                message.Attachments.Add(new Attachment(body, Path.GetFileNameWithoutExtension(Local(FileName)) + ext));
+                client.Send(message);
+            }
+        }
 
         /// <summary>Prints the report's content on PrintOptions' printer (the default one when empty); all pages.</summary>
         public void PrintToPrinter(int nCopies, bool collated, int startPageN, int endPageN)
@@ -247,6 +302,9 @@ namespace CrystalDecisions.CrystalReports.Engine
             landscape = page.Landscape;
             margins = (Margins)page.Margins.Clone();
         }
+
+        public override string ToString() => (PrinterName.Length == 0 ? "default printer" : PrinterName) + ", " + (landscape ? "landscape" : "portrait")
+            + ", margins " + margins.Left + " " + margins.Right + " " + margins.Top + " " + margins.Bottom;
     }
 
     public class ReportDefinition
@@ -256,7 +314,12 @@ namespace CrystalDecisions.CrystalReports.Engine
         public ReportObjects ReportObjects { get; }
     }
 
-    public class ReportObjects : List<ReportObject> { }
+    public class ReportObjects : List<ReportObject>
+    {
+        /// <summary>The object of that name.</summary>
+        public ReportObject this[string name] => Find(o => string.Equals(o.Name, name, StringComparison.OrdinalIgnoreCase))
+            ?? throw new ArgumentException("Invalid report object name: " + name);
+    }
 
     public class Subreports : Dictionary<string, ReportDocument>
     {
@@ -285,12 +348,13 @@ namespace CrystalDecisions.CrystalReports.Engine
             Group = group;
         }
 
-        internal string Text { get; }
+        public string Text { get; set; }
         internal string Group { get; }
         public Font Font { get; private set; }
         public Color Color { get; set; }
 
-        public void ApplyFont(Font font) => Font = font;
+        /// <summary>Gives the object that font: a copy of it, as the engine keeps the font's attributes, not the object.</summary>
+        public void ApplyFont(Font font) => Font = (Font)font.Clone();
     }
 
     public class SubreportObject : ReportObject

@@ -13,6 +13,22 @@ namespace CrystalDecisions.Shared
     /// <summary>A report's parameters, in the order its file lists them.</summary>
     public class ParameterFields : List<ParameterFieldClass> { }
 
-    /// <summary>The mail destination of an export; the code only creates it.</summary>
-    public class MicrosoftMailDestinationOptions { }
+    public enum ExportDestinationType { NoDestination = 0, MicrosoftMail = 2 }
+
+    /// <summary>Where and in which format ReportDocument.Export writes the report.</summary>
+    public class ExportOptions
+    {
+        public ExportDestinationType ExportDestinationType { get; set; }
+        public ExportFormatType ExportFormatType { get; set; }
+        public object DestinationOptions { get; set; }
+    }
+
+    /// <summary>The mail destination of an export: addressees (';' between them), subject and message.</summary>
+    public class MicrosoftMailDestinationOptions
+    {
+        public string MailToList { get; set; }
+        public string MailCCList { get; set; }
+        public string MailSubject { get; set; }
+        public string MailMessage { get; set; }
+    }
 }

@@ -77,7 +77,7 @@ namespace CrystalDecisions.Windows.Forms
 
         internal void OnPageClick(PageView view, ReportObject item, int clicks)
         {
-            var info = new ObjectInfo(item);
+            var info = new ObjectInfo(item, view.Report);
             (clicks > 1 ? DoubleClickPage : ClickPage)?.Invoke(this, new PageMouseEventArgs(info));
             if (clicks > 1 && EnableDrillDown && item is SubreportObject sub)
             {
@@ -117,7 +117,7 @@ namespace CrystalDecisions.Windows.Forms
             var label = new Label
             {
                 AutoSize = true,
-                Text = text?.Text ?? "[Subreport " + item.Name + "]",
+                Text = text == null ? "[Subreport " + item.Name + "]" : Report.WithFormulaValues(text.Text) ?? text.Text,
                 Font = text?.Font ?? new Font("Arial", 10, FontStyle.Underline),
                 ForeColor = text?.Color ?? Color.Blue,
             };
@@ -145,15 +145,18 @@ namespace CrystalDecisions.Windows.Forms
         public bool IsDrilldownDocument => false;
     }
 
-    /// <summary>The object clicked; ObjectType is 100 plus its ReportObjectKind (102 a text object).</summary>
+    /// <summary>
+    /// The object clicked; ObjectType is 100 plus its ReportObjectKind (102 a text object). Its text and group path
+    /// show the values the record selection formula gives the fields they name; a path with a field it gives none is null.
+    /// </summary>
     public class ObjectInfo
     {
-        internal ObjectInfo(ReportObject item)
+        internal ObjectInfo(ReportObject item, ReportDocument report)
         {
             Name = item.Name;
             ObjectType = 100 + (int)item.Kind;
-            Text = (item as TextObject)?.Text;
-            GroupNamePath = (item as TextObject)?.Group;
+            Text = item is TextObject t ? report.WithFormulaValues(t.Text) ?? t.Text : null;
+            GroupNamePath = report.WithFormulaValues((item as TextObject)?.Group);
         }
 
         public string Name { get; }
