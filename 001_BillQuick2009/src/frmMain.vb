@@ -56,6 +56,14 @@ Public Class frmMain
                 Me.Close()
             Case "mnuReportsOpen"
                 fp_ShowReports("")
+            Case "mnuStatements"
+                ' The screen checks the user's right to statements itself and clears proceed when denied.
+                Dim bProceed As Boolean = True
+                Dim fStatements As New frmStatements(bProceed)
+                If bProceed Then
+                    fStatements.MdiParent = Me
+                    fStatements.Show()
+                End If
             Case "mnuGlobalSettings"
                 ' Global Settings need the Settings menu's right and its Global Settings right.
                 If gb_SecurityOn And Not gs_UserID.ToUpper = "SUPERVISOR" Then
@@ -325,6 +333,13 @@ Public Class frmMain
         MemorizedMenuShared.SharedProps.Caption = "&Memorized Reports"
         Me.MainMenu.Tools.AddRange(New ToolBase() {ReportsMenuShared, ReportsOpenShared, MemorizedMenuShared})
         UltraToolbar2.NonInheritedTools.Add(ReportsMenu)
+        '
+        'mnuStatements: Reports > Statements...
+        '
+        Dim StatementsShared As New ButtonTool("mnuStatements")
+        StatementsShared.SharedProps.Caption = "&Statements..."
+        ReportsMenuShared.Tools.Add(New ButtonTool("mnuStatements"))
+        Me.MainMenu.Tools.Add(StatementsShared)
         '
         'mnuRecords: file links and batch change
         '

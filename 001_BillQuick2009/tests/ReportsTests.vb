@@ -42,12 +42,12 @@ Public Class ReportsTests
         Directory.Delete(dir, True)
     End Sub
 
-    Private Shared Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
+    Friend Shared Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
     End Function
 
     ''' <summary>Runs Action while each dialog it opens is answered: the name dialog with Name, a message with the button Answer.</summary>
-    Private Shared Sub Answering(ByVal Action As Action, Optional ByVal Name As String = "", Optional ByVal Answer As String = "OK")
+    Friend Shared Sub Answering(ByVal Action As Action, Optional ByVal Name As String = "", Optional ByVal Answer As String = "OK")
         Dim tmr As New Timer With {.Interval = 100}
         Dim answered As New HashSet(Of Form)
         AddHandler tmr.Tick, Sub()
