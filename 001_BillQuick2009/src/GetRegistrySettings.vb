@@ -50,14 +50,14 @@ Module GetRegistrySettings
     ''' The value of ValueName under HKCU\SubKey, or "" when it is missing.
     ''' </summary>
     Public Function gf_GetfromReg(ByVal SubKey As String, ByVal ValueName As String) As String
-        Using rkRoot As RegistryKey = Registry.CurrentUser.OpenSubKey(SubKey)
+        Using rkRoot As RegistryKey = Registry.CurrentUser.OpenSubKey(fp_RegKey(SubKey))
             If rkRoot Is Nothing Then Return ""
             Return CStr(rkRoot.GetValue(ValueName, ""))
         End Using
     End Function
 
     Public Sub gp_WritetoReg(ByRef BufferString As String, ByRef TheKey As String, ByRef TheKeyValue As String)
-        Using RegCheck As RegistryKey = Registry.CurrentUser.CreateSubKey(BufferString)
+        Using RegCheck As RegistryKey = Registry.CurrentUser.CreateSubKey(fp_RegKey(BufferString))
             RegCheck.SetValue(TheKey, TheKeyValue)
         End Using
     End Sub
@@ -75,6 +75,14 @@ Module GetRegistrySettings
     Private Function fp_RegPath(ByVal AppName As String, ByVal SectionName As String) As String
         fp_RegPath = RegRoot & "\" & AppName
         If Trim$(SectionName) <> "" Then fp_RegPath &= "\" & Trim$(SectionName)
+    End Function
+
+    ''' <summary>
+    ''' The key as the program keeps it: a key under SOFTWARE\BQE (where the SQL database dialog writes the
+    ''' connection) is the same key under SOFTWARE\BRINOMEX, which start-up reads.
+    ''' </summary>
+    Private Function fp_RegKey(ByVal SubKey As String) As String
+        Return Text.RegularExpressions.Regex.Replace(SubKey, "^SOFTWARE\\BQE\\", RegRoot & "\", Text.RegularExpressions.RegexOptions.IgnoreCase).TrimEnd("\"c)
     End Function
 
 End Module

@@ -53,6 +53,10 @@ Public Class frmMain
         Select Case e.Tool.Key
             Case "mnuExit"
                 Me.Close()
+            Case "mnuNewSSDB", "mnuOpenSSDB", "mnuNewMSDEDB", "mnuOpenMSDEDB", "mnuUpAccToSS"
+                If gf_OpenSQLDatabase(If(e.Tool.Key.Contains("MSDE"), "MSDE", "SQL"), e.Tool.Key.StartsWith("mnuOpen"), e.Tool.Key = "mnuUpAccToSS") Then
+                    gp_FinalSettings(Nothing)
+                End If
         End Select
     End Sub
 

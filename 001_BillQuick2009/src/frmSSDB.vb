@@ -312,7 +312,7 @@ Public Class frmSSDB
 
                     ' This strips the file name from the executable path, so the converter is
                     ' expected to sit in the same folder as the running program.
-                    BinLoc = Application.ExecutablePath.Substring(0, Application.ExecutablePath.LastIndexOf("\"))
+                    BinLoc = Application.ExecutablePath.Substring(0, Application.ExecutablePath.LastIndexOf(IO.Path.DirectorySeparatorChar))
                     myBQUpdate = Process.Start(BinLoc & "\BQConvert100.exe")
                     ' This blocks the dialog's thread until the converter exits. ConversionResult
                     ' must not be read before that.

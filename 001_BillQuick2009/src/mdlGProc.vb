@@ -118,12 +118,12 @@ Module mdlGProc
                                        ByRef SAPassword As String, ByRef ErrorText As String, ByRef RegistryKey As String) As Integer
         RegistryKey = "BQ100"
         gs_DBDir = gf_GetfromReg(ConnectionKey, "DataSource")
-        SAPassword = gf_GetfromReg(ConnectionKey, "SQLsaPwd")
+        SAPassword = DoDecrypt(gf_GetfromReg(ConnectionKey, "SQLsaPwd"))
         If gs_DBDir = "" Then Return 5002
         If gf_GetfromReg(ConnectionKey, "DataProvider") = "SQL" Then
             gs_InitialCatalog = gf_GetfromReg(ConnectionKey, "InitialCatalog")
-            ConnectString = "Provider=SQLOLEDB;Data Source=" & gs_DBDir & ";Initial Catalog=" & gs_InitialCatalog & _
-                            ";User ID=" & gf_GetfromReg(ConnectionKey, "SQLsaID") & ";Password=" & SAPassword
+            ConnectString = fp_SQLConnectString(gs_DBDir, gf_GetfromReg(ConnectionKey, "SQLsaID"), SAPassword, gs_InitialCatalog, _
+                                                gf_GetfromReg(ConnectionKey, "UseWinAuth"))
         Else
             ConnectString = fp_JetConnectString(gs_DBDir)
         End If
@@ -160,16 +160,28 @@ Module mdlGProc
     End Function
 
     ''' <summary>
-    ''' Lets the user open an existing database file or create a new one, until one opens. The
-    ''' choice is saved for the next start. Returns 0 once a database is open, 1 when the user quits.
+    ''' Lets the user open an existing database file or create a new one (or a SQL Server database, in the
+    ''' editions that have them), until one opens. The choice is saved for the next start. Returns 0 once a
+    ''' database is open, 1 when the user quits.
     ''' </summary>
     Public Function gf_IfNotValidDB(ByVal fSplash As frmSplash) As Integer
         Dim sFile As String
+        Dim iChoice As DialogResult
         If Not fSplash Is Nothing Then fSplash.Visible = False
         Do
-            Select Case MessageBox.Show("Choose the database to work with." & vbCrLf & vbCrLf & _
-                                        "Yes: open an existing database" & vbCrLf & "No: create a new database" & vbCrLf & "Cancel: exit", _
-                                        My.Resources.ApplicationName, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
+            iChoice = MessageBox.Show("Choose the database to work with." & vbCrLf & vbCrLf & _
+                                      "Yes: open an existing database" & vbCrLf & "No: create a new database" & vbCrLf & "Cancel: exit", _
+                                      My.Resources.ApplicationName, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
+            ' The editions whose SQL database commands gp_SecurityCheck enables may keep it on a SQL Server.
+            If iChoice <> DialogResult.Cancel AndAlso (gs_ProdFlavor = "ENT" Or gs_ProdFlavor = "PRO") AndAlso _
+               MessageBox.Show("Keep the database on a SQL Server?", My.Resources.ApplicationName, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+                If gf_OpenSQLDatabase(If(gs_ProdFlavor = "ENT", "SQL", "MSDE"), iChoice = DialogResult.Yes, False) Then
+                    If Not fSplash Is Nothing Then fSplash.Visible = True
+                    Return 0
+                End If
+                Continue Do
+            End If
+            Select Case iChoice
                 Case DialogResult.Yes
                     sFile = fp_AskFile(New OpenFileDialog)
                 Case DialogResult.No
@@ -205,10 +217,17 @@ Module mdlGProc
         File.Create(FileName).Close()
         Using cn As New OleDbConnection(fp_JetConnectString(FileName))
             cn.Open()
-            For Each sStatement As String In Text.RegularExpressions.Regex.Split(File.ReadAllText(Path.Combine(AppPath, "Database", "BillQuick.sql")), ";\s*$", Text.RegularExpressions.RegexOptions.Multiline)
-                If sStatement.Trim <> "" Then gf_ExecuteQuery(sStatement, cn)
-            Next
+            gp_CreateTables(cn)
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' Runs the schema that ships with the program on an empty database.
+    ''' </summary>
+    Public Sub gp_CreateTables(ByVal cn As OleDbConnection)
+        For Each sStatement As String In Text.RegularExpressions.Regex.Split(File.ReadAllText(Path.Combine(AppPath, "Database", "BillQuick.sql")), ";\s*$", Text.RegularExpressions.RegexOptions.Multiline)
+            If sStatement.Trim <> "" Then gf_ExecuteQuery(sStatement, cn)
+        Next
     End Sub
 
     Private Function fp_JetConnectString(ByVal FileName As String) As String
@@ -398,6 +417,183 @@ Module mdlGProc
                 End If
             End Using
         End Using
+    End Sub
+
+#End Region
+
+#Region "SQL Server databases"
+
+    ''' <summary>
+    ''' The number of open connections besides cnGlobal.
+    ''' </summary>
+    Public Num_of_open_Cn As Integer
+
+    ''' <summary>
+    ''' The counterpart of DoDecrypt: the text is kept as it is.
+    ''' </summary>
+    Public Function DoEncrypt(ByVal PlainText As String) As String
+        Return PlainText
+    End Function
+
+    ''' <summary>
+    ''' The kind of SQL Server a connection reaches, by its edition: "EXPRESS", "MSDE" (the desktop engine) or "SQL".
+    ''' </summary>
+    Public Function gf_GetSQLFlavor(ByVal cn As OleDbConnection) As String
+        Dim sEdition As String = gf_ExecuteQueryScalar("SELECT SERVERPROPERTY('Edition')", cn).ToUpper
+        If sEdition.Contains("EXPRESS") Then Return "EXPRESS"
+        If sEdition.Contains("DESKTOP ENGINE") Then Return "MSDE"
+        Return "SQL"
+    End Function
+
+    ''' <summary>
+    ''' The connection string of a SQL Server catalog ("" for the server alone); WinAuth "1" is Windows authentication.
+    ''' </summary>
+    Private Function fp_SQLConnectString(ByVal ServerName As String, ByVal UserID As String, ByVal Password As String, _
+                                         ByVal Catalog As String, ByVal WinAuth As String) As String
+        fp_SQLConnectString = "Provider=SQLOLEDB;Data Source=" & ServerName & ";Initial Catalog=" & Catalog & ";"
+        If WinAuth = "1" Then Return fp_SQLConnectString & "Integrated Security = SSPI;"
+        Return fp_SQLConnectString & "User ID=" & UserID & ";Password=" & Password & ";"
+    End Function
+
+    ''' <summary>
+    ''' Creates the catalog DatabaseName on the server, holding the program's tables. Returns 0 when done, 880013
+    ''' without a name, 880003 when it exists, otherwise the error number with its text in Msg. The schema is the one
+    ''' of a new database file; Version and UseSQLDMO (the management library) change nothing here.
+    ''' </summary>
+    Public Function gf_CreateSQLDatabase(ByVal AppName As String, ByVal ServerName As String, ByVal UserID As String, ByVal Password As String, _
+                                         ByVal DatabaseName As String, ByRef Msg As String, ByVal AppStartPath As String, ByVal WinAuth As String, _
+                                         ByVal Version As Integer, ByVal UseSQLDMO As Integer) As Integer
+        Return fp_NewSQLDatabase(ServerName, UserID, Password, DatabaseName, WinAuth, Msg, "")
+    End Function
+
+    ''' <summary>
+    ''' Creates the catalog DatabaseName as gf_CreateSQLDatabase does, then fills its tables with the rows of the
+    ''' database of AccessConnectString. Returns the codes of gf_CreateSQLDatabase.
+    ''' </summary>
+    Public Function gf_upsizeSqlDatabase(ByVal AppName As String, ByVal ServerName As String, ByVal UserID As String, ByVal Password As String, _
+                                         ByVal DatabaseName As String, ByVal AccessConnectString As String, ByRef Msg As String, ByVal WinAuth As String) As Long
+        Return fp_NewSQLDatabase(ServerName, UserID, Password, DatabaseName, WinAuth, Msg, AccessConnectString)
+    End Function
+
+    Private Function fp_NewSQLDatabase(ByVal ServerName As String, ByVal UserID As String, ByVal Password As String, ByVal DatabaseName As String, _
+                                       ByVal WinAuth As String, ByRef Msg As String, ByVal SourceConnectString As String) As Integer
+        Msg = ""
+        If DatabaseName = "" Then
+            Msg = "No database name was given."
+            Return 880013
+        End If
+        Try
+            Using cn As New OleDbConnection(fp_SQLConnectString(ServerName, UserID, Password, "", WinAuth))
+                cn.Open()
+                For Each rw As DataRow In cn.GetOleDbSchemaTable(OleDbSchemaGuid.Catalogs, New Object() {Nothing}).Rows
+                    If String.Compare(rw("CATALOG_NAME"), DatabaseName, True) = 0 Then
+                        Msg = "The database " & DatabaseName & " already exists."
+                        Return 880003
+                    End If
+                Next
+                gf_ExecuteQuery("CREATE DATABASE [" & DatabaseName & "]", cn)
+            End Using
+            Using cn As New OleDbConnection(fp_SQLConnectString(ServerName, UserID, Password, DatabaseName, WinAuth))
+                cn.Open()
+                gp_CreateTables(cn)
+                If SourceConnectString <> "" Then fp_CopyRows(SourceConnectString, cn)
+            End Using
+        Catch ex As Exception
+            Msg = ex.Message
+            Return ex.HResult
+        End Try
+        Return 0
+    End Function
+
+    ''' <summary>
+    ''' Every table of the source database: its rows take the place of those the same table of cnTo holds.
+    ''' </summary>
+    Private Sub fp_CopyRows(ByVal SourceConnectString As String, ByVal cnTo As OleDbConnection)
+        Using cnFrom As New OleDbConnection(SourceConnectString)
+            cnFrom.Open()
+            For Each rwTable As DataRow In cnFrom.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, Nothing, "TABLE"}).Rows
+                Dim sTable As String = "[" & rwTable("TABLE_NAME") & "]"
+                gf_ExecuteQuery("DELETE FROM " & sTable, cnTo)
+                Using cmdFrom As New OleDbCommand("SELECT * FROM " & sTable, cnFrom), dr As OleDbDataReader = cmdFrom.ExecuteReader()
+                    Dim sColumns(dr.FieldCount - 1), sValues(dr.FieldCount - 1) As String
+                    For i As Integer = 0 To dr.FieldCount - 1
+                        sColumns(i) = "[" & dr.GetName(i) & "]"
+                        sValues(i) = "?"
+                    Next
+                    Using cmdTo As New OleDbCommand("INSERT INTO " & sTable & " (" & Join(sColumns, ", ") & ") VALUES (" & Join(sValues, ", ") & ")", cnTo)
+                        While dr.Read()
+                            cmdTo.Parameters.Clear()
+                            For i As Integer = 0 To dr.FieldCount - 1
+                                cmdTo.Parameters.AddWithValue(dr.GetName(i), dr(i))
+                            Next
+                            cmdTo.ExecuteNonQuery()
+                        End While
+                    End Using
+                End Using
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Creates the database role of the program's users when it is missing and lets it use every table, so that
+    ''' rights given on the server reach all of the program's data.
+    ''' </summary>
+    Public Sub gf_CreateSQLAccounts(ByVal cn As OleDbConnection)
+        gf_ExecuteQuery("IF NOT EXISTS (SELECT * FROM sys.database_principals WHERE name = 'BQUsers') CREATE ROLE BQUsers", cn)
+        For Each rw As DataRow In cn.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, Nothing, "TABLE"}).Rows
+            gf_ExecuteQuery("GRANT SELECT, INSERT, UPDATE, DELETE ON [" & rw("TABLE_NAME") & "] TO BQUsers", cn)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Shows the SQL database dialog to open (FromOpen), create or upsize the open database to (Upsize) a database of
+    ''' type DBType ("SQL" or "MSDE"). The database it gives is saved for the next start and cnGlobal opened on it:
+    ''' True. Otherwise cnGlobal is opened again on the database in use: False.
+    ''' </summary>
+    Public Function gf_OpenSQLDatabase(ByVal DBType As String, ByVal FromOpen As Boolean, ByVal Upsize As Boolean) As Boolean
+        Dim sOldConnect As String = gs_ConnectString
+        Dim sConnect As String = "", sPassword As String = "", sError As String = "", sKey As String = ""
+        If cnGlobal Is Nothing Then cnGlobal = New OleDbConnection
+        Using f As New frmSSDB
+            f.Type = DBType
+            f.fromOpen = FromOpen
+            f.upsize = Upsize
+            f.ShowDialog()
+            If f.success Then
+                ' Create and upsize save the database themselves (upsize all but the provider); open hands it back.
+                gp_WritetoReg(ConnectionKey, "DataProvider", "SQL")
+                If FromOpen Then
+                    gp_WritetoReg(ConnectionKey, "DataSource", f.ServerName)
+                    gp_WritetoReg(ConnectionKey, "InitialCatalog", f.DataFileNameName)
+                    gp_WritetoReg(ConnectionKey, "SQLsaID", f.UserName)
+                    gp_WritetoReg(ConnectionKey, "SQLsaPwd", DoEncrypt(f.Passwd))
+                    gp_WritetoReg(ConnectionKey, "UseWinAuth", f.chkUseWinAuth.CheckState)
+                End If
+                If GetDBConnectString("BQ100", AppPath, sConnect, sPassword, sError, sKey) = 0 AndAlso gf_AfterConnection60(Nothing, sPassword, sConnect) = 0 Then
+                    gs_DataProvider = "SQL"
+                    Return True
+                End If
+            End If
+        End Using
+        gs_ConnectString = sOldConnect
+        If gs_ConnectString <> "" Then gp_cnGlobal(True)
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Gives a tab control the look the program's screens share.
+    ''' </summary>
+    Public Sub gp_SetTabs(ByVal tc As Infragistics.Win.UltraWinTabControl.UltraTabControl)
+        tc.ViewStyle = Infragistics.Win.UltraWinTabControl.ViewStyle.Office2003
+    End Sub
+
+    ''' <summary>
+    ''' Applies the colour and font settings to a grid or drop-down: here the font size.
+    ''' </summary>
+    Public Sub gp_SetColorScheme(ByVal sender As Object, ByVal Header As Boolean, Optional ByVal RowSelectors As Boolean = False, _
+                                 Optional ByVal CardView As Boolean = False, Optional ByVal DropDown As Boolean = False, _
+                                 Optional ByVal FontSize As Single = 10, Optional ByVal Band As Integer = 0)
+        sender.Font = New Font(CType(sender, Control).Font.FontFamily, FontSize)
     End Sub
 
 #End Region

@@ -68,10 +68,13 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Private Shared ReadOnly CreateDatabase As New Regex("^\s*CREATE\s+DATABASE\s+\[?([^\];\s]+)\]?\s*;?\s*$", RegexOptions.IgnoreCase)
+        Private Shared ReadOnly Security As New Regex("^\s*(IF\s+NOT\s+EXISTS\s*\(.*\)\s*)?(CREATE\s+ROLE|GRANT)\b", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+        Private Shared ReadOnly ServerProperty As New Regex("SERVERPROPERTY\s*\(\s*'Edition'\s*\)", RegexOptions.IgnoreCase)
         Private Shared ReadOnly AlterColumn As New Regex("^\s*ALTER\s+TABLE\s+\[?(\w+)\]?\s+ALTER\s+COLUMN\s+\[?(\w+)\]?\s+[^;]+;?\s*$", RegexOptions.IgnoreCase)
 
         ''' <summary>The SQLite command for this text and these parameters. CREATE DATABASE (server connection) makes a
-        ''' catalog file; ALTER COLUMN keeps the column (SQLite types are not enforced), failing if it is missing.</summary>
+        ''' catalog file; ALTER COLUMN keeps the column (SQLite types are not enforced), failing if it is missing. Roles and
+        ''' rights (CREATE ROLE, GRANT) are accepted and not kept.</summary>
         Private Function Build() As SqliteCommand
             If Connection Is Nothing OrElse Connection.State <> ConnectionState.Open Then
                 Throw New InvalidOperationException("The command requires an open and available Connection.")
@@ -83,6 +86,8 @@ Namespace Global.System.Data.OleDb
                 SqliteConnection.CreateFile(Path.Combine(Connection.ServerFolder, m.Groups(1).Value & ".db"))
                 sql = "SELECT NULL WHERE 0"
             End If
+            If Security.IsMatch(sql) AndAlso Connection.ServerFolder IsNot Nothing Then sql = "SELECT NULL WHERE 0"
+            sql = ServerProperty.Replace(sql, "'" & Connection.Edition & "'")
             m = AlterColumn.Match(sql)
             If m.Success Then sql = "SELECT [" & m.Groups(2).Value & "] FROM [" & m.Groups(1).Value & "] WHERE 0"
             Dim cmd As New SqliteCommand(JetSql.Translate(sql, Connection), Connection.Sqlite)

@@ -8,7 +8,8 @@ Namespace Global.System.Data.OleDb
 
     ''' <summary>A Jet data source is a SQLite file at its path, which must exist as for Jet. A SQL Server catalog is the file
     ''' &lt;catalog&gt;.db in the folder &lt;BQ_SQLDATA&gt;/&lt;SERVER&gt; (BQ_SQLDATA defaults to ~/.local/share/BQ100/SQLServer);
-    ''' without a catalog the connection reaches the server only. Passwords are not checked.</summary>
+    ''' without a catalog the connection reaches the server only. Passwords are not checked, and the server keeps no logins,
+    ''' roles or rights. An instance named ...EXPRESS (SERVER\SQLEXPRESS) is an Express edition server.</summary>
     Public Class OleDbConnection
         Inherits DbConnection
 
@@ -64,6 +65,13 @@ Namespace Global.System.Data.OleDb
         Public Overrides ReadOnly Property ServerVersion As String
             Get
                 Return If(IsJet, "04.00.0000", "09.00.1399")
+            End Get
+        End Property
+
+        ''' <summary>What SERVERPROPERTY('Edition') answers.</summary>
+        Friend ReadOnly Property Edition As String
+            Get
+                Return If(DataSource.ToUpperInvariant().EndsWith("EXPRESS"), "Express Edition", "Standard Edition")
             End Get
         End Property
 

@@ -179,12 +179,28 @@ namespace Infragistics.Win.UltraWinGrid
             list.Font = Font;
             int columns = DisplayLayout.Bands.Count > 0 ? DisplayLayout.Bands[0].VisibleColumns.Sum(c => c.Width) + SystemInformation.VerticalScrollBarWidth + 2 : 0;
             list.Size = new Size(Math.Max(DropDownWidth > 0 ? DropDownWidth : Math.Max(Width, columns), 60), lines * (Font.Height + 6) + 4);
+            if (drop != null)
+            {
+                drop.Items.Clear();
+                drop.Dispose();
+            }
             drop = new ToolStripDropDown { Padding = Padding.Empty };
             drop.Items.Add(new ToolStripControlHost(list) { Padding = Padding.Empty, Margin = Padding.Empty, AutoSize = false, Size = list.Size });
             drop.Closed += (s, a) => { AfterCloseUp?.Invoke(this, EventArgs.Empty); box.Focus(); };
             drop.Show(this, new Point(0, Height));
             if (SelectedRow != null) list.ActiveRowScrollRegion.ScrollRowIntoView(SelectedRow);
             list.Focus();
+        }
+
+        /// <summary>The drop-down and its grid are no child controls, so they go with the combo here.</summary>
+        protected override void Dispose(bool disposing)
+        {
+            if (disposing)
+            {
+                drop?.Dispose();
+                list.Dispose();
+            }
+            base.Dispose(disposing);
         }
 
         protected override void OnLayout(LayoutEventArgs e)
