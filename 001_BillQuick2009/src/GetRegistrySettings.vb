@@ -63,14 +63,30 @@ Module GetRegistrySettings
     End Sub
 
     ''' <summary>
-    ''' The global setting Section &amp; Key from BQSTable, "" when it is not set.
+    ''' The global setting Section &amp; Key from BQSTable, "" when it is not set or no database is open yet (the
+    ''' SQL database dialog at start-up).
     ''' </summary>
     Public Function gf_GetSettings(ByVal SectionName As String, ByVal KeyName As String, ByVal ValueType As String) As Object
+        If cnGlobal Is Nothing OrElse cnGlobal.State <> ConnectionState.Open Then Return ""
         Using cmd As New OleDb.OleDbCommand("SELECT ParamValue FROM BQSTable WHERE ParamName = ?", cnGlobal)
             cmd.Parameters.AddWithValue("ParamName", SectionName & KeyName)
             Return cmd.ExecuteScalar() & ""
         End Using
     End Function
+
+    ''' <summary>
+    ''' Stores Value, as text, as the global setting Section &amp; Key in BQSTable.
+    ''' </summary>
+    Public Sub gf_WriteSettings(ByVal SectionName As String, ByVal KeyName As String, ByVal Value As Object)
+        Using cmd As New OleDb.OleDbCommand("UPDATE BQSTable SET ParamValue = ? WHERE ParamName = ?", cnGlobal)
+            cmd.Parameters.AddWithValue("ParamValue", Value & "")
+            cmd.Parameters.AddWithValue("ParamName", SectionName & KeyName)
+            If cmd.ExecuteNonQuery() = 0 Then
+                cmd.CommandText = "INSERT INTO BQSTable (ParamValue, ParamName) VALUES (?, ?)"
+                cmd.ExecuteNonQuery()
+            End If
+        End Using
+    End Sub
 
     Private Function fp_RegPath(ByVal AppName As String, ByVal SectionName As String) As String
         fp_RegPath = RegRoot & "\" & AppName

@@ -4,9 +4,6 @@ Imports Microsoft.Win32
 Imports Xunit
 Imports BillQuick2009
 
-' The tests share the program's globals (cnGlobal, the saved connection), so they run one at a time.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ''' <summary>
 ''' The SQL database dialog (frmSSDB): create, open and upsize on a SQL Server of the OleDb stand-in, and the errors it
 ''' handles.
