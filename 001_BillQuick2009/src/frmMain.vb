@@ -50,6 +50,7 @@ Public Class frmMain
 
     Private Sub MainMenu_ToolClick(ByVal sender As Object, ByVal e As ToolClickEventArgs) Handles MainMenu.ToolClick
         If fb_IgnoreToolClick Then Exit Sub
+        If e.Tool.Key.StartsWith("mnuMemorizedReport") Then fp_ShowReports(e.Tool.SharedProps.Caption)
         Select Case e.Tool.Key
             Case "mnuExit"
                 Me.Close()
@@ -57,6 +58,8 @@ Public Class frmMain
                 If gf_OpenSQLDatabase(If(e.Tool.Key.Contains("MSDE"), "MSDE", "SQL"), e.Tool.Key.StartsWith("mnuOpen"), e.Tool.Key = "mnuUpAccToSS") Then
                     gp_FinalSettings(Nothing)
                 End If
+            Case "mnuReportsOpen"
+                fp_ShowReports("")
             Case "mnuGlobalSettings"
                 ' Global Settings need the Settings menu's right and its Global Settings right.
                 If gb_SecurityOn And Not gs_UserID.ToUpper = "SUPERVISOR" Then
@@ -80,7 +83,49 @@ Public Class frmMain
                 mnuPhasedInv()
             Case "mnuPTSyncSettings"
                 BQPTIntegration100.BQPTMain.gp_ShowSyncSettings(gs_ConnectString, gs_DBDir, AppPath)
+            Case "mnuLinkFiles"
+                Dim fLinks As New frmFileAttachment
+                fLinks.MdiParent = Me
+                fLinks.Show()
+            Case "mnuBatchChangePO"
+                mnuBatchChange(frmPOVBBatchChng._OpenAs.PO, "")
+            Case "mnuBatchChangeVB"
+                mnuBatchChange(frmPOVBBatchChng._OpenAs.VB, "")
+            Case "mnuUnbilledTE"
+                Dim sVendor As String = fp_PickVendor()
+                If sVendor <> "" Then mnuBatchChange(frmPOVBBatchChng._OpenAs.UNBILLEDTE, sVendor)
         End Select
+    End Sub
+
+    ''' <summary>
+    ''' Opens Reports, with the memorized report of that name loaded when one is given. A user who
+    ''' may not read reports gets its message and nothing opens.
+    ''' </summary>
+    Private Sub fp_ShowReports(ByVal QueryName As String)
+        Try
+            With frmReports.DefInstance
+                .MdiParent = Me
+                .Show()
+                .BringToFront()
+                If QueryName <> "" Then .fp_LoadQuery(QueryName)
+            End With
+        Catch ex As CustomException
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Lists the memorized reports (table Query) under Reports, Memorized Reports.
+    ''' </summary>
+    Public Sub fp_AddMemorizedReports()
+        Dim mnuMemorized As PopupMenuTool = CType(MainMenu.Tools("mnuMemorizedReports"), PopupMenuTool)
+        mnuMemorized.Tools.Clear()
+        For Each drQuery As DataRow In gf_GetDataTable("SELECT QueryName FROM Query ORDER BY QueryName", cnGlobal).Rows
+            Dim sKey As String = "mnuMemorizedReport" & mnuMemorized.Tools.Count
+            If MainMenu.Tools(sKey) Is Nothing Then MainMenu.Tools.Add(New ButtonTool(sKey))
+            MainMenu.Tools(sKey).SharedProps.Caption = drQuery("QueryName") & ""
+            mnuMemorized.Tools.Add(New ButtonTool(sKey))
+        Next
+        mnuMemorized.SharedProps.Enabled = mnuMemorized.Tools.Count > 0
     End Sub
 
     ''' <summary>
@@ -103,6 +148,62 @@ Public Class frmMain
         fPhasedInv.MdiParent = Me
         fPhasedInv.Show()
     End Sub
+
+    ''' <summary>
+    ''' Shows the batch change dialog in that mode on the open database. What it returns is for the
+    ''' purchase order and vendor bill screens, which this program does not hold, so the status bar
+    ''' shows it.
+    ''' </summary>
+    Private Sub mnuBatchChange(ByVal OpenAs As frmPOVBBatchChng._OpenAs, ByVal Vendor As String)
+        Using fBatch As New frmPOVBBatchChng
+            fBatch.myConn = cnGlobal
+            fBatch.OpenFrom = OpenAs
+            fBatch.Vendor = Vendor
+            fBatch.ShowDialog(Me)
+            Dim sChosen As New List(Of String)
+            If OpenAs = frmPOVBBatchChng._OpenAs.UNBILLEDTE Then
+                If fBatch._TEIDsSelected & "" <> "" Then sChosen.Add("time entries: " & fBatch._TEIDsSelected.Split(","c).Length)
+                If fBatch._ELIDsSelected & "" <> "" Then sChosen.Add("expenses: " & fBatch._ELIDsSelected.Split(","c).Length)
+            ElseIf fBatch.bChg Then
+                If fBatch.sProjectChg <> "" Then sChosen.Add(gs_Project_CusLabels(0) & " " & fBatch.sProjectChg)
+                If fBatch.sitemChg <> "" Then sChosen.Add("item " & fBatch.sitemChg)
+                If fBatch.sDescChg <> "" Then sChosen.Add("description " & fBatch.sDescChg)
+                If fBatch.sUnitsChg <> 0 Then sChosen.Add("units " & fBatch.sUnitsChg)
+                If fBatch.sRateChg <> 0 Then sChosen.Add("rate " & fBatch.sRateChg)
+                If fBatch.sMemo <> "" Then sChosen.Add("memo")
+                If fBatch.bXtraChange Then sChosen.Add("extra work " & fBatch.bXtraValue)
+            End If
+            sbFrmMain.Items(0).Text = "Chosen: " & If(sChosen.Count = 0, "nothing", String.Join(", ", sChosen))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Lets the user pick a vendor (an employee marked IsSub) and returns its ID, "" when none.
+    ''' </summary>
+    Private Function fp_PickVendor() As String
+        Dim dsVendors As New DataSet
+        dsVendors.Tables.Add(gf_GetDataTable("SELECT EmployeeID, EmpLName, EmpFName FROM Employee WHERE IsSub = -1 ORDER BY EmployeeID;", cnGlobal))
+        dsVendors.Tables(0).TableName = "Vendors"
+        If dsVendors.Tables(0).Rows.Count = 0 Then
+            MessageBox.Show("There are no " & gs_Vendor_CusLabels(0) & "s in the file", My.Resources.ApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Return ""
+        End If
+        Using fPick As New frmClone
+            fPick.dataSource = dsVendors
+            fPick.tableSource = "Vendors"
+            fPick.errMessage = "Select " & gs_Vendor_CusLabels(0) & " ID from " & gs_Vendor_CusLabels(0) & " list"
+            fPick.dialogTop = Me.Top + Me.Height \ 3
+            fPick.dialogLeft = Me.Left + (Me.Width - fPick.Width) \ 2
+            fPick.lblClone.Text = gs_Vendor_CusLabels(0) & " :"
+            fPick.Text = "Select " & gs_Vendor_CusLabels(0)
+            fPick.TB.Tools("kOK").SharedProps.Caption = "&OK"
+            fPick.lblNew.Visible = False
+            fPick.txtCloneID.Visible = False
+            fPick.ShowDialog(Me)
+            If fPick.OKSelected Then Return fPick.selectedID
+        End Using
+        Return ""
+    End Function
 
     Public Sub mnuView(ByVal sender As Object, ByVal e As ToolClickEventArgs)
         MainMenu_ToolClick(sender, e)
@@ -215,6 +316,33 @@ Public Class frmMain
         SettingsMenu.Tools.AddRange(New ToolBase() {New ButtonTool("mnuGlobalSettings")})
         UltraToolbar2.NonInheritedTools.AddRange(New ToolBase() {New PopupMenuTool("mnuSettings")})
         Me.MainMenu.Tools.AddRange(New ToolBase() {GlobalSettings, SettingsMenu})
+        '
+        'mnuReports: Reports, and the memorized reports fp_AddMemorizedReports lists
+        '
+        Dim ReportsMenu As New PopupMenuTool("mnuReports")
+        Dim ReportsMenuShared As New PopupMenuTool("mnuReports")
+        Dim MemorizedMenuShared As New PopupMenuTool("mnuMemorizedReports")
+        Dim ReportsOpenShared As New ButtonTool("mnuReportsOpen")
+        ReportsMenuShared.SharedProps.Caption = "&Reports"
+        ReportsMenuShared.Tools.AddRange(New ToolBase() {New ButtonTool("mnuReportsOpen"), New PopupMenuTool("mnuMemorizedReports")})
+        ReportsOpenShared.SharedProps.Caption = "&Reports..."
+        MemorizedMenuShared.SharedProps.Caption = "&Memorized Reports"
+        Me.MainMenu.Tools.AddRange(New ToolBase() {ReportsMenuShared, ReportsOpenShared, MemorizedMenuShared})
+        UltraToolbar2.NonInheritedTools.Add(ReportsMenu)
+        '
+        'mnuRecords: file links and batch change
+        '
+        Dim RecordKeys As String() = {"mnuLinkFiles", "mnuBatchChangePO", "mnuBatchChangeVB", "mnuUnbilledTE"}
+        Dim RecordCaptions As String() = {"&Link Files...", "Batch Change (&Purchase Order)...", "Batch Change (&Vendor Bill)...", "&Unbilled Time and Expense..."}
+        Dim RecordsMenu As New PopupMenuTool("mnuRecords")
+        RecordsMenu.SharedProps.Caption = "&Records"
+        For i As Integer = 0 To RecordKeys.Length - 1
+            RecordsMenu.Tools.Add(New ButtonTool(RecordKeys(i)))
+            Me.MainMenu.Tools.Add(New ButtonTool(RecordKeys(i)))
+            Me.MainMenu.Tools(RecordKeys(i)).SharedProps.Caption = RecordCaptions(i)
+        Next
+        Me.MainMenu.Tools.Add(RecordsMenu)
+        UltraToolbar2.NonInheritedTools.Add(New PopupMenuTool("mnuRecords"))
         '
         '_frmMain_Toolbars_Dock_Area_Top
         '

@@ -130,6 +130,13 @@ namespace Infragistics.Win.UltraWinGrid
             var table = dataSource as DataTable ?? (dataSource as DataView)?.Table;
             if (dataSource is DataSet ds && ds.Tables.Count > 0)
                 table = ds.Tables[0];
+            if (dataSource is Array items)
+            {
+                // A list of plain values shows as one column of them.
+                table = new DataTable();
+                table.Columns.Add("Value", items.GetType().GetElementType());
+                foreach (var item in items) table.Rows.Add(item);
+            }
             if (table != null)
             {
                 view = dataSource as DataView ?? table.DefaultView;
