@@ -94,6 +94,17 @@ Public Class frmMain
             Case "mnuUnbilledTE"
                 Dim sVendor As String = fp_PickVendor()
                 If sVendor <> "" Then mnuBatchChange(frmPOVBBatchChng._OpenAs.UNBILLEDTE, sVendor)
+            Case "mnuImportExport"
+                Dim fImport As New prjImport.frmImportExport
+                fImport.gs_ConnectString = gs_ConnectString
+                fImport.MdiParent = Me
+                fImport.Show()
+            Case "mnuInitialSetup"
+                With BQInitialSetupWizard100.frmBQInitialSetupWizard.DefInstance
+                    .gs_ConnectString = gs_ConnectString
+                    ' Modeless: its Close disposes it first, which under Mono leaves a modal loop running.
+                    .LaunchMe(False)
+                End With
         End Select
     End Sub
 
@@ -343,6 +354,18 @@ Public Class frmMain
         Next
         Me.MainMenu.Tools.Add(RecordsMenu)
         UltraToolbar2.NonInheritedTools.Add(New PopupMenuTool("mnuRecords"))
+        '
+        'mnuTools: the record viewer and the initial setup checklist
+        '
+        Dim ImportExport As New ButtonTool("mnuImportExport")
+        Dim InitialSetup As New ButtonTool("mnuInitialSetup")
+        Dim ToolsMenu As New PopupMenuTool("mnuTools")
+        ImportExport.SharedProps.Caption = "&Import/Export..."
+        InitialSetup.SharedProps.Caption = "Initial &Setup Checklist..."
+        ToolsMenu.SharedProps.Caption = "&Tools"
+        ToolsMenu.Tools.AddRange(New ToolBase() {New ButtonTool("mnuImportExport"), New ButtonTool("mnuInitialSetup")})
+        UltraToolbar2.NonInheritedTools.AddRange(New ToolBase() {New PopupMenuTool("mnuTools")})
+        Me.MainMenu.Tools.AddRange(New ToolBase() {ImportExport, InitialSetup, ToolsMenu})
         '
         '_frmMain_Toolbars_Dock_Area_Top
         '

@@ -593,10 +593,13 @@ Module mdlGProc
     End Function
 
     ''' <summary>
-    ''' Gives a tab control the look the program's screens share.
+    ''' Gives a tab control the program's look: Office 2003 tabs over light blue pages (as the setup checklist's copy).
     ''' </summary>
     Public Sub gp_SetTabs(ByVal tc As Infragistics.Win.UltraWinTabControl.UltraTabControl)
         tc.ViewStyle = Infragistics.Win.UltraWinTabControl.ViewStyle.Office2003
+        For Each tab As Infragistics.Win.UltraWinTabControl.UltraTab In tc.Tabs
+            tab.TabPage.BackColor = Color.FromArgb(221, 236, 254)
+        Next
     End Sub
 
 #End Region
