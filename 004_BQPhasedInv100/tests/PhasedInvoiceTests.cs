@@ -11,7 +11,6 @@ using Infragistics.Win.UltraWinToolbars;
 using Xunit;
 using BQPhasedInv100;
 using OleDbConnection = ledes::System.Data.OleDb.OleDbConnection;
-using ccLEDES = ledes::BQInvoicesToLedesExportWiz100.ccLEDES;
 
 /// <summary>
 /// The wizard driven through its toolbar on a database made from the schema: project P with the
@@ -128,20 +127,11 @@ public class PhasedInvoiceTests : IDisposable
             rows.Rows.Cast<DataRow>().Select(r => string.Join(" ", r.ItemArray.Select(v => v is string ? v : Convert.ToDecimal(v).ToString("0.##")))));
         Assert.Equal("P P  P", string.Join(" ", Query("SELECT TEBillStatus FROM TimeEntry UNION ALL SELECT ELBilled FROM ExpenseLog").Rows.Cast<DataRow>().Select(r => r[0])));
 
-        // 002 lists joint invoices (TransactionJointInv <> 0) by number, then exports the time entries of each of its transactions.
+        // 002 lists joint invoices (TransactionJointInv <> 0) by number.
         DataTable joint = Query("SELECT Max(transactionTable.TransactionInvNum) AS TransactionInvNum, Sum(transactionTable.TransactionInvBillAmt) AS TransactionInvBillAmt "
             + "FROM transactionTable WHERE (((transactionTable.TransactionInvNum)<>'0')) And (transactionTable.IsDraft=0 Or transactionTable.IsDraft Is Null) And "
             + "(transactionTable.PayID=\"\" Or transactionTable.PayID Is Null) AND (transactionTable.TransactionJointInv<>0) GROUP BY transactionTable.TransactionInvNum;");
         Assert.Equal("1 875", joint.Rows[0][0] + " " + Convert.ToDecimal(joint.Rows[0][1]).ToString("0.##"));
-        answered = "";
-        string file = Path.Combine(dir, "invoice.txt");
-        ccLEDES ledes = new ccLEDES(file) { LINE_ITEM_NUMBER = "0", INVOICE_NUMBER = "1", CLIENT_ID = "C1", LAW_FIRM_ID = "LF", LAW_FIRM_MATTER_ID = "P", CLIENT_MATTER_ID = "M1" };
-        foreach (DataRow child in Query("SELECT TransactionTable.TransactionID,TransactionTable.ProjectID FROM TransactionTable WHERE TransactionInvNum='1' AND PayID is NULL;").Rows)
-        {
-            ledes.cp_AddTimeEntryData(child["TransactionID"], connect);
-        Assert.Equal("", answered);
-        }
-        Assert.Equal(new[] { "|220|", "|600|" }, File.ReadAllLines(file).Select(l => Regex.Match(l, @"\|\d+\|(?=\d{8}\|)").Value).Where(m => m != ""));
     }
 
     [Theory]

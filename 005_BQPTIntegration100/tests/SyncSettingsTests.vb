@@ -6,6 +6,9 @@ Imports BQPTIntegration100
 Imports BQPTIntegration100.BQSyncSettings
 Imports BQPTIntegration100.MakeConnections
 
+' The tests drive windows, which Mono's WinForms draws on one thread only, so they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' The sync settings window over a database made from the schema and a company of the accounting
 ''' program's stand-in (a folder of CSV lists under PEACHTREE_DATAPATH).
