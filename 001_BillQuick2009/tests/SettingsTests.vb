@@ -103,6 +103,21 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub ApplyButtons_ApproveEntriesAndSetProjectTaxes()
+        gf_ExecuteQuery("INSERT INTO Project (ProjectID) VALUES ('P1')", Nothing)
+        gf_ExecuteQuery("INSERT INTO TimeEntry (TEID, ProjectID, TEPosted) VALUES ('{1}', 'P1', 0)", Nothing)
+        Using fSettings As New frmSettings
+            Assert.Equal(1, fSettings.fp_PostAll(True))
+            fSettings.txtMET.Text = "5"
+            fSettings.txtMST.Text = "7.5"
+            Assert.Equal(1, fSettings.fp_ApplyTaxes())
+        End Using
+        Assert.Equal("-1", gf_ExecuteQueryScalar("SELECT TEPosted FROM TimeEntry", Nothing))
+        Assert.Equal(5.0, Val(gf_ExecuteQueryScalar("SELECT MainExpenseTax FROM Project", Nothing)))
+        Assert.Equal(7.5, Val(gf_ExecuteQueryScalar("SELECT MainServiceTax FROM Project", Nothing)))
+    End Sub
+
+    <Fact>
     Public Sub PasswordChange_NeedsTheOldOneAndGuardsTheFileFromThenOn()
         Dim oldConnect As String = gs_ConnectString
         Using fSettings As New frmSettings
