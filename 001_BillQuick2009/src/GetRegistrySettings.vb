@@ -50,22 +50,24 @@ Module GetRegistrySettings
     ''' The value of ValueName under HKCU\SubKey, or "" when it is missing.
     ''' </summary>
     Public Function gf_GetfromReg(ByVal SubKey As String, ByVal ValueName As String) As String
-        Using rkRoot As RegistryKey = Registry.CurrentUser.OpenSubKey(SubKey)
+        Using rkRoot As RegistryKey = Registry.CurrentUser.OpenSubKey(fp_RegKey(SubKey))
             If rkRoot Is Nothing Then Return ""
             Return CStr(rkRoot.GetValue(ValueName, ""))
         End Using
     End Function
 
     Public Sub gp_WritetoReg(ByRef BufferString As String, ByRef TheKey As String, ByRef TheKeyValue As String)
-        Using RegCheck As RegistryKey = Registry.CurrentUser.CreateSubKey(BufferString)
+        Using RegCheck As RegistryKey = Registry.CurrentUser.CreateSubKey(fp_RegKey(BufferString))
             RegCheck.SetValue(TheKey, TheKeyValue)
         End Using
     End Sub
 
     ''' <summary>
-    ''' The global setting Section &amp; Key from BQSTable, "" when it is not set.
+    ''' The global setting Section &amp; Key from BQSTable, "" when it is not set or no database is open yet (the
+    ''' SQL database dialog at start-up).
     ''' </summary>
     Public Function gf_GetSettings(ByVal SectionName As String, ByVal KeyName As String, ByVal ValueType As String) As Object
+        If cnGlobal Is Nothing OrElse cnGlobal.State <> ConnectionState.Open Then Return ""
         Using cmd As New OleDb.OleDbCommand("SELECT ParamValue FROM BQSTable WHERE ParamName = ?", cnGlobal)
             cmd.Parameters.AddWithValue("ParamName", SectionName & KeyName)
             Return cmd.ExecuteScalar() & ""
@@ -89,6 +91,14 @@ Module GetRegistrySettings
     Private Function fp_RegPath(ByVal AppName As String, ByVal SectionName As String) As String
         fp_RegPath = RegRoot & "\" & AppName
         If Trim$(SectionName) <> "" Then fp_RegPath &= "\" & Trim$(SectionName)
+    End Function
+
+    ''' <summary>
+    ''' The key as the program keeps it: a key under SOFTWARE\BQE (where the SQL database dialog writes the
+    ''' connection) is the same key under SOFTWARE\BRINOMEX, which start-up reads.
+    ''' </summary>
+    Private Function fp_RegKey(ByVal SubKey As String) As String
+        Return Text.RegularExpressions.Regex.Replace(SubKey, "^SOFTWARE\\BQE\\", RegRoot & "\", Text.RegularExpressions.RegexOptions.IgnoreCase).TrimEnd("\"c)
     End Function
 
 End Module
