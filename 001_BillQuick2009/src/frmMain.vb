@@ -54,8 +54,20 @@ Public Class frmMain
         Select Case e.Tool.Key
             Case "mnuExit"
                 Me.Close()
+            Case "mnuNewSSDB", "mnuOpenSSDB", "mnuNewMSDEDB", "mnuOpenMSDEDB", "mnuUpAccToSS"
+                If gf_OpenSQLDatabase(If(e.Tool.Key.Contains("MSDE"), "MSDE", "SQL"), e.Tool.Key.StartsWith("mnuOpen"), e.Tool.Key = "mnuUpAccToSS") Then
+                    gp_FinalSettings(Nothing)
+                End If
             Case "mnuReportsOpen"
                 fp_ShowReports("")
+            Case "mnuStatements"
+                ' The screen checks the user's right to statements itself and clears proceed when denied.
+                Dim bProceed As Boolean = True
+                Dim fStatements As New frmStatements(bProceed)
+                If bProceed Then
+                    fStatements.MdiParent = Me
+                    fStatements.Show()
+                End If
             Case "mnuGlobalSettings"
                 ' Global Settings need the Settings menu's right and its Global Settings right.
                 If gb_SecurityOn And Not gs_UserID.ToUpper = "SUPERVISOR" Then
@@ -336,6 +348,13 @@ Public Class frmMain
         MemorizedMenuShared.SharedProps.Caption = "&Memorized Reports"
         Me.MainMenu.Tools.AddRange(New ToolBase() {ReportsMenuShared, ReportsOpenShared, MemorizedMenuShared})
         UltraToolbar2.NonInheritedTools.Add(ReportsMenu)
+        '
+        'mnuStatements: Reports > Statements...
+        '
+        Dim StatementsShared As New ButtonTool("mnuStatements")
+        StatementsShared.SharedProps.Caption = "&Statements..."
+        ReportsMenuShared.Tools.Add(New ButtonTool("mnuStatements"))
+        Me.MainMenu.Tools.Add(StatementsShared)
         '
         'mnuRecords: file links and batch change
         '
