@@ -262,125 +262,50 @@ Public Class frmMain
         Me.components = New System.ComponentModel.Container
         Dim UltraToolbar1 As New UltraToolbar("Standard")
         Dim UltraToolbar2 As New UltraToolbar("MainMenu")
-        Dim ButtonTool1 As New ButtonTool("mnuExit")
-        Dim PopupMenuTool1 As New PopupMenuTool("mnuFile")
-        Dim PopupMenuTool2 As New PopupMenuTool("mnuFile")
-        Dim PopupMenuTool3 As New PopupMenuTool("mnuInvoice")
-        Dim PopupMenuTool4 As New PopupMenuTool("mnuInvoice")
-        Dim ButtonTool2 As New ButtonTool("mnuPhasedInv")
-        Dim ButtonTool3 As New ButtonTool("mnuPhasedInv")
-        Dim PopupMenuTool5 As New PopupMenuTool("mnuPeachtree")
-        Dim PopupMenuTool6 As New PopupMenuTool("mnuPeachtree")
-        Dim ButtonTool4 As New ButtonTool("mnuPTSyncSettings")
-        Dim ButtonTool5 As New ButtonTool("mnuPTSyncSettings")
-        Dim ToolKeys As String() = {"mnuNewSSDB", "mnuOpenSSDB", "mnuNewMSDEDB", "mnuOpenMSDEDB", "mnuNewOracleDB", "mnuOpenOracleDB", _
-                                    "mnuNewMYSQLDB", "mnuOpenMYSQLDB", "mnuUpAccToSS", "mnuExit"}
-        Dim ToolCaptions As String() = {"New SQL Server Database...", "Open SQL Server Database...", "New MSDE Database...", "Open MSDE Database...", _
-                                        "New Oracle Database...", "Open Oracle Database...", "New MySQL Database...", "Open MySQL Database...", _
-                                        "Upsize Access Database to SQL Server...", "E&xit"}
-        Dim MenuTools(ToolKeys.Length - 1) As ToolBase
-        Dim SharedTools(ToolKeys.Length) As ToolBase
+        Dim ReportsMenu As PopupMenuTool
+        Dim MemorizedMenu As New PopupMenuTool("mnuMemorizedReports")
         Me.MainMenu = New UltraToolbarsManager(Me.components)
         Me._frmMain_Toolbars_Dock_Area_Top = New UltraToolbarsDockArea
         Me.sbFrmMain = New System.Windows.Forms.StatusStrip
         CType(Me.MainMenu, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'MainMenu
+        'MainMenu: the Standard toolbar with Exit, and the menu bar
         '
         Me.MainMenu.DockWithinContainer = Me
-        For i As Integer = 0 To ToolKeys.Length - 1
-            MenuTools(i) = New ButtonTool(ToolKeys(i))
-            SharedTools(i) = New ButtonTool(ToolKeys(i))
-            SharedTools(i).SharedProps.Caption = ToolCaptions(i)
-        Next
-        MenuTools(ToolKeys.Length - 1).InstanceProps.IsFirstInGroup = True
-        PopupMenuTool2.SharedProps.Caption = "&File"
-        PopupMenuTool2.Tools.AddRange(MenuTools)
-        SharedTools(ToolKeys.Length) = PopupMenuTool2
         UltraToolbar1.DockedColumn = 0
         UltraToolbar1.DockedRow = 1
-        UltraToolbar1.NonInheritedTools.AddRange(New ToolBase() {ButtonTool1})
+        UltraToolbar1.NonInheritedTools.AddRange(New ToolBase() {New ButtonTool("mnuExit")})
         UltraToolbar1.Text = "Standard"
         UltraToolbar2.DockedColumn = 0
         UltraToolbar2.DockedRow = 0
-        UltraToolbar2.NonInheritedTools.AddRange(New ToolBase() {PopupMenuTool1})
         UltraToolbar2.Text = "Main Menu"
-        ButtonTool3.SharedProps.Caption = "&Phased Invoice Wizard..."
-        PopupMenuTool4.SharedProps.Caption = "&Invoice"
-        PopupMenuTool4.Tools.AddRange(New ToolBase() {ButtonTool2})
-        UltraToolbar2.NonInheritedTools.AddRange(New ToolBase() {PopupMenuTool3})
-        ButtonTool5.SharedProps.Caption = "Peachtree &Sync Settings..."
-        PopupMenuTool6.SharedProps.Caption = "&Peachtree"
-        PopupMenuTool6.Tools.AddRange(New ToolBase() {ButtonTool4})
-        UltraToolbar2.NonInheritedTools.AddRange(New ToolBase() {PopupMenuTool5})
         Me.MainMenu.Toolbars.AddRange(New UltraToolbar() {UltraToolbar1, UltraToolbar2})
-        Me.MainMenu.Tools.AddRange(SharedTools)
-        Me.MainMenu.Tools.AddRange(New ToolBase() {PopupMenuTool4, ButtonTool3})
-        Me.MainMenu.Tools.AddRange(New ToolBase() {PopupMenuTool6, ButtonTool5})
+        fp_AddMenu(UltraToolbar2, "mnuFile", "&File", _
+                   New String() {"mnuNewSSDB", "mnuOpenSSDB", "mnuNewMSDEDB", "mnuOpenMSDEDB", "mnuNewOracleDB", "mnuOpenOracleDB", _
+                                 "mnuNewMYSQLDB", "mnuOpenMYSQLDB", "mnuUpAccToSS", "mnuExit"}, _
+                   New String() {"New SQL Server Database...", "Open SQL Server Database...", "New MSDE Database...", "Open MSDE Database...", _
+                                 "New Oracle Database...", "Open Oracle Database...", "New MySQL Database...", "Open MySQL Database...", _
+                                 "Upsize Access Database to SQL Server...", "E&xit"}).Tools("mnuExit").InstanceProps.IsFirstInGroup = True
+        fp_AddMenu(UltraToolbar2, "mnuInvoice", "&Invoice", New String() {"mnuPhasedInv", "mnuLedesExport"}, _
+                   New String() {"&Phased Invoice Wizard...", "Export Invoices to &LEDES..."})
+        fp_AddMenu(UltraToolbar2, "mnuPeachtree", "&Peachtree", New String() {"mnuPTSyncSettings"}, New String() {"Peachtree &Sync Settings..."})
+        fp_AddMenu(UltraToolbar2, "mnuSettings", "&Settings", New String() {"mnuGlobalSettings"}, New String() {"&Global Settings..."})
         '
-        'mnuLedesExport: Invoice > Export Invoices to LEDES...
+        'mnuReports: Reports, the memorized reports fp_AddMemorizedReports lists, and Statements
         '
-        Dim LedesExport As New ButtonTool("mnuLedesExport")
-        LedesExport.SharedProps.Caption = "Export Invoices to &LEDES..."
-        PopupMenuTool4.Tools.AddRange(New ToolBase() {New ButtonTool("mnuLedesExport")})
-        Me.MainMenu.Tools.AddRange(New ToolBase() {LedesExport})
+        ReportsMenu = fp_AddMenu(UltraToolbar2, "mnuReports", "&Reports", New String() {"mnuReportsOpen", "mnuStatements"}, _
+                                 New String() {"&Reports...", "&Statements..."})
+        MemorizedMenu.SharedProps.Caption = "&Memorized Reports"
+        Me.MainMenu.Tools.Add(MemorizedMenu)
+        ReportsMenu.Tools.Insert(1, New PopupMenuTool("mnuMemorizedReports"))
         '
-        'mnuSettings: Global Settings
+        'mnuRecords: file links and batch change; mnuTools: the record viewer and the initial setup checklist
         '
-        Dim GlobalSettings As New ButtonTool("mnuGlobalSettings")
-        Dim SettingsMenu As New PopupMenuTool("mnuSettings")
-        GlobalSettings.SharedProps.Caption = "&Global Settings..."
-        SettingsMenu.SharedProps.Caption = "&Settings"
-        SettingsMenu.Tools.AddRange(New ToolBase() {New ButtonTool("mnuGlobalSettings")})
-        UltraToolbar2.NonInheritedTools.AddRange(New ToolBase() {New PopupMenuTool("mnuSettings")})
-        Me.MainMenu.Tools.AddRange(New ToolBase() {GlobalSettings, SettingsMenu})
-        '
-        'mnuReports: Reports, and the memorized reports fp_AddMemorizedReports lists
-        '
-        Dim ReportsMenu As New PopupMenuTool("mnuReports")
-        Dim ReportsMenuShared As New PopupMenuTool("mnuReports")
-        Dim MemorizedMenuShared As New PopupMenuTool("mnuMemorizedReports")
-        Dim ReportsOpenShared As New ButtonTool("mnuReportsOpen")
-        ReportsMenuShared.SharedProps.Caption = "&Reports"
-        ReportsMenuShared.Tools.AddRange(New ToolBase() {New ButtonTool("mnuReportsOpen"), New PopupMenuTool("mnuMemorizedReports")})
-        ReportsOpenShared.SharedProps.Caption = "&Reports..."
-        MemorizedMenuShared.SharedProps.Caption = "&Memorized Reports"
-        Me.MainMenu.Tools.AddRange(New ToolBase() {ReportsMenuShared, ReportsOpenShared, MemorizedMenuShared})
-        UltraToolbar2.NonInheritedTools.Add(ReportsMenu)
-        '
-        'mnuStatements: Reports > Statements...
-        '
-        Dim StatementsShared As New ButtonTool("mnuStatements")
-        StatementsShared.SharedProps.Caption = "&Statements..."
-        ReportsMenuShared.Tools.Add(New ButtonTool("mnuStatements"))
-        Me.MainMenu.Tools.Add(StatementsShared)
-        '
-        'mnuRecords: file links and batch change
-        '
-        Dim RecordKeys As String() = {"mnuLinkFiles", "mnuBatchChangePO", "mnuBatchChangeVB", "mnuUnbilledTE"}
-        Dim RecordCaptions As String() = {"&Link Files...", "Batch Change (&Purchase Order)...", "Batch Change (&Vendor Bill)...", "&Unbilled Time and Expense..."}
-        Dim RecordsMenu As New PopupMenuTool("mnuRecords")
-        RecordsMenu.SharedProps.Caption = "&Records"
-        For i As Integer = 0 To RecordKeys.Length - 1
-            RecordsMenu.Tools.Add(New ButtonTool(RecordKeys(i)))
-            Me.MainMenu.Tools.Add(New ButtonTool(RecordKeys(i)))
-            Me.MainMenu.Tools(RecordKeys(i)).SharedProps.Caption = RecordCaptions(i)
-        Next
-        Me.MainMenu.Tools.Add(RecordsMenu)
-        UltraToolbar2.NonInheritedTools.Add(New PopupMenuTool("mnuRecords"))
-        '
-        'mnuTools: the record viewer and the initial setup checklist
-        '
-        Dim ImportExport As New ButtonTool("mnuImportExport")
-        Dim InitialSetup As New ButtonTool("mnuInitialSetup")
-        Dim ToolsMenu As New PopupMenuTool("mnuTools")
-        ImportExport.SharedProps.Caption = "&Import/Export..."
-        InitialSetup.SharedProps.Caption = "Initial &Setup Checklist..."
-        ToolsMenu.SharedProps.Caption = "&Tools"
-        ToolsMenu.Tools.AddRange(New ToolBase() {New ButtonTool("mnuImportExport"), New ButtonTool("mnuInitialSetup")})
-        UltraToolbar2.NonInheritedTools.AddRange(New ToolBase() {New PopupMenuTool("mnuTools")})
-        Me.MainMenu.Tools.AddRange(New ToolBase() {ImportExport, InitialSetup, ToolsMenu})
+        fp_AddMenu(UltraToolbar2, "mnuRecords", "&Records", New String() {"mnuLinkFiles", "mnuBatchChangePO", "mnuBatchChangeVB", "mnuUnbilledTE"}, _
+                   New String() {"&Link Files...", "Batch Change (&Purchase Order)...", "Batch Change (&Vendor Bill)...", "&Unbilled Time and Expense..."})
+        fp_AddMenu(UltraToolbar2, "mnuTools", "&Tools", New String() {"mnuImportExport", "mnuInitialSetup"}, _
+                   New String() {"&Import/Export...", "Initial &Setup Checklist..."})
         '
         '_frmMain_Toolbars_Dock_Area_Top
         '
@@ -408,6 +333,24 @@ Public Class frmMain
         Me.ResumeLayout(False)
         Me.PerformLayout()
     End Sub
+
+    ''' <summary>
+    ''' Adds a menu to the menu bar with a command for each key, captioned as given, and returns it.
+    ''' </summary>
+    Private Function fp_AddMenu(ByVal MenuBar As UltraToolbar, ByVal MenuKey As String, ByVal MenuCaption As String, _
+                                ByVal ToolKeys As String(), ByVal ToolCaptions As String()) As PopupMenuTool
+        Dim mnuShared As New PopupMenuTool(MenuKey)
+        mnuShared.SharedProps.Caption = MenuCaption
+        Me.MainMenu.Tools.Add(mnuShared)
+        For i As Integer = 0 To ToolKeys.Length - 1
+            Dim toolShared As New ButtonTool(ToolKeys(i))
+            toolShared.SharedProps.Caption = ToolCaptions(i)
+            Me.MainMenu.Tools.Add(toolShared)
+            mnuShared.Tools.Add(New ButtonTool(ToolKeys(i)))
+        Next
+        MenuBar.NonInheritedTools.Add(New PopupMenuTool(MenuKey))
+        Return mnuShared
+    End Function
 
 #End Region
 
