@@ -462,8 +462,8 @@ Public Class frmPOVBBatchChng
         Me.MinimizeBox = False
         ' Fixed size without the memo and extra-work controls; the button group moves up into the
         ' space they leave. Equal minimum and maximum sizes stop resizing.
-        Me.Size = fp_Scaled(506, 206)
-        GroupBox1.Location = fp_Scaled(6, 100)
+        Me.Size = New Point(506, 206)
+        GroupBox1.Location = New Point(6, 100)
         chkChMemo.Visible = False
         Panel7.Visible = False
         chkSetXtra.Visible = False
@@ -481,27 +481,19 @@ Public Class frmPOVBBatchChng
         Me.MinimizeBox = False
         ' Taller fixed layout with the memo and extra-work controls shown. It restores the
         ' positions that the PO mode moves.
-        Me.Size = fp_Scaled(522, 395)
-        GroupBox1.Location = fp_Scaled(8, 285)
+        Me.Size = New Point(522, 395)
+        GroupBox1.Location = New Point(8, 285)
         chkChMemo.Visible = True
-        chkChMemo.Location = fp_Scaled(6, 101)
+        chkChMemo.Location = New Point(6, 101)
         Panel7.Visible = True
         chkSetXtra.Visible = True
         Panel3.Visible = True
-        Panel7.Location = fp_Scaled(6, 123)
+        Panel7.Location = New Point(6, 123)
         Me.MinimumSize = Me.Size
         Me.MaximumSize = Me.Size
         Call fp_fillProject()
         Call fp_fillItems()
     End Sub
-
-    ''' <summary>
-    ''' A place or size laid out for the designer's font (6 x 13), in the font the form has: where the
-    ''' system font is wider, as under Mono, the controls have grown with it.
-    ''' </summary>
-    Private Function fp_Scaled(ByVal x As Integer, ByVal y As Integer) As Point
-        Return New Point(x * CurrentAutoScaleDimensions.Width / 6, y * CurrentAutoScaleDimensions.Height / 13)
-    End Function
 
     Private Sub cmbItem_InitializeLayout(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles cmbItem.InitializeLayout
         With e.Layout.Bands(0)

@@ -608,6 +608,7 @@ Partial Class frmStatements
         '
         Me.cmbDateShortCuts.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.cmbDateShortCuts.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbDateShortCuts.ItemHeight = 13
         Me.cmbDateShortCuts.Location = New System.Drawing.Point(162, 77)
         Me.cmbDateShortCuts.MaxDropDownItems = 12
         Me.cmbDateShortCuts.Name = "cmbDateShortCuts"

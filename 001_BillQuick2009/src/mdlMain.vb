@@ -63,6 +63,8 @@ Module mdlMain
         Try
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
             System.Windows.Forms.Application.EnableVisualStyles()
+            ' An error no handler catches shows and the program goes on, as .NET's default does (Mono would end the program).
+            AddHandler System.Windows.Forms.Application.ThreadException, Sub(sender As Object, e As System.Threading.ThreadExceptionEventArgs) gp_ExceptionHandler(e.Exception)
             Dim lRet As Integer
             Dim sFile As String
             Dim fromState As Short

@@ -8,7 +8,7 @@ using Infragistics.Win.Misc;
 
 namespace Infragistics.Win.UltraWinToolbars
 {
-    /// <summary>How a tool shows: by default an image alone on toolbars when it has one, otherwise image and text.</summary>
+    /// <summary>How a tool shows: by default an image alone on toolbars when it has one that is not blank, otherwise its text (image and text in menus).</summary>
     public enum ToolDisplayStyle { DefaultForToolType, ImageAndText = 4, TextOnlyRight, ImageAndTextOnShared }
 
     public class AppearancesSmall
@@ -106,15 +106,32 @@ namespace Infragistics.Win.UltraWinToolbars
             }
             Infragistics.Win.Appearance app = (!inMenu ? sp.AppearancesSmall.AppearanceOnToolbar : null) ?? sp.AppearancesSmall.Appearance;
             item.Image = app?.Image as Image;
-            item.Text = sp.Caption ?? Key;
+            item.Text = string.IsNullOrEmpty(sp.Caption) ? Key : sp.Caption;
             ToolDisplayStyle style = sp.DisplayStyle != ToolDisplayStyle.DefaultForToolType ? sp.DisplayStyle : Manager?.ToolbarSettings.ToolDisplayStyle ?? ToolDisplayStyle.DefaultForToolType;
-            item.DisplayStyle = item.Image == null ? ToolStripItemDisplayStyle.Text
+            // A tool whose image is missing or a blank placeholder shows its text, so that it can be found.
+            item.DisplayStyle = item.Image == null || IsBlank(item.Image) ? ToolStripItemDisplayStyle.Text
                 : !inMenu && style == ToolDisplayStyle.DefaultForToolType ? ToolStripItemDisplayStyle.Image : ToolStripItemDisplayStyle.ImageAndText;
             if (item is ToolStripMenuItem mi && sp.Shortcut != Shortcut.None)
             {
                 mi.ShortcutKeyDisplayString = new KeysConverter().ConvertToString((Keys)sp.Shortcut);
                 mi.ShowShortcutKeys = true;
             }
+        }
+
+        /// <summary>True for an image of one colour throughout, as the program's placeholder art is.</summary>
+        private static bool IsBlank(Image image)
+        {
+            Bitmap bitmap = image as Bitmap;
+            if (bitmap == null) return false;
+            Color first = bitmap.GetPixel(0, 0);
+            for (int y = 0; y < bitmap.Height; y++)
+            {
+                for (int x = 0; x < bitmap.Width; x++)
+                {
+                    if (bitmap.GetPixel(x, y) != first) return false;
+                }
+            }
+            return true;
         }
 
         /// <summary>What a click on the tool's item does.</summary>
