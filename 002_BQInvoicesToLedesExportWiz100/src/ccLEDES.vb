@@ -620,7 +620,7 @@ Public Class ccLEDES
     ''' opened in append mode for every record. It is created if missing, and earlier content is
     ''' kept. Exceptions reach the caller's Catch. The function only ever returns True.
     ''' </summary>
-    Public Function Cf_WriteData() As Boolean
+    Public Overridable Function Cf_WriteData() As Boolean
         Call ConvertData()
         Call CreateWriter()
 

@@ -63,81 +63,99 @@ Public Class clsLEDES2KXML
             fp_Add(Me, "cl_id", ClientID)
             fp_Add(Me, "cl_lf_id", ClientID)
             fp_Add(Me, "cl_name", sName)
-            Dim dsCodes As New clsDatasetGridmapping
             For Each drInvoice As DataRow In Invoices
-                AppendChild(fp_Invoice(doc, drInvoice("Invoice"), ClientID, dsCodes))
+                AppendChild(fp_Invoice(doc, drInvoice("Invoice"), ClientID))
             Next
         End Sub
     End Class
 
     ''' <summary>
     ''' An invoice: its dates, the amount due (billed plus retainer applied) and a matter per project.
-    ''' Only the invoice's final, unpaid rows count, as in the wizard's invoice list.
+    ''' Only the invoice's final, unpaid rows count, as in the wizard's invoice list; the amount due and the
+    ''' description are those the 1998B export writes (a joint invoice's description is ClientOther3 of its client).
     ''' </summary>
-    Private Shared Function fp_Invoice(ByVal doc As XmlDocument, ByVal InvoiceNum As Object, ByVal ClientID As Object, ByVal dsCodes As clsDatasetGridmapping) As XmlElement
+    Private Shared Function fp_Invoice(ByVal doc As XmlDocument, ByVal InvoiceNum As Object, ByVal ClientID As Object) As XmlElement
         Const sRows As String = " FROM TransactionTable LEFT JOIN Project ON Project.ProjectID = TransactionTable.ProjectID " & _
                                 "WHERE TransactionInvNum = ? AND (IsDraft = 0 OR IsDraft IS NULL) AND PayID IS NULL"
         Dim elInvoice As XmlElement = doc.CreateElement("invoice")
         Dim drTotal As DataRow = fp_Rows("SELECT Max(InvoiceDate) AS InvoiceDate, Min(TransactionInvDateFrom) AS DateFrom, Max(TransactionInvDateTo) AS DateTo, " & _
-                                         "Sum(TransactionInvBillAmt) AS BillAmt, Sum(InvRetainerAmtApplied) AS Retainer, Max(ProjectName) AS ProjectName" & sRows, InvoiceNum).Rows(0)
+                                         "Sum(TransactionInvBillAmt) AS BillAmt, Max(InvRetainerAmtApplied) AS Retainer, Max(ProjectName) AS ProjectName, " & _
+                                         "Max(TransactionTable.ProjectID) AS ProjectID, Min(TransactionJointInv) AS JointInv" & sRows, InvoiceNum).Rows(0)
+        Dim oDesc As Object = drTotal("ProjectName")
+        If fp_Number(drTotal("JointInv")) <> 0 Then
+            Dim dtClient As DataTable = fp_Rows("SELECT Client.ClientOther3 FROM Project INNER JOIN Client ON Project.ClientID = Client.ClientID WHERE Project.ProjectID = ?", drTotal("ProjectID"))
+            oDesc = If(dtClient.Rows.Count > 0, dtClient.Rows(0)(0), "")
+        End If
         fp_Add(elInvoice, "inv_id", InvoiceNum)
         fp_Add(elInvoice, "inv_date", drTotal("InvoiceDate"))
         fp_Add(elInvoice, "inv_currency", "USD")
         fp_Add(elInvoice, "inv_start_date", If(IsDBNull(drTotal("DateFrom")), drTotal("InvoiceDate"), drTotal("DateFrom")))
         fp_Add(elInvoice, "inv_end_date", If(IsDBNull(drTotal("DateTo")), drTotal("InvoiceDate"), drTotal("DateTo")))
-        fp_Add(elInvoice, "inv_desc", drTotal("ProjectName"))
+        fp_Add(elInvoice, "inv_desc", oDesc)
         fp_Add(elInvoice, "inv_total_net_due", fp_Number(drTotal("BillAmt")) + fp_Number(drTotal("Retainer")))
         For Each drMatter As DataRow In fp_Rows("SELECT TransactionTable.ProjectID, Max(ProjectName) AS ProjectName" & sRows & " GROUP BY TransactionTable.ProjectID", InvoiceNum).Rows
-            elInvoice.AppendChild(fp_Matter(doc, InvoiceNum, drMatter, ClientID, dsCodes))
+            elInvoice.AppendChild(fp_Matter(doc, InvoiceNum, drMatter, ClientID, sRows))
         Next
         Return elInvoice
     End Function
 
     ''' <summary>
-    ''' A matter (project) of the invoice with a fee line per time entry and an expense line per expense.
-    ''' Billable lines total units x rate adjusted by their write-up/down (and the expense markup);
-    ''' lines not billable total 0. Activity and expense codes go through the wizard's code mapping.
+    ''' A matter (project) of the invoice: a fee line per time entry and an expense line per expense of the invoice's
+    ''' transactions for the project (sRows: the invoice's rows), as the 1998B export (ccLEDES) writes them.
     ''' </summary>
-    Private Shared Function fp_Matter(ByVal doc As XmlDocument, ByVal InvoiceNum As Object, ByVal drMatter As DataRow, ByVal ClientID As Object, ByVal dsCodes As clsDatasetGridmapping) As XmlElement
-        Const sLines As String = " INNER JOIN TransactionTable ON TransactionTable.TransactionID = {0}.TransactionID " & _
-                                 "WHERE TransactionTable.TransactionInvNum = ? AND TransactionTable.ProjectID = ? ORDER BY {1}"
+    Private Shared Function fp_Matter(ByVal doc As XmlDocument, ByVal InvoiceNum As Object, ByVal drMatter As DataRow, ByVal ClientID As Object, ByVal sRows As String) As XmlElement
         Dim elMatter As XmlElement = doc.CreateElement("matter")
-        Dim bTaskCode As Boolean = (gf_GetfromReg(REGKEY, "ChkActivityCodeTaskCode") = "True")
         fp_Add(elMatter, "cl_matter_id", drMatter("ProjectID"))
         fp_Add(elMatter, "lf_matter_id", drMatter("ProjectID"))
         fp_Add(elMatter, "matter_name", drMatter("ProjectName"))
         fp_Add(elMatter, "matter_final_bill", "N")
-        For Each dr As DataRow In fp_Rows("SELECT TimeEntry.* FROM TimeEntry" & String.Format(sLines, "TimeEntry", "TEDate"), InvoiceNum, drMatter("ProjectID")).Rows
-            Dim elFee As XmlElement = doc.CreateElement("fee")
-            Dim dBase As Double = fp_Number(dr("TEHours")) * fp_Number(dr("TEBillRate"))
-            fp_Add(elFee, "charge_date", dr("TEDate"))
-            fp_Add(elFee, "tk_id", dr("EmployeeID"))
-            fp_Add(elFee, "charge_desc", fp_PlainText(dr("TEMemo"), dr("TEDescription")))
-            fp_Add(elFee, If(bTaskCode, "acca_task", "acca_activity"), dsCodes.CustomActivityCode(dr("ActivityID"), ClientID))
-            fp_Add(elFee, "charge_type", "U")
-            fp_Add(elFee, "units", fp_Number(dr("TEHours")))
-            fp_Add(elFee, "rate", fp_Number(dr("TEBillRate")))
-            fp_Add(elFee, "base_amount", dBase)
-            fp_Add(elFee, "total_amount", If(fp_Number(dr("TEBill")) = -1, dBase * fp_Number(dr("WUD")), 0.0))
-            elMatter.AppendChild(elFee)
-        Next
-        For Each dr As DataRow In fp_Rows("SELECT ExpenseLog.* FROM ExpenseLog" & String.Format(sLines, "ExpenseLog", "ELDate"), InvoiceNum, drMatter("ProjectID")).Rows
-            Dim elExpense As XmlElement = doc.CreateElement("expense")
-            Dim dBase As Double = fp_Number(dr("ELUnits")) * fp_Number(dr("ELCost"))
-            Dim dMarkup As Double = dBase * fp_Number(dr("ELMarkup")) / 100 * If(fp_Number(dr("WUD")) < 1, -1, 1)
-            fp_Add(elExpense, "charge_date", dr("ELDate"))
-            fp_Add(elExpense, "tk_id", dr("EmployeeID"))
-            fp_Add(elExpense, "charge_desc", fp_PlainText(dr("ELMemo"), dr("ELDescription")))
-            fp_Add(elExpense, "acca_expense", dsCodes.CustomExpenseCode(dr("ExpID"), ClientID))
-            fp_Add(elExpense, "charge_type", "U")
-            fp_Add(elExpense, "units", fp_Number(dr("ELUnits")))
-            fp_Add(elExpense, "rate", fp_Number(dr("ELCost")))
-            fp_Add(elExpense, "base_amount", dBase)
-            fp_Add(elExpense, "total_amount", If(fp_Number(dr("ELBillable")) = -1, dBase + dMarkup, 0.0))
-            elMatter.AppendChild(elExpense)
+        Dim oLines As New LedesLines(elMatter)
+        oLines.CLIENT_ID = Convert.ToString(ClientID)
+        oLines.LINE_ITEM_NUMBER = "0"
+        oLines.BQActivityIDAsTaskID = (gf_GetfromReg(REGKEY, "ChkActivityCodeTaskCode") = "True")
+        For Each drTrans As DataRow In fp_Rows("SELECT TransactionTable.TransactionID" & sRows & " AND TransactionTable.ProjectID = ?", InvoiceNum, drMatter("ProjectID")).Rows
+            oLines.cp_AddTimeEntryData(drTrans("TransactionID"), cnLedes.ConnectionString)
+            oLines.cp_AddExpense(drTrans("TransactionID"), cnLedes.ConnectionString)
         Next
         Return elMatter
     End Function
+
+    ''' <summary>
+    ''' The 1998B export's line items made into the matter's fee and expense elements, so that both formats give a
+    ''' line the same units, rate, codes and total (with its write-up/down, markup, item and main taxes).
+    ''' </summary>
+    Private Class LedesLines
+        Inherits ccLEDES
+
+        Private ReadOnly elMatter As XmlElement
+
+        Public Sub New(ByVal Matter As XmlElement)
+            MyBase.New("")
+            elMatter = Matter
+        End Sub
+
+        Public Overrides Function Cf_WriteData() As Boolean
+            Dim bFee As Boolean = (EXP__FEE__INV_ADJ_TYPE = "F")
+            Dim elLine As XmlElement = elMatter.OwnerDocument.CreateElement(If(bFee, "fee", "expense"))
+            fp_Add(elLine, "charge_date", LINE_ITEM_DATE)
+            fp_Add(elLine, "tk_id", TIMEKEEPER_ID)
+            fp_Add(elLine, "charge_desc", LINE_ITEM_DESCRIPTION)
+            If Not bFee Then
+                fp_Add(elLine, "acca_expense", LINE_ITEM_EXPENSE_CODE)
+            ElseIf BQActivityIDAsTaskID Then
+                fp_Add(elLine, "acca_task", LINE_ITEM_TASK_CODE)
+            Else
+                fp_Add(elLine, "acca_activity", LINE_ITEM_ACTIVITY_CODE)
+            End If
+            fp_Add(elLine, "charge_type", "U")
+            fp_Add(elLine, "units", CDbl(LINE_ITEM_NUMBER_OF_UNITS))
+            fp_Add(elLine, "rate", CDbl(LINE_ITEM_UNIT_COST))
+            fp_Add(elLine, "base_amount", CDbl(LINE_ITEM_NUMBER_OF_UNITS) * CDbl(LINE_ITEM_UNIT_COST))
+            fp_Add(elLine, "total_amount", CDbl(LINE_ITEM_TOTAL))
+            elMatter.AppendChild(elLine)
+            Return True
+        End Function
+    End Class
 
     ''' <summary>
     ''' The rows of a query on the SetConn connection; Values fill its ? placeholders in order.

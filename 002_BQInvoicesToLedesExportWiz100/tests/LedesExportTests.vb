@@ -71,7 +71,7 @@ Public Class LedesExportTests
 
     ''' <summary>
     ''' Invoice 1001 (time with item and main tax, an expense), joint invoice 1002 over two projects, and
-    ''' 1003 of a project whose time the mapping summarizes.
+    ''' 1003 of a project whose time the mapping summarizes, billed with cents after the whole amounts of the others.
     ''' </summary>
     Private Sub AddInvoices()
         Run("INSERT INTO Company (CoName, CoEmployerID) VALUES ('Smith & Jones LLP', '12-3456789')")
@@ -89,7 +89,7 @@ Public Class LedesExportTests
         Run(sTrans, t(0), "1001", "ACME", "ACME:LIT", "JS", #1/31/2009#, #1/1/2009#, #1/31/2009#, 1060, DBNull.Value, 0, 900, 60, 45, 50, 5)
         Run(sTrans, t(1), "1002", "ACME", "ACME:LIT", "MJ", #2/28/2009#, DBNull.Value, DBNull.Value, 150, DBNull.Value, 1, 150, 0, 0, 0, 0)
         Run(sTrans, t(2), "1002", "ACME", "ACME:PAT", "JS", #2/28/2009#, DBNull.Value, DBNull.Value, 400, DBNull.Value, 1, 400, 0, 0, 0, 0)
-        Run(sTrans, t(3), "1003", "GLOBEX", "GLOBEX:LEASE", "JS", #3/31/2009#, DBNull.Value, DBNull.Value, 400, 100, 0, 400, 0, 0, 0, 0)
+        Run(sTrans, t(3), "1003", "GLOBEX", "GLOBEX:LEASE", "JS", #3/31/2009#, DBNull.Value, DBNull.Value, 400.25, 100, 0, 400, 0, 0, 0, 0)
         Const sTime As String = "INSERT INTO TimeEntry (TEID, TransactionID, ProjectID, EmployeeID, ActivityID, TEDate, TEHours, TEBillRate, TETax1, TEDescription, TEBill, WUD, TETax2, TETax3) " &
             "VALUES (?, ?, ?, ?, ?, ?, ?, ?, ?, ?, -1, 1, 0, 0)"
         Run(sTime, Guid.NewGuid(), t(0), "ACME:LIT", "JS", "RESEARCH", #1/5/2009#, 3, 200, 10, "Research on damages")
@@ -166,7 +166,7 @@ Public Class LedesExportTests
         Assert.Equal({
             "20090228|1002|ACME|ACME-JOINT|550|20090228|20090228|Joint work|1|F|1|0|150|20090210|||DRAFT|MJ|Draft joint letter|12-3456789|150|Mary Jones|AS|ACME-CM[]",
             "20090228|1002|ACME|ACME-JOINT|550|20090228|20090228|Joint work|2|F|4|0|400|20090211|||L110|JS|Patent search|12-3456789|100|John Smith|PT|ACME-CM[]",
-            "20090331|1003|GLOBEX|GLOBEX-99|500|20090331|20090331|Globex office lease|1|F|1|0|500|20090331|L100||||Lease work|12-3456789|500|||GLOBEX[]"},
+            "20090331|1003|GLOBEX|GLOBEX-99|500.25|20090331|20090331|Globex office lease|1|F|1|0|500|20090331|L100||||Lease work|12-3456789|500|||GLOBEX[]"},
             lines.Skip(4))
     End Sub
 
@@ -199,13 +199,16 @@ Public Class LedesExportTests
         Dim inv1001 As XmlNode = xml.SelectSingleNode("//invoice[inv_id='1001']")
         Assert.Equal("1060.00", inv1001("inv_total_net_due").InnerText)
         Assert.Equal("20090101", inv1001("inv_start_date").InnerText)
-        Assert.Equal({"20090105|JS|L110|3.00|200.00|600.00", "20090112|MJ|DRAFT|2.00|150.00|300.00"},
+        ' Each line totals as in the 1998B file, taxes included, and the lines add up to the invoice.
+        Assert.Equal({"20090105|JS|L110|3.00|200.00|690.00", "20090112|MJ|DRAFT|2.00|150.00|315.00"},
                      inv1001.SelectNodes("matter/fee").Cast(Of XmlNode).Select(Function(n) String.Join("|", n("charge_date").InnerText, n("tk_id").InnerText,
                          n("acca_activity").InnerText, n("units").InnerText, n("rate").InnerText, n("total_amount").InnerText)))
         Assert.Equal("E101", inv1001.SelectSingleNode("matter/expense/acca_expense").InnerText)
-        Assert.Equal("50.00", inv1001.SelectSingleNode("matter/expense/total_amount").InnerText)
+        Assert.Equal("55.00", inv1001.SelectSingleNode("matter/expense/total_amount").InnerText)
+        Assert.Equal(1060, inv1001.SelectNodes("matter/*/total_amount").Cast(Of XmlNode).Sum(Function(n) CDbl(n.InnerText)))
         Assert.Equal({"ACME:LIT", "ACME:PAT"}, xml.SelectNodes("//invoice[inv_id='1002']/matter/lf_matter_id").Cast(Of XmlNode).Select(Function(n) n.InnerText))
-        Assert.Equal("500.00", xml.SelectSingleNode("//invoice[inv_id='1003']/inv_total_net_due").InnerText)
+        Assert.Equal("Joint work", xml.SelectSingleNode("//invoice[inv_id='1002']/inv_desc").InnerText)
+        Assert.Equal("500.25", xml.SelectSingleNode("//invoice[inv_id='1003']/inv_total_net_due").InnerText)
     End Sub
 
     <Fact>

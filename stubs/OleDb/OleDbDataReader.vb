@@ -1,5 +1,8 @@
-' Stand-in for System.Data.OleDb.OleDbDataReader over a Mono.Data.Sqlite reader; a computed date (MAX(date), ...) reads as a Date.
+' Stand-in for System.Data.OleDb.OleDbDataReader over a Mono.Data.Sqlite reader. The rows are read ahead, so that a computed
+' column (MAX(date), SUM(amount), ...: no declared type) takes its type from its values: a date reads as a Date, and a number
+' is real where any row holds a real one (SQLite keeps a whole MONEY amount as an integer).
 Imports System.Collections
+Imports System.Collections.Generic
 Imports System.Data.Common
 Imports Mono.Data.Sqlite
 
@@ -9,33 +12,52 @@ Namespace Global.System.Data.OleDb
         Inherits DbDataReader
 
         Private ReadOnly _r As SqliteDataReader
-        ' The first row is read ahead, so that GetFieldType can see whether a computed column holds dates.
-        Private _onRow As Boolean
-        Private _ahead As Boolean
+        Private ReadOnly _rows As New List(Of Object())
+        Private _types As Type()
+        Private _computed As Boolean()
+        Private _row As Integer
 
         Friend Sub New(ByVal reader As SqliteDataReader)
             _r = reader
-            ReadAhead()
+            ReadAll()
         End Sub
 
-        Private Sub ReadAhead()
-            _onRow = _r.FieldCount > 0 AndAlso _r.Read()
-            _ahead = True
+        ''' <summary>Reads the rows of the current result, and the type of each column.</summary>
+        Private Sub ReadAll()
+            _rows.Clear()
+            _row = -1
+            Dim n As Integer = _r.FieldCount
+            _types = New Type(n - 1) {}
+            _computed = New Boolean(n - 1) {}
+            Dim onRow As Boolean = n > 0 AndAlso _r.Read()
+            For i As Integer = 0 To n - 1
+                _computed(i) = _r.GetDataTypeName(i) = ""
+                _types(i) = If(onRow AndAlso IsComputedDate(i, _r.GetValue(i)), GetType(Date), _r.GetFieldType(i))
+            Next
+            While onRow
+                Dim values(n - 1) As Object
+                _r.GetValues(values)
+                _rows.Add(values)
+                onRow = _r.Read()
+            End While
+            For i As Integer = 0 To n - 1
+                Dim ordinal As Integer = i
+                If _computed(i) AndAlso _types(i) Is GetType(Long) AndAlso _rows.Exists(Function(row) TypeOf row(ordinal) Is Double) Then _types(i) = GetType(Double)
+            Next
         End Sub
 
         Private Function IsComputedDate(ByVal ordinal As Integer, ByVal v As Object) As Boolean
-            Return TypeOf v Is String AndAlso _r.GetDataTypeName(ordinal) = "" AndAlso JetSql.IsStoredDate(CStr(v))
+            Return TypeOf v Is String AndAlso _computed(ordinal) AndAlso JetSql.IsStoredDate(CStr(v))
         End Function
 
         Public Overrides Function GetValue(ByVal ordinal As Integer) As Object
-            Dim v As Object = _r.GetValue(ordinal)
+            Dim v As Object = _rows(_row)(ordinal)
             If IsComputedDate(ordinal, v) Then Return Date.Parse(CStr(v), Globalization.CultureInfo.InvariantCulture)
             Return v
         End Function
 
         Public Overrides Function GetFieldType(ByVal ordinal As Integer) As Type
-            If _onRow AndAlso IsComputedDate(ordinal, _r.GetValue(ordinal)) Then Return GetType(Date)
-            Return _r.GetFieldType(ordinal)
+            Return _types(ordinal)
         End Function
 
         Public Overrides Function GetValues(ByVal values As Object()) As Integer
@@ -59,17 +81,13 @@ Namespace Global.System.Data.OleDb
         End Property
 
         Public Overrides Function Read() As Boolean
-            If _ahead Then
-                _ahead = False
-            Else
-                _onRow = _r.Read()
-            End If
-            Return _onRow
+            If _row < _rows.Count Then _row += 1
+            Return _row < _rows.Count
         End Function
 
         Public Overrides Function NextResult() As Boolean
             If Not _r.NextResult() Then Return False
-            ReadAhead()
+            ReadAll()
             Return True
         End Function
 
@@ -91,7 +109,7 @@ Namespace Global.System.Data.OleDb
 
         Public Overrides ReadOnly Property HasRows As Boolean
             Get
-                Return _r.HasRows
+                Return _rows.Count > 0
             End Get
         End Property
 
@@ -124,7 +142,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Overrides Function IsDBNull(ByVal ordinal As Integer) As Boolean
-            Return _r.IsDBNull(ordinal)
+            Return TypeOf GetValue(ordinal) Is DBNull
         End Function
 
         Public Overrides Function GetBoolean(ByVal ordinal As Integer) As Boolean
@@ -136,7 +154,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Overrides Function GetBytes(ByVal ordinal As Integer, ByVal dataOffset As Long, ByVal buffer As Byte(), ByVal bufferOffset As Integer, ByVal length As Integer) As Long
-            Return _r.GetBytes(ordinal, dataOffset, buffer, bufferOffset, length)
+            Return Copy(DirectCast(GetValue(ordinal), Byte()), dataOffset, buffer, bufferOffset, length)
         End Function
 
         Public Overrides Function GetChar(ByVal ordinal As Integer) As Char
@@ -144,7 +162,7 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Overrides Function GetChars(ByVal ordinal As Integer, ByVal dataOffset As Long, ByVal buffer As Char(), ByVal bufferOffset As Integer, ByVal length As Integer) As Long
-            Return _r.GetChars(ordinal, dataOffset, buffer, bufferOffset, length)
+            Return Copy(GetString(ordinal).ToCharArray(), dataOffset, buffer, bufferOffset, length)
         End Function
 
         Public Overrides Function GetDateTime(ByVal ordinal As Integer) As Date
@@ -181,6 +199,14 @@ Namespace Global.System.Data.OleDb
 
         Public Overrides Function GetString(ByVal ordinal As Integer) As String
             Return Convert.ToString(GetValue(ordinal))
+        End Function
+
+        ''' <summary>What GetBytes and GetChars give: the part asked for copied into the buffer, or with no buffer the length.</summary>
+        Private Shared Function Copy(Of T)(ByVal data As T(), ByVal dataOffset As Long, ByVal buffer As T(), ByVal bufferOffset As Integer, ByVal length As Integer) As Long
+            If buffer Is Nothing Then Return data.Length
+            Dim n As Integer = CInt(Math.Max(0, Math.Min(length, data.Length - dataOffset)))
+            Array.Copy(data, dataOffset, buffer, bufferOffset, n)
+            Return n
         End Function
 
         Public Overrides Function GetEnumerator() As IEnumerator
