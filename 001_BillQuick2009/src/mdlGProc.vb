@@ -567,6 +567,10 @@ Module mdlGProc
     Public Function gf_OpenSQLDatabase(ByVal DBType As String, ByVal FromOpen As Boolean, ByVal Upsize As Boolean) As Boolean
         Dim sOldConnect As String = gs_ConnectString
         Dim sConnect As String = "", sPassword As String = "", sError As String = "", sKey As String = ""
+        ' The saved connection, written back when this fails: the dialog may have saved another database's (a
+        ' database refused by the conversion), and the next start opens the one that was open.
+        Dim sNames As String() = {"DataProvider", "DataSource", "InitialCatalog", "SQLsaID", "SQLsaPwd", "UseWinAuth"}
+        Dim sSaved As String() = Array.ConvertAll(sNames, Function(sName) gf_GetfromReg(ConnectionKey, sName))
         If cnGlobal Is Nothing Then cnGlobal = New OleDbConnection
         Using f As New frmSSDB
             f.Type = DBType
@@ -589,6 +593,9 @@ Module mdlGProc
                 End If
             End If
         End Using
+        For i As Integer = 0 To sNames.Length - 1
+            gp_WritetoReg(ConnectionKey, sNames(i), sSaved(i))
+        Next
         gs_ConnectString = sOldConnect
         If gs_ConnectString <> "" Then gp_cnGlobal(True)
         Return False

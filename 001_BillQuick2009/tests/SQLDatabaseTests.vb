@@ -50,8 +50,9 @@ Public Class SQLDatabaseTests
     End Sub
 
     ''' <summary>
-    ''' Opens the SQL database dialog as the main menu does; fills it in and presses OK, closes each message box it
-    ''' shows (counted in boxes) and presses Cancel when it stays open. Returns what gf_OpenSQLDatabase returns.
+    ''' Opens the SQL database dialog as the main menu does; fills it in and presses OK, answers Yes to each question
+    ''' and closes each other message box it shows (counted in boxes) and presses Cancel when it stays open. Returns
+    ''' what gf_OpenSQLDatabase returns.
     ''' </summary>
     Private Function Run(ByVal server As String, ByVal database As String, Optional ByVal fromOpen As Boolean = False, Optional ByVal upsize As Boolean = False) As Boolean
         Dim pressed As Boolean
@@ -60,7 +61,8 @@ Public Class SQLDatabaseTests
             AddHandler closer.Tick, Sub()
                                         For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(o) o.Modal AndAlso Not TypeOf o Is frmSSDB).ToList()
                                             boxes += 1
-                                            box.Close()
+                                            Dim yes As Button = box.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes")
+                                            If yes Is Nothing Then box.Close() Else yes.PerformClick()
                                         Next
                                     End Sub
             ' A timer does not tick again while its handler runs, so the message boxes need a timer of their own.
@@ -147,6 +149,22 @@ Public Class SQLDatabaseTests
         Assert.False(Run("OFFICE", "Firm", upsize:=True))
         Assert.Equal(1, boxes)
         Assert.Equal("Kept", gf_ExecuteQueryScalar("SELECT CoName FROM Company", Nothing))
+    End Sub
+
+    <Fact>
+    Public Sub DatabaseRefusedByTheConversion_LeavesTheOpenOneForTheNextStart()
+        Run("OFFICE", "Old")
+        gf_ExecuteQuery("UPDATE Miscellaneous SET VersionNum = '9.00'", Nothing)
+        Run("OFFICE", "Firm")
+        ' Yes to the update: the dialog saves Old's connection, then fails to convert (here the converter is not found
+        ' beside the test host; for the user the converter answers Failed).
+        Assert.False(Run("OFFICE", "Old", fromOpen:=True))
+        Assert.Equal(1, boxes)
+        gp_cnGlobal(False)
+        Dim connect As String = "", password As String = "", message As String = "", regKey As String = ""
+        Assert.Equal(0, GetDBConnectString("", dir, connect, password, message, regKey))
+        Assert.Equal(0S, gf_AfterConnection60(Nothing, password, connect))
+        Assert.Equal("Firm", cnGlobal.Database)
     End Sub
 
     <Fact>
