@@ -35,9 +35,7 @@ Partial Class frmReports
             "Parent Project ID"}
         lArrayFields = New String() {"Employee Date Hired", "Exp Log Date", "Project Start Date", "Time Entry Date", "Transaction Date", "Invoice Date"}
         ds_Filters = New System.Data.DataSet()
-        BillQuick_StandardFolders = New String() {"Accounting", "Activity", "Aging", "Analysis", "Billing", _
-            "Budget", "Client", "Company", "Employee", "Expense", _
-            "Payment", "Project", "QuickBooks", "Security", "TimeExpense"}
+        BillQuick_StandardFolders = StandardFolders
         g_ListfromDB = True
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
         InitializeComponent()

@@ -76,6 +76,13 @@ Partial Public Class frmReports
     Dim cnAR3 As OleDb.OleDbConnection
 
     Dim BillQuick_StandardFolders() As String
+    ''' <summary>
+    ''' The standard report folders, sorted (they are looked up with Array.BinarySearch): a report in one of
+    ''' them is a system report, a report in any other folder a custom one.
+    ''' </summary>
+    Friend Shared ReadOnly StandardFolders As String() = New String() {"Accounting", "Activity", "Aging", "Analysis", "Billing", _
+            "Budget", "Client", "Company", "Employee", "Expense", _
+            "Payment", "Project", "QuickBooks", "Security", "TimeExpense"}
     Dim g_ReportFileName As String
     ''' <summary>
     ''' Boolean fields start False until code sets them.

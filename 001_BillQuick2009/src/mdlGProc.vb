@@ -335,6 +335,8 @@ Module mdlGProc
         Dim sReports As String = Path.Combine(AppPath, "Reports")
         If Not Directory.Exists(sReports) Then Exit Sub
         For Each sGroup As String In Directory.GetDirectories(sReports)
+            ' A report of a folder of its own is added as a saved custom report is: group Custom, not a system report.
+            Dim bSystem As Boolean = Array.BinarySearch(frmReports.StandardFolders, Path.GetFileName(sGroup)) >= 0
             For Each sFile As String In Directory.GetFiles(sGroup, "*.rpt")
                 Using cmd As New OleDbCommand("SELECT COUNT(*) FROM ReportList WHERE ReportFileName = ?", cnGlobal)
                     cmd.Parameters.AddWithValue("ReportFileName", Path.GetFileName(sFile))
@@ -344,8 +346,8 @@ Module mdlGProc
                     cmd.Parameters.AddWithValue("ReportID", "{" & Guid.NewGuid().ToString() & "}")
                     cmd.Parameters.AddWithValue("ReportName", Path.GetFileNameWithoutExtension(sFile))
                     cmd.Parameters.AddWithValue("ReportFileName", Path.GetFileName(sFile))
-                    cmd.Parameters.AddWithValue("ReportGroup", Path.GetFileName(sGroup))
-                    cmd.Parameters.AddWithValue("IsSystemReport", True)
+                    cmd.Parameters.AddWithValue("ReportGroup", If(bSystem, Path.GetFileName(sGroup), "Custom"))
+                    cmd.Parameters.AddWithValue("IsSystemReport", bSystem)
                     cmd.Parameters.AddWithValue("LastUpdated", Now)
                     cmd.ExecuteNonQuery()
                 End Using

@@ -98,13 +98,22 @@ Public Class ReportsTests
 
     <Fact>
     Public Sub ReportList_FromTheDatabaseAndFromTheFolders()
-        Dim f As frmReports = frmReports.DefInstance
-        f.Show()
-        Dim timeExpense = Function() f.gridFileList.Rows.First(Function(r) r.Cells(0).Text = "TimeExpense").ChildBands(0).Rows(0)
-        Assert.Equal("Time Expense Detail.rpt", timeExpense().Cells(2).Text)
-        f.chkLegacyView.Checked = True
-        Assert.Equal(15, f.gridFileList.Rows.Count)
-        Assert.Equal("Time Expense Detail.rpt", timeExpense().Cells(0).Text)
+        ' A report in a folder of its own is listed, and opens, as a custom report.
+        Dim sFolder As String = Path.Combine(AppPath, "Reports", "Marketing")
+        Directory.CreateDirectory(sFolder)
+        File.Copy(Path.Combine(AppPath, "Reports", "Client", "Client List.rpt"), Path.Combine(sFolder, "Campaigns.rpt"))
+        Try
+            gp_UpdateReportListTable()
+            Assert.EndsWith("Campaigns.rpt", Preview(OpenReport("Custom", "Campaigns")).FileName)
+            Dim f As frmReports = frmReports.DefInstance
+            Dim timeExpense = Function() f.gridFileList.Rows.First(Function(r) r.Cells(0).Text = "TimeExpense").ChildBands(0).Rows(0)
+            Assert.Equal("Time Expense Detail.rpt", timeExpense().Cells(2).Text)
+            f.chkLegacyView.Checked = True
+            Assert.Equal(16, f.gridFileList.Rows.Count)
+            Assert.Equal("Time Expense Detail.rpt", timeExpense().Cells(0).Text)
+        Finally
+            Directory.Delete(sFolder, True)
+        End Try
     End Sub
 
     <Fact>
