@@ -46,29 +46,6 @@ Public Class LedesExportTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub TimeEntriesOfAnInvoice_BecomeFeeLinesWithMainTax()
-        Dim transID As Guid = Guid.NewGuid()
-        Run("INSERT INTO Employee (EmployeeID, EmpFName, EmpLName, EmpTitle) VALUES ('E1', 'John', 'Smith', 'Partner')")
-        Run("INSERT INTO Project (ProjectID, METNoItemTax, MSTNoItemTax) VALUES ('P1', 0, 0)")
-        Run("INSERT INTO TransactionTable (TransactionID, ServiceAmt, ServiceTaxAmt, MainServiceTaxAmt) VALUES (?, 600, 0, 30)", transID)
-        Run("INSERT INTO TimeEntry (TEID, TransactionID, ProjectID, EmployeeID, ActivityID, TEDescription, TEHours, TEBillRate, TEBill, WUD, TETax1, TETax2, TETax3, TEDate) " &
-            "VALUES (?, ?, 'P1', 'E1', 'A101', 'Research', 3, 200, -1, 1, 0, 0, 0, ?)", Guid.NewGuid(), transID, New Date(2009, 1, 5))
-        Dim file As String = Path.Combine(dir, "invoice.txt")
-        Dim ledes As New ccLEDES(file)
-        ledes.LINE_ITEM_NUMBER = "0"
-        ledes.INVOICE_NUMBER = "1001"
-        ledes.CLIENT_ID = "C1"
-        ledes.LAW_FIRM_MATTER_ID = "P1"
-        ledes.LAW_FIRM_ID = "LF"
-        ledes.CLIENT_MATTER_ID = "M1"
-
-        ledes.cp_AddTimeEntryData(transID, connect)
-
-        Dim line As String = System.IO.File.ReadAllText(file).Trim
-        Assert.EndsWith("|1|F|3|30|630|20090105|||A101|E1|Research|LF|200|John Smith|PT|M1[]", line)
-    End Sub
-
     ''' <summary>
     ''' Invoice 1001 (time with item and main tax, an expense), joint invoice 1002 over two projects, and
     ''' 1003 of a project whose time the mapping summarizes, billed with cents after the whole amounts of the others.
