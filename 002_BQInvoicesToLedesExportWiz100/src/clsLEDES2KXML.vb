@@ -194,19 +194,4 @@ Public Class clsLEDES2KXML
         Return CDbl(Value)
     End Function
 
-    ''' <summary>
-    ''' The plain text of an RTF memo, or Description when there is no memo.
-    ''' </summary>
-    Private Shared Function fp_PlainText(ByVal Memo As Object, ByVal Description As Object) As String
-        If IsDBNull(Memo) Then Return Convert.ToString(Description)
-        Using rtMemo As New RichTextBox
-            Try
-                rtMemo.Rtf = CStr(Memo)
-            Catch ex As Exception
-                rtMemo.Text = CStr(Memo)
-            End Try
-            Return rtMemo.Text
-        End Using
-    End Function
-
 End Class
