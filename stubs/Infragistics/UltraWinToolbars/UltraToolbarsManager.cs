@@ -245,7 +245,7 @@ namespace Infragistics.Win.UltraWinToolbars
                 foreach (UltraToolbar bar in bars)
                 {
                     bool menuBar = bar.Tools.Count > 0 && bar.Tools.All(t => t is PopupMenuTool);
-                    ToolStrip strip = menuBar ? new MenuStrip() : new ToolStrip { GripStyle = ToolStripGripStyle.Hidden };
+                    ToolStrip strip = menuBar ? (ToolStrip)new MenuBarStrip() : new ToolBarStrip { GripStyle = ToolStripGripStyle.Hidden };
                     strip.Text = bar.Text;
                     strip.ImageScalingSize = ImageSizeSmall.IsEmpty ? new Size(16, 16) : ImageSizeSmall;
                     AddItems(strip.Items, bar.Tools, menuBar);
@@ -262,6 +262,20 @@ namespace Infragistics.Win.UltraWinToolbars
                 cm.Key.ContextMenuStrip = menu;
             }
             HookShortcuts();
+        }
+
+        /// <summary>As on Windows, a bar takes a tool's mnemonic only with Alt held or when it has the focus
+        /// (Mono's strips take a letter typed without Alt).</summary>
+        private static bool TakesMnemonic(Control strip) { return (Control.ModifierKeys & Keys.Alt) != 0 || strip.ContainsFocus; }
+
+        private class ToolBarStrip : ToolStrip
+        {
+            protected override bool ProcessMnemonic(char charCode) { return TakesMnemonic(this) && base.ProcessMnemonic(charCode); }
+        }
+
+        private class MenuBarStrip : MenuStrip
+        {
+            protected override bool ProcessMnemonic(char charCode) { return TakesMnemonic(this) && base.ProcessMnemonic(charCode); }
         }
 
         private void HookShortcuts()
