@@ -23,21 +23,21 @@ Public Class FormsCollection
 End Class
 
 ''' <summary>
-''' The currency multiplier screen; mdlDrabevia keeps the open one in fCurMulti.
+''' The currency multiplier screen; mdlGeneral keeps the open one in fCurMulti.
 ''' </summary>
 Public Class frmCurrencyMultiplier
     Inherits System.Windows.Forms.Form
 End Class
 
 ''' <summary>
-''' The event log viewer; mdlDrabevia keeps the open one in fLogView.
+''' The event log viewer; mdlGeneral keeps the open one in fLogView.
 ''' </summary>
 Public Class frmLogViewer
     Inherits System.Windows.Forms.Form
 End Class
 
 ''' <summary>
-''' The retainer billing screen; mdlDrabevia keeps the open one in fRetBilling.
+''' The retainer billing screen; mdlGeneral keeps the open one in fRetBilling.
 ''' </summary>
 Public Class frmRetainerBilling
     Inherits System.Windows.Forms.Form

@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 Imports BQGlobal
 
-Module mdlDrabevia
+Module mdlGeneral
 
     Public gl_EmpUser As Long
     Public gl_VendUser As Long

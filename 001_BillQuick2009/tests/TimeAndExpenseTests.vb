@@ -6,12 +6,12 @@ Imports BillQuick2009
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' The time and expense helpers of mdlDrabevia, over a database made from the schema.
+''' The time and expense helpers of mdlGeneral, over a database made from the schema.
 ''' </summary>
-Public Class DrabeviaTests
+Public Class TimeAndExpenseTests
     Implements IDisposable
 
-    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "bqdrab" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "bqtime" & Guid.NewGuid().ToString("N"))
     Private ReadOnly dbFile As String = Path.Combine(dir, "time.mdb")
 
     Public Sub New()
