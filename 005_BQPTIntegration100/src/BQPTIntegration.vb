@@ -48,8 +48,8 @@ Public Class NoRowBorders_DrawFilter
     Public Function GetPhasesToFilter(ByRef drawParams As Infragistics.Win.UIElementDrawParams) As Infragistics.Win.DrawPhase Implements Infragistics.Win.IUIElementDrawFilter.GetPhasesToFilter
 
         If TypeOf drawParams.Element Is Infragistics.Win.UltraWinGrid.CellUIElement Then
-            Return CType(Infragistics.Win.DrawPhase.BeforeDrawSelectionOverlay Or _
-            Infragistics.Win.DrawPhase.BeforeDrawElement, Infragistics.Win.DrawPhase)
+            Return Infragistics.Win.DrawPhase.BeforeDrawSelectionOverlay Or _
+            Infragistics.Win.DrawPhase.BeforeDrawElement
         End If
 
     End Function

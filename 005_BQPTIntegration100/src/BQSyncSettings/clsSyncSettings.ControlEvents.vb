@@ -221,7 +221,7 @@ Partial Public Class clsSyncSettings
                     Help.ShowHelp(Me.ActiveControl, gsHelpFilePath & "\BillQuick10.chm", HelpNavigator.TopicId, "322")
                 Case "Save"
                     ' The settings lookup below uses BQConn, so the connection is opened first.
-                    If (BQConn).State = ConnectionState.Closed Then
+                    If BQConn.State = ConnectionState.Closed Then
                         BQConn.Open()
                     End If
 
@@ -302,7 +302,7 @@ Partial Public Class clsSyncSettings
                     Exit Sub
                 Else
 
-                    If (BQConn).State = ConnectionState.Closed Then
+                    If BQConn.State = ConnectionState.Closed Then
                         BQConn.Open()
                     End If
 
@@ -380,8 +380,8 @@ Partial Public Class clsSyncSettings
         Dim OleDBCmd As New OleDb.OleDbCommand
         Dim strSql As String
 
-        OleDBCmd.Connection = (BQConn)
-        If (BQConn).State = ConnectionState.Closed Then
+        OleDBCmd.Connection = BQConn
+        If BQConn.State = ConnectionState.Closed Then
             BQConn.Open()
         End If
 
@@ -435,8 +435,8 @@ Partial Public Class clsSyncSettings
         Dim OleDBCmd As New OleDb.OleDbCommand
         Dim strSql As String
 
-        OleDBCmd.Connection = (BQConn)
-        If (BQConn).State = ConnectionState.Closed Then
+        OleDBCmd.Connection = BQConn
+        If BQConn.State = ConnectionState.Closed Then
             BQConn.Open()
         End If
 
@@ -622,7 +622,7 @@ ClosePopUp_Error:
         sender.DisplayLayout.Bands(0).Columns(0).Width = sender.Width
 
         ' The flag list hides its header; the other payroll combos keep theirs.
-        If sender.Name.ToString = "cmbFlag" Then
+        If sender.Name = "cmbFlag" Then
             cmbFlag.DisplayLayout.Bands(0).ColHeadersVisible = False
         End If
 

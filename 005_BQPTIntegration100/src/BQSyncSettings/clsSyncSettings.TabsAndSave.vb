@@ -456,7 +456,7 @@ Partial Public Class clsSyncSettings
         gf_WriteSettings("PEACHT", "DefaultPayrollItem", cmbDefaultPayroll.Value, BQConn)
         ' Stored as the text "True" or "False", which the CBool read on Open turns back into a
         ' Boolean.
-        gf_WriteSettings("PEACHT", "COSTCODES_AS_ACTIVITY_EXPENSE_CODES", CStr(IIf(ChkCostCodeAsActivity.Checked, True, False)), BQConn)
+        gf_WriteSettings("PEACHT", "COSTCODES_AS_ACTIVITY_EXPENSE_CODES", CStr(ChkCostCodeAsActivity.Checked), BQConn)
 
         MsgBox("Data Saved Successfully!", MsgBoxStyle.Information, "Message")
 
