@@ -22,7 +22,7 @@ namespace Infragistics.Win.UltraWinGrid.ExcelExport
                 w.WriteStartElement("Table", ss);
                 var band = grid.DisplayLayout.Bands.Count > 0 ? grid.DisplayLayout.Bands[0] : null;
                 var cols = band == null ? new System.Collections.Generic.List<UltraGridColumn>() : band.VisibleColumns;
-                WriteRow(w, ss, cols.Select(c => (object)c.Header.Caption));
+                WriteRow(w, ss, cols.Select(c => c.Header.Caption));
                 foreach (var row in grid.Rows.Where(r => !r.IsFilteredOut))
                     WriteRow(w, ss, cols.Select(c => c.ValueList == null && IsNumber(row.Cells[c].Value) ? row.Cells[c].Value : row.Cells[c].Text));
                 w.WriteEndDocument();

@@ -227,7 +227,7 @@ namespace Infragistics.Win.UltraWinEditors
             int sel = Combo.SelectedIndex;
             Combo.BeginUpdate();
             Combo.Items.Clear();
-            Combo.Items.AddRange(Items.Select(v => (object)v.ToString()).ToArray());
+            Combo.Items.AddRange(Items.Select(v => v.ToString()).ToArray());
             Combo.EndUpdate();
             if (sel >= 0 && sel < Combo.Items.Count) Combo.SelectedIndex = sel;
             else if (Combo.DropDownStyle != ComboBoxStyle.DropDownList) Combo.Text = text;

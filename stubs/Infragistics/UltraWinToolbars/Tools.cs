@@ -277,8 +277,7 @@ namespace Infragistics.Win.UltraWinToolbars
             get { return ((ComboBoxTool)Root).selectedIndex; }
             set
             {
-                ComboBoxTool root = (ComboBoxTool)Root;
-                root.selectedIndex = value;
+                ((ComboBoxTool)Root).selectedIndex = value;
                 SetText(value >= 0 && value < ValueList.ValueListItems.Count ? ValueList.ValueListItems[value].ToString() : Text);
             }
         }

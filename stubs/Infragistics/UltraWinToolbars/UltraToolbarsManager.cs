@@ -200,10 +200,9 @@ namespace Infragistics.Win.UltraWinToolbars
                     target.Add(new ToolStripSeparator());
                 }
                 ToolStripItem item = tool.CreateItem(inMenu);
-                ToolBase t = tool;
                 if (!(item is ToolStripControlHost))
                 {
-                    item.Click += (s, e) => t.PerformClick();
+                    item.Click += (s, e) => tool.PerformClick();
                 }
                 target.Add(item);
                 items.Add((tool, item, inMenu));
