@@ -278,7 +278,7 @@ Partial Public Class frmReports
 
         Select Case FilterNum
             Case 1
-                s_Field = $"{Trim(cmbField1.Text)}"
+                s_Field = Trim(cmbField1.Text)
                 s_FromValue = CStr(dateFrom1.Value)
                 s_ToValue = CStr(dateTo1.Value)
                 ' Under Option Strict Off a checked box converts to -1 and an unchecked one to 0,
@@ -289,7 +289,7 @@ Partial Public Class frmReports
                     GoTo DateFilter
                 End If
             Case 2
-                s_Field = $"{Trim(cmbField2.Text)}"
+                s_Field = Trim(cmbField2.Text)
                 s_FromValue = CStr(dateFrom2.Value)
                 s_ToValue = CStr(dateTo2.Value)
                 i_AndOr = opt2a.Checked
@@ -297,53 +297,53 @@ Partial Public Class frmReports
                     GoTo DateFilter
                 End If
             Case 3
-                s_Field = $"{Trim(cmbField3.Text)}"
+                s_Field = Trim(cmbField3.Text)
                 ' Check if Boolean to use text from combo and not value.
                 If Array.BinarySearch(Ary, s_Field) < 0 Then
-                    s_FromValue = $"{Trim(cmbFrom3.Text)}"
-                    s_ToValue = $"{Trim(cmbTo3.Text)}"
+                    s_FromValue = Trim(cmbFrom3.Text)
+                    s_ToValue = Trim(cmbTo3.Text)
                 Else
-                    s_FromValue = $"{Trim(CStr(cmbFrom3.Value))}"
-                    s_ToValue = $"{Trim(CStr(cmbTo3.Value))}"
+                    s_FromValue = Trim(CStr(cmbFrom3.Value))
+                    s_ToValue = Trim(CStr(cmbTo3.Value))
                 End If
                 i_AndOr = opt3a.Checked
                 If (s_Field <> "") And (s_FromValue <> "") And (s_ToValue <> "") Then
                     GoTo ProcessFilter
                 End If
             Case 4
-                s_Field = $"{Trim(cmbField4.Text)}"
+                s_Field = Trim(cmbField4.Text)
                 If Array.BinarySearch(Ary, s_Field) < 0 Then
-                    s_FromValue = $"{Trim(cmbFrom4.Text)}"
-                    s_ToValue = $"{Trim(cmbTo4.Text)}"
+                    s_FromValue = Trim(cmbFrom4.Text)
+                    s_ToValue = Trim(cmbTo4.Text)
                 Else
-                    s_FromValue = $"{Trim(CStr(cmbFrom4.Value))}"
-                    s_ToValue = $"{Trim(CStr(cmbTo4.Value))}"
+                    s_FromValue = Trim(CStr(cmbFrom4.Value))
+                    s_ToValue = Trim(CStr(cmbTo4.Value))
                 End If
                 i_AndOr = opt4a.Checked
                 If (s_Field <> "") And (s_FromValue <> "") And (s_ToValue <> "") Then
                     GoTo ProcessFilter
                 End If
             Case 5
-                s_Field = $"{Trim(cmbField5.Text)}"
+                s_Field = Trim(cmbField5.Text)
                 If Array.BinarySearch(Ary, s_Field) < 0 Then
-                    s_FromValue = $"{Trim(cmbFrom5.Text)}"
-                    s_ToValue = $"{Trim(cmbTo5.Text)}"
+                    s_FromValue = Trim(cmbFrom5.Text)
+                    s_ToValue = Trim(cmbTo5.Text)
                 Else
-                    s_FromValue = $"{Trim(CStr(cmbFrom5.Value))}"
-                    s_ToValue = $"{Trim(CStr(cmbTo5.Value))}"
+                    s_FromValue = Trim(CStr(cmbFrom5.Value))
+                    s_ToValue = Trim(CStr(cmbTo5.Value))
                 End If
                 i_AndOr = opt5a.Checked
                 If (s_Field <> "") And (s_FromValue <> "") And (s_ToValue <> "") Then
                     GoTo ProcessFilter
                 End If
             Case 6
-                s_Field = $"{Trim(cmbField6.Text)}"
+                s_Field = Trim(cmbField6.Text)
                 If Array.BinarySearch(Ary, s_Field) < 0 Then
-                    s_FromValue = $"{Trim(cmbFrom6.Text)}"
-                    s_ToValue = $"{Trim(cmbTo6.Text)}"
+                    s_FromValue = Trim(cmbFrom6.Text)
+                    s_ToValue = Trim(cmbTo6.Text)
                 Else
-                    s_FromValue = $"{Trim(CStr(cmbFrom6.Value))}"
-                    s_ToValue = $"{Trim(CStr(cmbTo6.Value))}"
+                    s_FromValue = Trim(CStr(cmbFrom6.Value))
+                    s_ToValue = Trim(CStr(cmbTo6.Value))
                 End If
                 i_AndOr = opt6a.Checked
                 If (s_Field <> "") And (s_FromValue <> "") And (s_ToValue <> "") Then
@@ -568,7 +568,7 @@ ProcessFilter:
             ' by the user in the filter input boxes.
             Select Case FilterNum
                 Case 3
-                    s_Field = $"{Trim(cmbField3.Text)}"
+                    s_Field = Trim(cmbField3.Text)
                     i_AndOr = opt3a.Checked
                     ' "Select Items" is the placeholder for no items picked. The comparison is
                     ' exact after trimming, so any other text counts as a selection.
@@ -576,19 +576,19 @@ ProcessFilter:
                         GoTo ProcessFilter
                     End If
                 Case 4
-                    s_Field = $"{Trim(cmbField4.Text)}"
+                    s_Field = Trim(cmbField4.Text)
                     i_AndOr = opt4a.Checked
                     If s_Field <> "" And txtDiscrete2.Text.Trim <> "Select Items" Then
                         GoTo ProcessFilter
                     End If
                 Case 5
-                    s_Field = $"{Trim(cmbField5.Text)}"
+                    s_Field = Trim(cmbField5.Text)
                     i_AndOr = opt5a.Checked
                     If s_Field <> "" And txtDiscrete3.Text.Trim <> "Select Items" Then
                         GoTo ProcessFilter
                     End If
                 Case 6
-                    s_Field = $"{Trim(cmbField6.Text)}"
+                    s_Field = Trim(cmbField6.Text)
                     i_AndOr = opt6a.Checked
                     If s_Field <> "" And txtDiscrete4.Text.Trim <> "Select Items" Then
                         GoTo ProcessFilter
