@@ -151,7 +151,7 @@ Partial Public Class frmReports
                 For Each rw In row.ChildBands(0).Rows
                     ' This is a case-insensitive prefix match and the first matching child row
                     ' wins. An empty search text matches the first child row.
-                    If UserText.ToUpper = Convert.ToString(Microsoft.VisualBasic.Left(rw.Cells(i).Text.Trim, UserText.Length)).ToUpper Then
+                    If UserText.ToUpper = Microsoft.VisualBasic.Left(rw.Cells(i).Text.Trim, UserText.Length).ToUpper Then
                         With rw
                             .Activated = True
                             .Selected = True
@@ -242,7 +242,6 @@ Partial Public Class frmReports
 
     Private Sub fp_GetFilterListNET()
         Dim lRptEngine As CrystalDecisions.CrystalReports.Engine.ReportDocument
-        Dim fieldName As String
 
         Dim lsFieldIndex As Short
 
@@ -623,8 +622,7 @@ ErrorHandler:
             errormessage = errormessage & " to the correct file." & vbLf & vbLf
         Else
             errormessage = "Error #:" & lsMsg & " - "
-            fieldName = New String(CType("Not a BillQuick compatible Report file", Char()))
-            errormessage = errormessage & fieldName & _
+            errormessage = errormessage & "Not a BillQuick compatible Report file" & _
             ".Please ask your system administrator to contact technical support immediately."
         End If
         MessageBox.Show(errormessage, My.Resources.ApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
