@@ -327,7 +327,6 @@ Partial Public Class frmReports
         Dim pField As String
         Dim pFilterNum As String
         Dim pComboName As String
-        Dim strweight As String
         Dim pEntityValue As String
         Dim dtEntityValue As DataTable
         Dim pFromCmb As Infragistics.Win.UltraWinGrid.UltraCombo
@@ -416,9 +415,7 @@ Partial Public Class frmReports
             tableName = arrReportSQL(1)
             IsNonStringField = arrReportSQL(2) 'Returns true if its a numeric field 
             IsReportElse = arrReportSQL(3)
-            strweight = pComboName.ToUpper
-
-            Select Case strweight
+            Select Case pComboName.ToUpper
                 Case "CMBFIELD3"
                     pFromCmb = cmbFrom3
                     pToCmb = cmbTo3
@@ -559,10 +556,8 @@ Partial Public Class frmReports
         ' Set before the list is filled, so the option's change events run first.
         pOpt.Checked = True 'This will eventually fire opt events
 
-        Dim pleft As String = pTxtEditor.Name.Substring(pTxtEditor.Name.Length - 1, 1)
-
         Dim dtEntityValue As DataTable
-        Select Case pleft
+        Select Case pTxtEditor.Name.Substring(pTxtEditor.Name.Length - 1, 1)
             Case "1" 'If Query folder is selected
 
                 pFilterNum = "3"

@@ -40,7 +40,6 @@ Partial Public Class frmReports
 		Dim PayRow As DataRow
 		'comboname is passed by reference still holding the name
 		'of the combo box requesting the list
-		Dim t_str As String
 		Dim TagData As String
 		
 		' Nothing is loaded until a field has been chosen, so the From/To pair keeps its current
@@ -605,9 +604,7 @@ Partial Public Class frmReports
 		End Select
 		
 		' Field combos cmbField3 to cmbField6 each own the From/To pair with the same number.
-		t_str = comboname.Name.ToUpper
-		
-		Select Case t_str
+		Select Case comboname.Name.ToUpper
 			Case "CMBFIELD3"
 				DropBoxFrom = cmbFrom3
 				DropBoxTo = cmbTo3
