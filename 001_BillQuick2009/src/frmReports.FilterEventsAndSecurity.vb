@@ -303,12 +303,12 @@ Partial Public Class frmReports
             If Not g_ListfromDB Then
                 ' Folder listing: the hidden second column holds the group name, so the result is
                 ' group & "\" & file, e.g. "Billing\Invoice.rpt".
-                strFilename = CType((Me.gridFileList.ActiveRow.Cells(1).Text.Trim() & "\"), String) & CType((Me.gridFileList.ActiveRow.Cells(0).Text.Trim()), String)
+                strFilename = Me.gridFileList.ActiveRow.Cells(1).Text.Trim() & "\" & Me.gridFileList.ActiveRow.Cells(0).Text.Trim()
             Else
                 Try
                     ' Database listing keeps the name in the third column; any failure reading it
                     ' gives "", which then fails the extension check below.
-                    strFilename = CType((Me.gridFileList.ActiveRow.Cells(2).Text.Trim()), String)
+                    strFilename = Me.gridFileList.ActiveRow.Cells(2).Text.Trim()
                 Catch ex As Exception
                     strFilename = ""
                 End Try

@@ -427,11 +427,11 @@ Form_CloseUp_Error:
     Call fp_FillFilterByCombos()
     ' This reads back the kExpand value that the close handler writes under BQ100 and the form
     ' name.
-    CType(TB.Tools("kExpand"), Infragistics.Win.UltraWinToolbars.StateButtonTool).Checked = CBool(gf_GetRegSetting("BQ100", (Me.Name), ("kExpand"), False))
+    CType(TB.Tools("kExpand"), Infragistics.Win.UltraWinToolbars.StateButtonTool).Checked = CBool(gf_GetRegSetting("BQ100", Me.Name, "kExpand", False))
     Call gp_CheckForMessages(gs_UserID, MessageActionType.RUNS_REPORTS)
     ' Usage tracking starts here and ends on close. Both are skipped when objBQInstrumentGlobal is
     ' Nothing.
-    If objBQInstrumentGlobal IsNot Nothing Then objBQInstrumentGlobal.StartUsageTrack((Me.Name))
+    If objBQInstrumentGlobal IsNot Nothing Then objBQInstrumentGlobal.StartUsageTrack(Me.Name)
 
     Call fp_SetArchiveFunction()
   End Sub
