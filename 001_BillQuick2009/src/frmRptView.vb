@@ -713,7 +713,7 @@ ErrHandler:
             Dim msg       As Windows.Forms.DialogResult
 
             Dim g_Name As String
-            Dim IsSytsemReport As Boolean
+            Dim IsCustomReport As Boolean
             Dim IsInvoice As Boolean
 
             msg = Nothing
@@ -745,10 +745,10 @@ ErrHandler:
 
                         Try
                             If g_Name.Contains(Path.DirectorySeparatorChar & "Hourly Invoices") Or g_Name.Contains(Path.DirectorySeparatorChar & "Fixed Invoices") Or g_Name.Contains(Path.DirectorySeparatorChar & "Joint Invoices") Or g_Name.Contains(Path.DirectorySeparatorChar & "Phased Invoices") Or g_Name.Contains(Path.DirectorySeparatorChar & "Manual Invoices") Or g_Name.Contains(Path.DirectorySeparatorChar & "Cost Plus Invoices") Then
-                                IsSytsemReport = False
+                                IsCustomReport = False
 
                             Else
-                                IsSytsemReport = True
+                                IsCustomReport = True
                             End If
                         Catch ex As Exception
 
@@ -759,18 +759,18 @@ ErrHandler:
                         ' No matching ReportList row gives an empty result and allows Save As
                         ' only.
                         If Not strIsSystem.Trim = "" Then
-                            IsSytsemReport = Not CBool(strIsSystem)
+                            IsCustomReport = Not CBool(strIsSystem)
                         Else
-                            IsSytsemReport = False
+                            IsCustomReport = False
                         End If
                     End If
-                    ' Overwrite is offered only when IsSytsemReport is True. For invoices, that is
+                    ' Overwrite is offered only when IsCustomReport is True. For invoices, that is
                     ' a path outside the six listed folders. For reports, it is a ReportList row
                     ' whose IsSystemReport is false. Everything else can only be saved under a new
                     ' name.
-                    fSaveReport.optSave.Enabled = IsSytsemReport
-                    fSaveReport.optSave.Checked = IsSytsemReport
-                    fSaveReport.optSaveAs.Checked = Not IsSytsemReport
+                    fSaveReport.optSave.Enabled = IsCustomReport
+                    fSaveReport.optSave.Checked = IsCustomReport
+                    fSaveReport.optSaveAs.Checked = Not IsCustomReport
                     If IsInvoice = True Then
                         fSaveReport.lblInfo.Text = "This saved Invoice can be accessed from the ''Invoice Selection'' under the group ''Saved Invoices''"
                     End If
