@@ -566,10 +566,8 @@ Public Class frmStatements
     End Sub
 
     Private Sub cmdHelp_Click()
-        Dim hWndHelp As Integer
         On Error GoTo ERROR_Renamed
-        hWndHelp = 631
-        gp_ShowHelp(hWndHelp, Me)
+        gp_ShowHelp(631, Me)
 
         Exit Sub
 
