@@ -76,7 +76,7 @@ Public Class frmFileAttachment
     Private Sub fp_Save()
         Dim strSQL As String
         Dim intX As Integer
-        Dim strFileURL As String, strDesc As String, intEntryType As String, strNow As String
+        Dim strFileURL As String, strDesc As String, strEntryType As String, strNow As String
         Dim savedmsgshown As Boolean = False
         If Not dtNew Is Nothing Then
             If dtNew.Rows.Count > 0 Then
@@ -84,7 +84,7 @@ Public Class frmFileAttachment
                     If dtNew.Rows(intX).Item("IsDirty") = 0 Then Continue For
                     Dim isnew As Boolean = False
                     Dim strGUID As String = "", strRecordID As String = ""
-                    intEntryType = "0"
+                    strEntryType = "0"
                     strFileURL = ""
                     strDesc = ""
                     ' Rows added by fp_AddFiletoGrid never get a LinkedFileID, while rows loaded
@@ -98,7 +98,7 @@ Public Class frmFileAttachment
                     End If
 
                     strRecordID = dtNew.Rows(intX).Item("LinkedRecordID") & ""
-                    intEntryType = dtNew.Rows(intX).Item("EntryType")
+                    strEntryType = dtNew.Rows(intX).Item("EntryType")
                     strFileURL = dtNew.Rows(intX).Item("FileURL") & ""
                     strFileURL = gf_CleanString(strFileURL)
                     strDesc = dtNew.Rows(intX).Item("Description") & ""
@@ -109,8 +109,8 @@ Public Class frmFileAttachment
                         strSQL = "INSERT INTO LinkedFiles(LinkedFileID,LinkedRecordID, EntryType, FileURL, Description,LastUpdated) VALUES("
                         strSQL = strSQL & "'" & strGUID & "',"
                         strSQL = strSQL & "'" & Replace(strRecordID, "'", "''") & "',"
-                        ' intEntryType holds the number as text and is appended without quotes.
-                        strSQL = strSQL & intEntryType & ","
+                        ' strEntryType holds the number as text and is appended without quotes.
+                        strSQL = strSQL & strEntryType & ","
                         strSQL = strSQL & "'" & strFileURL & "',"
                         strSQL = strSQL & "'" & strDesc & "',"
                         ' The SQL provider gets a quoted ISO date string; any other provider gets
@@ -272,7 +272,7 @@ ErrorHandler:
     Private Sub fp_AddFiletoGrid(ByVal pFileNames() As String)
         If pFileNames.Length > 0 Then
             Dim i As Integer
-            Dim blnIsExe As Boolean, blncopytoshared As Boolean
+            Dim blnIsExe As Boolean, blnUseOriginalPath As Boolean
             Dim strFileName As String
             Dim drNew As DataRow
             For i = 0 To pFileNames.Length - 1
@@ -286,7 +286,7 @@ ErrorHandler:
                     blnIsExe = True
                 Else
                     Dim intCount As Integer
-                    blncopytoshared = True
+                    blnUseOriginalPath = True
                     If chkUseSharedFolder.Checked And Not gs_SharedFolder = "" Then
                         ' This appends to the global gs_SharedFolder itself, so later readers of
                         ' it see the trailing separator too.
@@ -320,15 +320,15 @@ ErrorHandler:
                                 ' picked a target name that does not exist.
                                 File.Copy(strFileName, drNew("FileURL"))
                             End If
-                            ' Reached only when the copy succeeds. Otherwise blncopytoshared stays
+                            ' Reached only when the copy succeeds. Otherwise blnUseOriginalPath stays
                             ' True and the row below is relinked to the original path.
-                            blncopytoshared = False
+                            blnUseOriginalPath = False
                         Catch ex As Exception
 
                         End Try
 
                     End If
-                    If blncopytoshared Then
+                    If blnUseOriginalPath Then
 
                         drNew("FileURL") = strFileName
                         If Not strFileName = "" Then
