@@ -599,7 +599,6 @@ gp_ShowHelp_Err:
         Dim HourSlot As Integer
         Dim Incr As Integer
         Dim Incr1 As Integer
-        Dim TimeIncrement As String
 
         arr = TTime.Split(":")
         ' Any third part without "AM" is treated as PM.
@@ -620,8 +619,7 @@ gp_ShowHelp_Err:
             strTimeIncrement = "15"
         End If
 
-        TimeIncrement = strTimeIncrement
-        Incr1 = CInt(TimeIncrement)
+        Incr1 = CInt(strTimeIncrement)
         If Incr1 < 1 Then
             Incr1 = 15
         End If
@@ -714,7 +712,7 @@ gp_ShowHelp_Err:
 
         Try
             lstrSql = "SELECT ActivityID FROM Activity WHERE ActivityID = 'GEN:MISC';"
-            tempActvityId = CStr(gf_ExecuteQueryScalar(lstrSql, Nothing)) & ""
+            tempActvityId = gf_ExecuteQueryScalar(lstrSql, Nothing) & ""
 
             If tempActvityId.Trim.Length = 0 Then
                 ' SQL Server takes LastUpdated as a quoted ISO date. Other providers take a
@@ -751,7 +749,7 @@ gp_ShowHelp_Err:
 
         Try
             lstrSql = "SELECT ExpID FROM Expense WHERE ExpID = 'GEN:MISC';"
-            tempExpId = CStr(gf_ExecuteQueryScalar(lstrSql, Nothing)) & ""
+            tempExpId = gf_ExecuteQueryScalar(lstrSql, Nothing) & ""
             If tempExpId.Trim.Length = 0 Then
                 If UCase(gs_DataProvider) = "SQL" Then
                     lstrSql = "INSERT INTO Expense(ExpID,ExpCode,ExpSub,ExpBillable,IsInActive,ExpDescription,LastUpdated) VALUES('GEN:MISC','GEN','MISC',-1,0,'General','" & gf_ConvertDateToISOFormat(Now) & "');"
@@ -931,9 +929,9 @@ gp_ShowHelp_Err:
         Dim EmpHrsThisCompTime As Double
         Dim EmpFindDate As DateTime
         Dim EmpFindWkDt As DateTime
-        Dim blnSplitOTW_Daily As Double
-        Dim blnSplitOTW_Weekly As Double
-        Dim blnSplitOTW_CT As Double
+        Dim dblSplitOTW_Daily As Double
+        Dim dblSplitOTW_Weekly As Double
+        Dim dblSplitOTW_CT As Double
         Dim blnSelfSplitOTD As Boolean
         Dim blnSelfSplitOTW As Boolean
         Dim blnSelfSplitCT As Boolean
@@ -941,7 +939,7 @@ gp_ShowHelp_Err:
         Dim blnBalSplitOTW As Boolean
         Dim blnBalSplitCT As Boolean
         Dim WeekNum As Short
-        Dim TmplMonDate As Integer
+        Dim intCompTimeFreq As Integer
         Dim lDaysInMonth As Integer
         Dim strBeginDay As String
 
@@ -949,7 +947,7 @@ gp_ShowHelp_Err:
         StdDayHrs = 0
         StdWeekHrs = 0
         StdCompHrs = 0
-        TmplMonDate = 0
+        intCompTimeFreq = 0
         If strEmpID IsNot Nothing Then strEmpID = strEmpID.Replace("'", "''")
         strSQL = "SELECT CompTimeFreq, StandardDayHours, CompTimeHours, StandardHours, AutoOTCheck FROM Employee WHERE EmployeeID='" & strEmpID & "';"
         cmdAccessEmp = New OleDb.OleDbCommand(strSQL, cnGlobal)
@@ -961,13 +959,13 @@ gp_ShowHelp_Err:
             If Not IsDBNull(drAccessEmp("StandardDayHours")) Then StdDayHrs = CDbl(drAccessEmp("StandardDayHours")) Else StdDayHrs = 0
             If Not IsDBNull(drAccessEmp("StandardHours")) Then StdWeekHrs = drAccessEmp("StandardHours") Else StdWeekHrs = 0
             If Not IsDBNull(drAccessEmp("CompTimeHours")) Then StdCompHrs = drAccessEmp("CompTimeHours") Else StdCompHrs = 0
-            If Not IsDBNull(drAccessEmp("CompTimeFreq")) Then TmplMonDate = Int(drAccessEmp("CompTimeFreq")) Else TmplMonDate = 0
+            If Not IsDBNull(drAccessEmp("CompTimeFreq")) Then intCompTimeFreq = Int(drAccessEmp("CompTimeFreq")) Else intCompTimeFreq = 0
         Loop
         drAccessEmp.Close()
         ' If the employee has no daily, weekly or comp-time standard, nothing is split.
         ' EmpDailyHrs, EmpWeeklyHrs and EmpCompHrs are then left untouched.
         If StdDayHrs = 0 And StdWeekHrs = 0 And StdCompHrs = 0 Then
-            blnSelfSplitTE = 0
+            blnSelfSplitTE = False
             dblSplitHours = 0
         Else
             EmpDailyHrs = StdDayHrs
@@ -1013,8 +1011,8 @@ gp_ShowHelp_Err:
                     ' to split.
                     If (EmpHrsTot + CurrentHours) > StdDayHrs Then
                         blnSelfSplitOTD = True
-                        blnSplitOTW_Daily = EmpHrsTot + CurrentHours - StdDayHrs
-                        If blnSplitOTW_Daily <= 0 Then
+                        dblSplitOTW_Daily = EmpHrsTot + CurrentHours - StdDayHrs
+                        If dblSplitOTW_Daily <= 0 Then
                             blnBalSplitOTD = True
                         End If
                     End If
@@ -1055,8 +1053,8 @@ gp_ShowHelp_Err:
                     If (EmpHrsThisWk + CurrentHours) > StdWeekHrs Then
 
                         blnSelfSplitOTW = True
-                        blnSplitOTW_Weekly = EmpHrsThisWk + CurrentHours - StdWeekHrs
-                        If blnSplitOTW_Weekly <= 0 Then
+                        dblSplitOTW_Weekly = EmpHrsThisWk + CurrentHours - StdWeekHrs
+                        If dblSplitOTW_Weekly <= 0 Then
                             blnBalSplitOTW = True
                         End If
                     End If
@@ -1067,7 +1065,7 @@ gp_ShowHelp_Err:
                     ' CompTimeFreq picks the comp-time period: 0 daily, 1 weekly, 2 biweekly, 3
                     ' semi-monthly, 4 monthly, 5 yearly. Any other value leaves the dates as the
                     ' weekly check set them, or unset.
-                    Select Case TmplMonDate
+                    Select Case intCompTimeFreq
                         Case 0 'Daily
                             EmpFindDate = dtFromDateEntry
                             EmpFindWkDt = EmpFindDate
@@ -1169,9 +1167,9 @@ gp_ShowHelp_Err:
                     End If
                     If (EmpHrsThisCompTime + CurrentHours) > StdCompHrs Then
                         blnSelfSplitCT = True
-                        blnSplitOTW_CT = EmpHrsThisCompTime + CurrentHours - StdCompHrs
+                        dblSplitOTW_CT = EmpHrsThisCompTime + CurrentHours - StdCompHrs
 
-                        If blnSplitOTW_CT <= 0 Then
+                        If dblSplitOTW_CT <= 0 Then
                             blnBalSplitCT = True
                         End If
                     End If
@@ -1183,11 +1181,11 @@ gp_ShowHelp_Err:
                     End If
                 End If
                 'Split will be done by system
-                blnSelfSplitTE = 1
+                blnSelfSplitTE = True
                 GoTo DefaultSplit
 ToManualLogic:
                 'Do manual Split up is set in time note table
-                blnSelfSplitTE = 0
+                blnSelfSplitTE = False
                 '------------------------------------------
                 If blnSelfSplitOTD = True Or blnSelfSplitOTW = True Then
                 Else
@@ -1195,28 +1193,28 @@ ToManualLogic:
                     If Not blnSelfSplitCT Then GoTo DefaultSplit
                 End If
                 'Compare which one is more and Assign to Dlg so that textbox can populate appropriately
-                If blnSplitOTW_Daily >= blnSplitOTW_Weekly And blnSplitOTW_Daily >= blnSplitOTW_CT Then
-                    dblSplitHours = blnSplitOTW_Daily
+                If dblSplitOTW_Daily >= dblSplitOTW_Weekly And dblSplitOTW_Daily >= dblSplitOTW_CT Then
+                    dblSplitHours = dblSplitOTW_Daily
                     blnOTDAlso = True
                 End If
-                If blnSplitOTW_Weekly >= blnSplitOTW_Daily And blnSplitOTW_Weekly >= blnSplitOTW_CT Then
-                    dblSplitHours = blnSplitOTW_Weekly
+                If dblSplitOTW_Weekly >= dblSplitOTW_Daily And dblSplitOTW_Weekly >= dblSplitOTW_CT Then
+                    dblSplitHours = dblSplitOTW_Weekly
                     blnOTWAlso = True
                 End If
-                If blnSplitOTW_CT >= blnSplitOTW_Daily And blnSplitOTW_CT >= blnSplitOTW_Weekly Then
-                    dblSplitHours = blnSplitOTW_CT
+                If dblSplitOTW_CT >= dblSplitOTW_Daily And dblSplitOTW_CT >= dblSplitOTW_Weekly Then
+                    dblSplitHours = dblSplitOTW_CT
                     blnCTAlso = True
                     ' When comp time is largest and there is also a weekly overflow, the comp-time
                     ' amount is kept only if its period is longer than a week (biweekly or
                     ' beyond). Otherwise the weekly amount is used. For example, weekly 3 and comp
                     ' 5 on a biweekly period keeps 5; on a daily or weekly period it gives 3. The
                     ' weekly flag is set in both cases.
-                    If blnSplitOTW_Weekly > 0 Then
+                    If dblSplitOTW_Weekly > 0 Then
                         If blnOTWAlso <> True Then
-                            If blnSplitOTW_CT >= blnSplitOTW_Weekly And TmplMonDate > 1 Then
-                                dblSplitHours = blnSplitOTW_CT
+                            If dblSplitOTW_CT >= dblSplitOTW_Weekly And intCompTimeFreq > 1 Then
+                                dblSplitHours = dblSplitOTW_CT
                             Else
-                                dblSplitHours = blnSplitOTW_Weekly
+                                dblSplitHours = dblSplitOTW_Weekly
                             End If
                             blnOTWAlso = True
                         End If
@@ -1224,13 +1222,13 @@ ToManualLogic:
 
                     ' The same rule is applied to the daily overflow when neither the daily nor
                     ' the weekly flag is set yet.
-                    If blnSplitOTW_Daily > 0 Then
+                    If dblSplitOTW_Daily > 0 Then
                         If blnOTDAlso <> True Then
                             If blnOTWAlso <> True Then
-                                If blnSplitOTW_CT >= blnSplitOTW_Daily And TmplMonDate > 1 Then
-                                    dblSplitHours = blnSplitOTW_CT
+                                If dblSplitOTW_CT >= dblSplitOTW_Daily And intCompTimeFreq > 1 Then
+                                    dblSplitHours = dblSplitOTW_CT
                                 Else
-                                    dblSplitHours = blnSplitOTW_Daily
+                                    dblSplitHours = dblSplitOTW_Daily
                                 End If
                                 blnOTDAlso = True
                             End If
@@ -1243,7 +1241,7 @@ DefaultSplit:
             Else
                 'Comp time calculation for employees without automatic OT
                 If StdCompHrs > 0 Then
-                    Select Case TmplMonDate
+                    Select Case intCompTimeFreq
                         Case 0 'Daily
                             EmpFindDate = dtFromDateEntry
                             EmpFindWkDt = EmpFindDate
@@ -1333,9 +1331,9 @@ DefaultSplit:
                     End If
                     If (EmpHrsThisCompTime + CurrentHours) > StdCompHrs Then
                         blnSelfSplitCT = True
-                        blnSplitOTW_CT = EmpHrsThisCompTime + CurrentHours - StdCompHrs
+                        dblSplitOTW_CT = EmpHrsThisCompTime + CurrentHours - StdCompHrs
 
-                        If blnSplitOTW_CT <= 0 Then
+                        If dblSplitOTW_CT <= 0 Then
                             blnBalSplitCT = True
                         End If
                     End If
@@ -1345,8 +1343,8 @@ DefaultSplit:
                 Else
                     blnSelfSplitTE = False
                     ' Only the comp-time overflow is offered as the split for these employees.
-                    If blnSelfSplitCT And blnSplitOTW_CT >= 0 Then
-                        dblSplitHours = blnSplitOTW_CT
+                    If blnSelfSplitCT And dblSplitOTW_CT >= 0 Then
+                        dblSplitHours = dblSplitOTW_CT
                         blnCTAlso = True
                     End If
                 End If
