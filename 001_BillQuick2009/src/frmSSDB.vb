@@ -739,20 +739,20 @@ Public Class frmSSDB
         ' A restriction of Nothing returns every catalog on the server.
         SchemaTable = cn.GetOleDbSchemaTable(System.Data.OleDb.OleDbSchemaGuid.Catalogs, New Object() {Nothing})
 
-        Dim TableName As String
+        Dim CatalogName As String
         Dim i As Int16
         dt = New DataTable
         dt.Columns.Add("Database")
         For i = 0 To SchemaTable.Rows.Count - 1
-            TableName = SchemaTable.Rows(i)("CATALOG_NAME").ToString
-            TableName = TableName.ToUpper
+            CatalogName = SchemaTable.Rows(i)("CATALOG_NAME").ToString
+            CatalogName = CatalogName.ToUpper
             ' Names are compared in upper case. Names ending in "ARK" and the system and sample
             ' databases are skipped, and a catalog is listed only if it contains a table named
             ' BQSTable.
-            If TableName.Substring(TableName.Length - 3) <> "ARK" And TableName <> "MASTER" And TableName <> "MSDB" And TableName <> "MODEL" And TableName <> "PUBS" And TableName <> "NORTHWIND" Then
+            If CatalogName.Substring(CatalogName.Length - 3) <> "ARK" And CatalogName <> "MASTER" And CatalogName <> "MSDB" And CatalogName <> "MODEL" And CatalogName <> "PUBS" And CatalogName <> "NORTHWIND" Then
                 Dim TblSchema As DataTable
                 TblSchema = cn.GetOleDbSchemaTable(System.Data.OleDb.OleDbSchemaGuid.Tables, _
-                                New Object() {TableName, Nothing, "BQSTable", Nothing})
+                                New Object() {CatalogName, Nothing, "BQSTable", Nothing})
 
                 If TblSchema.Rows.Count > 0 Then
                     rw = dt.NewRow
