@@ -223,7 +223,7 @@ Public Class frmSSDB
         ' call _Type.ToUpper.
         Select Case _Type.ToUpper
             Case "SQL", "MSDE"
-                If chkUseWinAuth.CheckState <> 0 Then
+                If chkUseWinAuth.CheckState <> CheckState.Unchecked Then
                     connSt = "Provider=SQLOLEDB;Data Source=" & cmbServerName.Text.Trim & ";Initial Catalog=" & cmbDatabaseName.Text.Trim & ";Integrated Security = SSPI;"
                 Else
                     connSt = "Provider=SQLOLEDB;Data Source=" & cmbServerName.Text.Trim & _

@@ -134,7 +134,7 @@ Module mdlMain
                         Exit Sub
                     End If
                 Else
-                    If iReturn = "-2147467259" Or iReturn = "-2147467261" Then
+                    If iReturn = -2147467259 Or iReturn = -2147467261 Then
                         sFile = My.Resources.ApplicationName & " was unable to connect to your database. Possible causes:" & vbCrLf & vbCrLf
                         sFile = sFile & "   1. The Server is offline or currently not available" & vbCrLf
                         sFile = sFile & "   2. You do not have proper permission to access the file" & vbCrLf
@@ -377,7 +377,7 @@ startover:
                 iQBReminder = MsgBox("Would you like to update QuickBooks data?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Question?")
 
                 'Yes- Send QB; No- Start with empty form
-                If iQBReminder = 6 Then
+                If iQBReminder = vbYes Then
                     With frmMain.DefInstance
                         tbTool = .MainMenu.Tools("mnuQBSendAll")
                         If Not tbTool Is Nothing Then
@@ -395,7 +395,7 @@ startover:
                 iSBAReminder = MsgBox("Would you like to update Microsoft Office Accounting data?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Question?")
 
                 'Yes- Send SBA; No- Start with empty form
-                If iSBAReminder = 6 Then
+                If iSBAReminder = vbYes Then
                     With frmMain.DefInstance
                         tbTool = .MainMenu.Tools("mnuSendToSBAAll")
                         If Not tbTool Is Nothing Then
@@ -412,7 +412,7 @@ startover:
                 iPTReminder = MsgBox("Would you like to update Peachtree data?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Question?")
 
                 'Yes- Send PT; No- Start with empty form
-                If iPTReminder = 6 Then
+                If iPTReminder = vbYes Then
                     With frmMain.DefInstance
                         tbTool = .MainMenu.Tools("mnuSendToPTAll")
                         If Not tbTool Is Nothing Then
@@ -428,7 +428,7 @@ startover:
             If CStr(s).ToUpper = "TRUE" Then
                 iMYOBReminder = MsgBox("Would you like to Sync " & My.Resources.ApplicationName & " Data with MYOB?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Question?")
 
-                If iMYOBReminder = 6 Then
+                If iMYOBReminder = vbYes Then
                     With frmMain.DefInstance
                         tbTool = .MainMenu.Tools("mnuMYOBSyncSettings")
                         If Not tbTool Is Nothing Then
