@@ -1,5 +1,4 @@
 using System;
-using System.Runtime.CompilerServices;
 using System.Collections;
 using System.Collections.Generic;
 using System.Data;
@@ -18,7 +17,7 @@ namespace BQPhasedInv100
     {
         private void cmbProjectID_InitializeLayout(object sender, Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs e)
         {
-            mdlGProc.gp_SetColorScheme(RuntimeHelpers.GetObjectValue(sender), false, false, false, false, 10, 0);
+            mdlGProc.gp_SetColorScheme(sender, false, false, false, false, 10, 0);
             var band = e.Layout.Bands[0];
             band.Columns["ProjectID"].Header.Caption = "ID";
             band.Columns["ProjectID"].Header.VisiblePosition = 0;
@@ -49,14 +48,14 @@ namespace BQPhasedInv100
                 int lastIndex = checked(arr.Length - 1);
                 for (int index = 0; index <= lastIndex; index = checked(index + 1))
                 {
-                    object value = RuntimeHelpers.GetObjectValue(arr.GetValue(index));
-                    if (seen.Contains(RuntimeHelpers.GetObjectValue(value)))
+                    object value = arr.GetValue(index);
+                    if (seen.Contains(value))
                     {
                         containsDuplicates = true;
                         break;
                     }
 
-                    seen.Add(RuntimeHelpers.GetObjectValue(value), null);
+                    seen.Add(value, null);
                 }
             }
             catch (Exception ex)
@@ -137,15 +136,15 @@ namespace BQPhasedInv100
                 B.Visible = true;
                 // Step one is marked done and step two becomes the bold current step in the side
                 // list.
-                lblWelcome.Font = new System.Drawing.Font("Microsoft Sans Serif", 8.25f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, Conversions.ToByte("0"));
-                lblBillingPeriod.Font = new System.Drawing.Font("Arial", 8.5f, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, Conversions.ToByte("0"));
+                lblWelcome.Font = new System.Drawing.Font("Microsoft Sans Serif", 8.25f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0);
+                lblBillingPeriod.Font = new System.Drawing.Font("Arial", 8.5f, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, 0);
             }
             else if (Operators.CompareString(activeTabKey, "TabPage2", false) == 0)
             {
                 TabPhasedInv.SelectedTab = TabPhasedInv.Tabs["TabPage3"];
                 C.Visible = true;
-                lblBillingPeriod.Font = new System.Drawing.Font("Microsoft Sans Serif", 8.25f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, Conversions.ToByte("0"));
-                lblSelectPhases.Font = new System.Drawing.Font("Arial", 8.5f, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, Conversions.ToByte("0"));
+                lblBillingPeriod.Font = new System.Drawing.Font("Microsoft Sans Serif", 8.25f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0);
+                lblSelectPhases.Font = new System.Drawing.Font("Arial", 8.5f, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, 0);
             }
             else if (Operators.CompareString(activeTabKey, "TabPage3", false) == 0)
             {
@@ -221,8 +220,8 @@ namespace BQPhasedInv100
 
                 PhasedGrid.Refresh();
                 D.Visible = true;
-                lblSelectPhases.Font = new System.Drawing.Font("Microsoft Sans Serif", 8.25f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, Conversions.ToByte("0"));
-                lblBillingDetails.Font = new System.Drawing.Font("Arial", 8.5f, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, Conversions.ToByte("0"));
+                lblSelectPhases.Font = new System.Drawing.Font("Microsoft Sans Serif", 8.25f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0);
+                lblBillingDetails.Font = new System.Drawing.Font("Arial", 8.5f, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, 0);
                 // Without permission, the Retainer and Discount cells stay visible but cannot be
                 // edited.
                 if (!fb_AllowRetainer)
@@ -242,9 +241,7 @@ namespace BQPhasedInv100
                 gridSettings += "Joint,ProjMgr,Row,BillSched,BSDCounter,Memo,Memo2,RetApply,ProjJointFlag,";
                 gridSettings += "CliConID,MainServiceTaxAmt,MainExpenseTaxAmt,TotalLabour,";
                 gridSettings += "TotalExpense,ServiceAmtBilledtoDate,ExpAmtBilledtoDate,ClientID,WUD";
-                var grid = JointGrid;
-                mdlGProc.gp_SetColumnChooser(ref grid, gridSettings);
-                JointGrid = grid;
+                mdlGProc.gp_SetColumnChooser(ref JointGrid, gridSettings);
                 JointGrid.DisplayLayout.Bands[0].Columns["ProjectID"].ExcludeFromColumnChooser = Infragistics.Win.UltraWinGrid.ExcludeFromColumnChooser.True;
                 JointGrid.DisplayLayout.Bands[0].Columns["Exp"].ExcludeFromColumnChooser = Infragistics.Win.UltraWinGrid.ExcludeFromColumnChooser.True;
                 JointGrid.DisplayLayout.Bands[0].Columns["ServiceAmt"].ExcludeFromColumnChooser = Infragistics.Win.UltraWinGrid.ExcludeFromColumnChooser.True;
@@ -258,30 +255,30 @@ namespace BQPhasedInv100
                 // Each column's visibility comes from a per-form ShowHideCols registry entry. The
                 // last argument is the default when no entry exists: true hides the column and
                 // false shows it.
-                band.Columns["Discount"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "Discount", Conversions.ToString(true)));
-                band.Columns["Retainer"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "Retainer", Conversions.ToString(false)));
-                band.Columns["AmtNextDue"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "AmtNextDue", Conversions.ToString(false)));
-                band.Columns["PercentComplete"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "PercentComplete", Conversions.ToString(false)));
-                band.Columns["Bill"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "Bill", Conversions.ToString(false)));
-                band.Columns["AmtBillable"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "AmtBillable", Conversions.ToString(true)));
-                band.Columns["AmtBilled"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "AmtBilled", Conversions.ToString(false)));
-                band.Columns["Hrs"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "Hrs", Conversions.ToString(true)));
-                band.Columns["ServiceTaxAmt"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "ServiceTaxAmt", Conversions.ToString(true)));
-                band.Columns["ExpTaxAmt"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "ExpTaxAmt", Conversions.ToString(true)));
-                band.Columns["ContractAmount"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "ContractAmount", Conversions.ToString(false)));
-                band.Columns["ExtraAmount"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "ExtraAmount", Conversions.ToString(false)));
-                band.Columns["ExtraAmountBilledtoDate"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "ExtraAmountBilledtoDate", Conversions.ToString(false)));
-                band.Columns["RetainageAmt"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "RetainageAmt", Conversions.ToString(false)));
-                band.Columns["RetainageTillDate"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "RetainageTillDate", Conversions.ToString(false)));
-                band.Columns["FixedFeeAmt"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "FixedFeeAmt", Conversions.ToString(false)));
-                band.Columns["RetAvail"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "RetAvail", Conversions.ToString(false)));
-                band.Columns["ClientRetAvail"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "ClientRetAvail", Conversions.ToString(false)));
-                band.Columns["ExtraTaxAmount"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "ExtraTaxAmount", Conversions.ToString(true)));
-                band.Columns["ExtraExpAmount"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "ExtraExpAmount", Conversions.ToString(true)));
-                band.Columns["ExtraExpTaxAmount"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "ExtraExpTaxAmount", Conversions.ToString(true)));
-                band.Columns["ExtraTaxAmtBilledToDate"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "ExtraTaxAmtBilledToDate", Conversions.ToString(true)));
-                band.Columns["ExtraExpAmountBilledToDate"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "ExtraExpAmountBilledToDate", Conversions.ToString(true)));
-                band.Columns["ExtraExpTaxAmtBilledToDate"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "ExtraExpTaxAmtBilledToDate", Conversions.ToString(true)));
+                band.Columns["Discount"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "Discount", "True"));
+                band.Columns["Retainer"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "Retainer", "False"));
+                band.Columns["AmtNextDue"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "AmtNextDue", "False"));
+                band.Columns["PercentComplete"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "PercentComplete", "False"));
+                band.Columns["Bill"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "Bill", "False"));
+                band.Columns["AmtBillable"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "AmtBillable", "True"));
+                band.Columns["AmtBilled"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "AmtBilled", "False"));
+                band.Columns["Hrs"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "Hrs", "True"));
+                band.Columns["ServiceTaxAmt"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "ServiceTaxAmt", "True"));
+                band.Columns["ExpTaxAmt"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "ExpTaxAmt", "True"));
+                band.Columns["ContractAmount"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "ContractAmount", "False"));
+                band.Columns["ExtraAmount"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "ExtraAmount", "False"));
+                band.Columns["ExtraAmountBilledtoDate"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "ExtraAmountBilledtoDate", "False"));
+                band.Columns["RetainageAmt"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "RetainageAmt", "False"));
+                band.Columns["RetainageTillDate"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "RetainageTillDate", "False"));
+                band.Columns["FixedFeeAmt"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "FixedFeeAmt", "False"));
+                band.Columns["RetAvail"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "RetAvail", "False"));
+                band.Columns["ClientRetAvail"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "ClientRetAvail", "False"));
+                band.Columns["ExtraTaxAmount"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "ExtraTaxAmount", "True"));
+                band.Columns["ExtraExpAmount"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "ExtraExpAmount", "True"));
+                band.Columns["ExtraExpTaxAmount"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "ExtraExpTaxAmount", "True"));
+                band.Columns["ExtraTaxAmtBilledToDate"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "ExtraTaxAmtBilledToDate", "True"));
+                band.Columns["ExtraExpAmountBilledToDate"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "ExtraExpAmountBilledToDate", "True"));
+                band.Columns["ExtraExpTaxAmtBilledToDate"].Hidden = Conversions.ToBoolean(gf_GetRegSetting("BQ100", this.Name + "\\ShowHideCols", "ExtraExpTaxAmtBilledToDate", "True"));
                 // These internal columns are always hidden, regardless of any registry setting.
                 band.Columns["G"].Hidden = true;
                 band.Columns["Description"].Hidden = true;
@@ -354,8 +351,8 @@ namespace BQPhasedInv100
                             // Throughout the wizard, the label for the current step is set to bold
                             // Arial 8.5 and the previous one reverts to regular Microsoft Sans
                             // Serif 8.25. Forward and back moves must swap the same pair.
-                            lblBillingDetails.Font = new System.Drawing.Font("Microsoft Sans Serif", 8.25f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, Conversions.ToByte("0"));
-                            lblFinish2.Font = new System.Drawing.Font("Arial", 8.5f, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, Conversions.ToByte("0"));
+                            lblBillingDetails.Font = new System.Drawing.Font("Microsoft Sans Serif", 8.25f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0);
+                            lblFinish2.Font = new System.Drawing.Font("Arial", 8.5f, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, 0);
                             TB.Tools["kGridFit"].SharedProps.Enabled = false;
                         }
                     }
@@ -374,16 +371,16 @@ namespace BQPhasedInv100
                 TB.Tools["kPrevious"].SharedProps.Enabled = false;
                 TB.Tools["kFinish"].SharedProps.Enabled = false;
                 B.Visible = false;
-                lblBillingPeriod.Font = new System.Drawing.Font("Microsoft Sans Serif", 8.25f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, Conversions.ToByte("0"));
-                lblWelcome.Font = new System.Drawing.Font("Arial", 8.5f, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, Conversions.ToByte("0"));
+                lblBillingPeriod.Font = new System.Drawing.Font("Microsoft Sans Serif", 8.25f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0);
+                lblWelcome.Font = new System.Drawing.Font("Arial", 8.5f, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, 0);
             }
             else if (Operators.CompareString(activeTabKey, "TabPage3", false) == 0)
             {
                 TabPhasedInv.SelectedTab = TabPhasedInv.Tabs["TabPage2"];
                 TB.Tools["kNext"].SharedProps.Enabled = true;
                 C.Visible = false;
-                lblSelectPhases.Font = new System.Drawing.Font("Microsoft Sans Serif", 8.25f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, Conversions.ToByte("0"));
-                lblBillingPeriod.Font = new System.Drawing.Font("Arial", 8.5f, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, Conversions.ToByte("0"));
+                lblSelectPhases.Font = new System.Drawing.Font("Microsoft Sans Serif", 8.25f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0);
+                lblBillingPeriod.Font = new System.Drawing.Font("Arial", 8.5f, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, 0);
             }
             else if (Operators.CompareString(activeTabKey, "TabPage4", false) == 0)
             {
@@ -392,8 +389,8 @@ namespace BQPhasedInv100
                 mdlGProc.fp_DeleteJournalRecord(JointGrid);
                 TabPhasedInv.SelectedTab = TabPhasedInv.Tabs["TabPage3"];
                 D.Visible = false;
-                lblBillingDetails.Font = new System.Drawing.Font("Microsoft Sans Serif", 8.25f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, Conversions.ToByte("0"));
-                lblSelectPhases.Font = new System.Drawing.Font("Arial", 8.5f, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, Conversions.ToByte("0"));
+                lblBillingDetails.Font = new System.Drawing.Font("Microsoft Sans Serif", 8.25f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0);
+                lblSelectPhases.Font = new System.Drawing.Font("Arial", 8.5f, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, 0);
                 TB.Tools["kGridFit"].SharedProps.Enabled = false;
             }
             else if (Operators.CompareString(activeTabKey, "TabPage5", false) == 0)
@@ -402,8 +399,8 @@ namespace BQPhasedInv100
                 TB.Tools["kNext"].SharedProps.Enabled = true;
                 TB.Tools["kFinish"].SharedProps.Enabled = false;
                 E.Visible = false;
-                lblFinish2.Font = new System.Drawing.Font("Microsoft Sans Serif", 8.25f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, Conversions.ToByte("0"));
-                lblBillingDetails.Font = new System.Drawing.Font("Arial", 8.5f, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, Conversions.ToByte("0"));
+                lblFinish2.Font = new System.Drawing.Font("Microsoft Sans Serif", 8.25f, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, 0);
+                lblBillingDetails.Font = new System.Drawing.Font("Arial", 8.5f, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, 0);
                 // Grid fit is enabled only while the billing details grid on TabPage4 is showing.
                 TB.Tools["kGridFit"].SharedProps.Enabled = true;
             }
