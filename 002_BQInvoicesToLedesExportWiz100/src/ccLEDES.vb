@@ -254,7 +254,7 @@ Public Class ccLEDES
         Dim sSQL As String
         Dim bMSTExcludeItemTax As Boolean
         Dim total As Double
-        Dim mainTaxAmt As Double
+        Dim wudSign As Double
         Dim linetot, otheramt, MainTax As Double
         Try
             ' A missing TKFNAme value or "False" gives first-last name order. Any other value
@@ -299,9 +299,9 @@ Public Class ccLEDES
                 ' Else branch below.
                 If lds.Rows.Item(liLoop).Item("TEBill") = -1 Then
                     If lds.Rows.Item(liLoop).Item("WUD") < 1 Then
-                        mainTaxAmt = -1
+                        wudSign = -1
                     Else
-                        mainTaxAmt = 1
+                        wudSign = 1
                     End If
                     ' otheramt is the WUD change on the base amount. For example, WUD 1.1, rate
                     ' 200 and 3 hours give a base of 600 and otheramt of 60.
@@ -491,9 +491,9 @@ Public Class ccLEDES
         Dim ls_separater As String
         Dim sEmployeeNameConcate As String
         Dim sSQL As String
-        Dim bMSTExcludeItemTax As Boolean
+        Dim bMETExcludeItemTax As Boolean
         Dim total As Double
-        Dim mainTaxAmt As Double
+        Dim wudSign As Double
         Dim linetot, otheramt, MainTax As Double
         Try
             Dim lbEmpName As Boolean = (gf_GetfromReg(REGKEY, "TKFNAme") Is Nothing)
@@ -541,14 +541,14 @@ Public Class ccLEDES
                 ' full below.
                 If lds.Rows.Item(liLoop).Item("ELBillable") = -1 Then
                     If lds.Rows.Item(liLoop).Item("WUD") < 1 Then
-                        mainTaxAmt = -1
+                        wudSign = -1
                     Else
-                        mainTaxAmt = 1
+                        wudSign = 1
                     End If
                     ' Markup is a percentage of cost times units. Cost 50, 2 units and 10% give
                     ' 10. A WUD below 1 flips it to -10.
                     otheramt = CDbl(LINE_ITEM_UNIT_COST) * CDbl(LINE_ITEM_NUMBER_OF_UNITS) * CDbl(lds.Rows.Item(liLoop).Item("ELMarkup") / 100)
-                    otheramt = otheramt * mainTaxAmt
+                    otheramt = otheramt * wudSign
                     ' Item tax is charged on the marked-up amount using the unsigned markup. For
                     ' example, 100 + 10 = 110 at 8% gives 8.8, so the adjustment is 10 + 8.8 =
                     ' 18.8.
@@ -558,9 +558,9 @@ Public Class ccLEDES
                         CDbl(lds.Rows.Item(liLoop).Item("ELTax3"))) * total / 100
                     LINE_ITEM_ADJUSTMENT_AMOUNT = otheramt + total
 
-                    bMSTExcludeItemTax = False
-                    bMSTExcludeItemTax = ff_METExcludeItemTax(lds.Rows.Item(liLoop).Item("ProjectID"), strConnBQ)
-                    If bMSTExcludeItemTax = True Then
+                    bMETExcludeItemTax = False
+                    bMETExcludeItemTax = ff_METExcludeItemTax(lds.Rows.Item(liLoop).Item("ProjectID"), strConnBQ)
+                    If bMETExcludeItemTax = True Then
                         linetot = CDbl(LINE_ITEM_UNIT_COST) * CDbl(LINE_ITEM_NUMBER_OF_UNITS) + otheramt
                     Else
                         linetot = CDbl(LINE_ITEM_ADJUSTMENT_AMOUNT) + CDbl(LINE_ITEM_UNIT_COST) * CDbl(LINE_ITEM_NUMBER_OF_UNITS)
@@ -570,9 +570,9 @@ Public Class ccLEDES
                     Try
                         ' The project flag is passed on so the ratio's base matches the linetot
                         ' base chosen above.
-                        MainTax = MainExpenseTax(fsTranID.ToString, strConnBQ, bMSTExcludeItemTax) * linetot
+                        MainTax = MainExpenseTax(fsTranID.ToString, strConnBQ, bMETExcludeItemTax) * linetot
                         LINE_ITEM_ADJUSTMENT_AMOUNT = CDbl(LINE_ITEM_ADJUSTMENT_AMOUNT) + MainTax
-                    Catch exMainServiceTaxDiv As Exception
+                    Catch exMainExpenseTaxDiv As Exception
                         'ignore
                     End Try
                 Else
