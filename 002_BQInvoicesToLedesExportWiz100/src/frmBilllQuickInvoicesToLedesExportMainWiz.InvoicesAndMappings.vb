@@ -88,7 +88,7 @@ Partial Public Class frmBilllQuickInvoicesToLedesExportMainWiz
                         ' kept in sClientMatterID so summarized rows can restore it later.
                         sGetClientMattID = fp_MapClientItem(Me.cmbClientMatterID.Text.Trim, .CLIENT_ID, .LAW_FIRM_MATTER_ID) ' 10.0.6.5
 
-                        sClientMatterID = CStr(gf_ExecuteQueryScalar(sGetClientMattID, cnGlobal))
+                        sClientMatterID = gf_ExecuteQueryScalar(sGetClientMattID, cnGlobal)
                         Dim tInvBillAmt As Double
                         ' The exported total is the billed amount plus any retainer applied, with
                         ' a null in either counted as 0; e.g. 800 billed and 200 retainer gives
@@ -111,7 +111,7 @@ Partial Public Class frmBilllQuickInvoicesToLedesExportMainWiz
                         .INVOICE_DESCRIPTION = CStr(gf_genericScalarExecute(sGetProjectName, gs_ConnectString))
 
                         ' Line item numbering restarts at 0 for each invoice.
-                        .LINE_ITEM_NUMBER = CStr(0)
+                        .LINE_ITEM_NUMBER = "0"
 
                         .LAW_FIRM_ID = Me.txtEmployerID.Text
 
@@ -142,23 +142,23 @@ Partial Public Class frmBilllQuickInvoicesToLedesExportMainWiz
                             ' placeholder order.
                             sSql = "SELECT TransactionTable.TransactionID,TransactionTable.ProjectID FROM TransactionTable WHERE TransactionInvNum=?"
                             sSql = sSql + " AND PayID is NULL;"
-                            Dim grdChildrenTrans As OleDbDataReader = Nothing
+                            Dim rdrChildrenTrans As OleDbDataReader = Nothing
                             Dim oCmd As OleDbCommand = Nothing
                             oCmd = New OleDbCommand(sSql, cnGlobal)
                             oCmd.Parameters.AddWithValue("@TransactionInvNum", Convert.ToString(TransRow.Cells("TransactionInvNum").Value))
-                            grdChildrenTrans = oCmd.ExecuteReader()
+                            rdrChildrenTrans = oCmd.ExecuteReader()
 
                             ' Build the TE string if "SuppressTE" is True for a given ProjectID
-                            While grdChildrenTrans.Read()
-                                sTransProjectID = CStr(grdChildrenTrans("ProjectID"))
+                            While rdrChildrenTrans.Read()
+                                sTransProjectID = CStr(rdrChildrenTrans("ProjectID"))
                                 projRowsTrans = Nothing
                                 If dsMapping.Tables("Project").Rows.Count > 0 Then
                                     projRowsTrans = dsMapping.Tables("Project").[Select]("ProjectID='" + sTransProjectID + "'")
                                     If (projRowsTrans.Length = 0) Then
                                         projRowsTrans = Nothing
-                                        .cp_AddTimeEntryData((grdChildrenTrans("TransactionID")), gs_ConnectString)
+                                        .cp_AddTimeEntryData((rdrChildrenTrans("TransactionID")), gs_ConnectString)
                                         ' Exp's
-                                        .cp_AddExpense((grdChildrenTrans("TransactionID")), gs_ConnectString)
+                                        .cp_AddExpense((rdrChildrenTrans("TransactionID")), gs_ConnectString)
                                     Else
 
                                         If projRowsTrans(0)("SuppressTE") = True Then
@@ -167,27 +167,27 @@ Partial Public Class frmBilllQuickInvoicesToLedesExportMainWiz
                                             ' value that a joint invoice set above.
                                             .CLIENT_MATTER_ID = sClientMatterID
                                             projRowsTrans = dsMapping.Tables("Project").[Select]("ProjectID='" + sTransProjectID + "'")
-                                            .cp_AddSumerizedData((grdChildrenTrans("TransactionID")), gs_ConnectString, projRowsTrans(0))
+                                            .cp_AddSumerizedData((rdrChildrenTrans("TransactionID")), gs_ConnectString, projRowsTrans(0))
                                             ' 10.0.6.6
                                             bSendTaxSep = chkSalesTaxasSeperate.Checked
                                             If (bSendTaxSep = True) Then
-                                                .cp_AddSumerizedSalesTaxData((grdChildrenTrans("TransactionID")), gs_ConnectString, projRowsTrans(0))
+                                                .cp_AddSumerizedSalesTaxData((rdrChildrenTrans("TransactionID")), gs_ConnectString, projRowsTrans(0))
                                             End If
                                         Else
-                                            .cp_AddTimeEntryData((grdChildrenTrans("TransactionID")), gs_ConnectString)
+                                            .cp_AddTimeEntryData((rdrChildrenTrans("TransactionID")), gs_ConnectString)
                                             ' Exp's
-                                            .cp_AddExpense((grdChildrenTrans("TransactionID")), gs_ConnectString)
+                                            .cp_AddExpense((rdrChildrenTrans("TransactionID")), gs_ConnectString)
                                         End If
                                     End If
                                 Else
-                                    .cp_AddTimeEntryData((grdChildrenTrans("TransactionID")), gs_ConnectString)
+                                    .cp_AddTimeEntryData((rdrChildrenTrans("TransactionID")), gs_ConnectString)
                                     ' Exp's
-                                    .cp_AddExpense((grdChildrenTrans("TransactionID")), gs_ConnectString)
+                                    .cp_AddExpense((rdrChildrenTrans("TransactionID")), gs_ConnectString)
                                 End If
                             End While
                             ' Closing the reader frees cnGlobal for the next invoice's scalar
                             ' query.
-                            grdChildrenTrans.Close()
+                            rdrChildrenTrans.Close()
                         Else ' JI is zero - NOT joint invoice
                             sProjID = CStr(TransRow.Cells("ProjectID").Value)
                             projRows = Nothing

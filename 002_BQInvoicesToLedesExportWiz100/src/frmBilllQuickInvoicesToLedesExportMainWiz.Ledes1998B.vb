@@ -316,7 +316,7 @@ Partial Public Class frmBilllQuickInvoicesToLedesExportMainWiz
 
                     ledesExport.INVOICE_DESCRIPTION = CStr(adoRsBillMast.Rows(i)("ProjectName"))
 
-                    ledesExport.LINE_ITEM_NUMBER = CStr(0)
+                    ledesExport.LINE_ITEM_NUMBER = "0"
 
                     ledesExport.LAW_FIRM_ID = txtEmployerID.Text
                     ledesExport.CLIENT_MATTER_ID = sClientMatterID
