@@ -168,6 +168,7 @@ Partial Class frmReports
             .dialogLeft = Me.Left + (Me.Width / 2) - (pVBform.Width / 2)
         End With
         pVBform.ShowDialog(Me)
+        pVBform.Dispose()
     End Sub
 
     Private Sub cmdSaveAs_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSaveAs.Click
@@ -184,6 +185,7 @@ Partial Class frmReports
             .dialogLeft = Me.Left + (Me.Width / 2) - (pVBform.Width / 2)
         End With
         pVBform.ShowDialog(Me)
+        pVBform.Dispose()
     End Sub
 
     Private Sub cmdNew_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdNew.Click
@@ -204,6 +206,7 @@ Partial Class frmReports
             .dialogLeft = Me.Left + (Me.Width / 2) - (pVBform.Width / 2)
         End With
         pVBform.ShowDialog(Me)
+        pVBform.Dispose()
         ' These buttons and their toolbar twins are enabled once the dialog closes, whatever it
         ' returned.
         Me.cmdSave.Enabled = True
