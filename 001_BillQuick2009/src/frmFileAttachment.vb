@@ -1,5 +1,6 @@
 Imports System.IO
 Imports System.Data.OleDb
+Imports System.Collections.Generic
 Imports BQInstrument100
 
 Public Class frmFileAttachment
@@ -8,6 +9,7 @@ Public Class frmFileAttachment
     Private _Callingform As String = ""
     Dim dtNew As New DataTable
     Dim isGridDirty As Boolean = False
+    Dim isRowsDeleteConfirmed As Boolean = False
 
     Public Property CallingForm() As String
         Get
@@ -54,18 +56,25 @@ Public Class frmFileAttachment
                 Dim r As Integer = gridFileList.Selected.Rows.Count
                 Dim intX As Integer = 0
                 Dim strID As String, strName As String
+                Dim logLines As New List(Of String)
                 For intX = 0 To (r - 1)
                     ' Cells are read by position, not key. In dtNew's column order, index 5 is
                     ' LinkedRecordID and index 2 is Description, so reordering
                     ' fp_DefineGridDataTable changes what is logged here.
                     strID = gridFileList.Selected.Rows(intX).Cells(5).Value.ToString()
                     strName = gridFileList.Selected.Rows(intX).Cells(2).Value.ToString()
-                    WriteToEventLogFile(gs_userid & "~" & Chr(246) & "~" & "Link Files " & "~" & Chr(246) & "~" & "Delete" & "~" & Chr(246) & "~" & strID & ":" & strName)
+                    logLines.Add(gs_userid & "~" & Chr(246) & "~" & "Link Files " & "~" & Chr(246) & "~" & "Delete" & "~" & Chr(246) & "~" & strID & ":" & strName)
                 Next
                 ' This raises BeforeRowsDeleted, which asks for confirmation and deletes the rows
-                ' from LinkedFiles at once. The log lines above are written before that prompt is
-                ' answered.
+                ' from LinkedFiles at once. The log lines above are written only if that prompt is
+                ' answered Yes.
+                isRowsDeleteConfirmed = False
                 gridFileList.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.DeleteRows)
+                If isRowsDeleteConfirmed Then
+                    For Each strLine As String In logLines
+                        WriteToEventLogFile(strLine)
+                    Next
+                End If
             Case Else
         End Select
     End Sub
@@ -87,9 +96,9 @@ Public Class frmFileAttachment
                     strEntryType = "0"
                     strFileURL = ""
                     strDesc = ""
-                    ' Rows added by fp_AddFiletoGrid never get a LinkedFileID, while rows loaded
-                    ' by fp_BuildDataset carry the database value, so DBNull here means the row
-                    ' has never been saved.
+                    ' Rows added by fp_AddFiletoGrid get a LinkedFileID only once saved, while rows
+                    ' loaded by fp_BuildDataset carry the database value, so DBNull here means the
+                    ' row has never been saved.
                     If (dtNew.Rows(intX).Item("LinkedFileID") Is DBNull.Value) Then
                         isnew = True
                         strGUID = System.Guid.NewGuid().ToString()
@@ -129,8 +138,9 @@ Public Class frmFileAttachment
                             ' exception, so a failed row stays dirty and is offered again when the
                             ' form closes.
                             dtNew.Rows(intX).Item("IsDirty") = 0
+                            dtNew.Rows(intX).Item("LinkedFileID") = strGUID
                         Catch ex As Exception
-
+                            gp_ExceptionHandler(ex, False, False)
                         End Try
                     Else
                         strSQL = "UPDATE LinkedFiles SET "
@@ -153,7 +163,7 @@ Public Class frmFileAttachment
                             savedmsgshown = True
                             dtNew.Rows(intX).Item("IsDirty") = 0
                         Catch ex As Exception
-
+                            gp_ExceptionHandler(ex, False, False)
                         End Try
 
                     End If
@@ -474,9 +484,10 @@ ErrorHandler:
                 Try
                     gf_ExecuteQueryScalar(strSQL, Nothing)
                 Catch ex As Exception
-
+                    gp_ExceptionHandler(ex, False, False)
                 End Try
             Next i
+            isRowsDeleteConfirmed = True
             ' The grid's own delete prompt is suppressed because the question was already asked
             ' above.
             e.DisplayPromptMsg = False

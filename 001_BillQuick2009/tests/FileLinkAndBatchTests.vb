@@ -87,6 +87,9 @@ Public Class FileAttachmentTests
         Drop(f, Path.Combine(source, "report.txt"))
         f.gridFileList.Rows(0).Cells("Description").Value = "Bob's notes"
         Tool(f, "TB_ToolClick", f.TB, "kSave", "OK")
+        ' Saved again before the form closes, the link is updated, not added a second time.
+        f.gridFileList.Rows(0).Cells("IsDirty").Value = -1
+        Tool(f, "TB_ToolClick", f.TB, "kSave", "OK")
         f.Close()
         f = Open()
         Assert.Equal(1, f.gridFileList.Rows.Count)
