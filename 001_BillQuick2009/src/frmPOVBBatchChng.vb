@@ -562,7 +562,9 @@ Public Class frmPOVBBatchChng
             bChg = True
             ' The Type text comes from fp_fillItems. Expense 0 and Service 1 match the Type codes
             ' in the time and expense grid.
-            If cmbItem.ActiveRow.Cells("Type").Value = "Expense" Then
+            If cmbItem.ActiveRow Is Nothing Then
+                sItemTypeChg = 0
+            ElseIf cmbItem.ActiveRow.Cells("Type").Value = "Expense" Then
                 sItemTypeChg = 0
             ElseIf cmbItem.ActiveRow.Cells("Type").Value = "Service" Then
                 sItemTypeChg = 1

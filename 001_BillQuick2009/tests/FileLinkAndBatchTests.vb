@@ -167,6 +167,11 @@ Public Class BatchChangeTests
         Assert.Equal(0, f.sItemTypeChg)
         Assert.Equal(15.0, f.sUnitsChg)
         Assert.Equal(0.0, f.sRateChg)
+        ' An item typed that is not in the list is returned as typed.
+        f = Open(frmPOVBBatchChng._OpenAs.PO)
+        f.cmbItem.Text = "PERMITS"
+        f.cmdOk.PerformClick()
+        Assert.Equal("PERMITS", f.sitemChg)
     End Sub
 
     <Fact>
