@@ -78,9 +78,9 @@ Partial Public Class frmReports
 					' The UNION takes its column names from the first SELECT. Captions are set
 					' later by column position, so the secured and unsecured branches can name the
 					' second column differently.
-					SearchStr = "SELECT ActivityID as ID, ActivityDescription as Description FROM Activity WHERE isInActive=0 "
+					SearchStr = "SELECT ActivityID as ID, ActivityDescription as Description FROM Activity WHERE (isInActive=0 OR isInActive IS NULL) "
 					SearchStr = SearchStr & "UNION "
-					SearchStr = SearchStr & "SELECT ExpID AS ID, ExpDescription as Description FROM Expense WHERE isInActive=0 ORDER BY ID;"
+					SearchStr = SearchStr & "SELECT ExpID AS ID, ExpDescription as Description FROM Expense WHERE (isInActive=0 OR isInActive IS NULL) ORDER BY ID;"
 				End If
 				
 				DisplayHeader = "ID"
@@ -99,7 +99,7 @@ Partial Public Class frmReports
 					SearchStr = SearchStr & " ORDER BY ActivityID "
 					UserParams = 1
 				Else
-					SearchStr = "SELECT ActivityID, ActivityDescription FROM Activity WHERE isInActive=0 ORDER BY ActivityID;"
+					SearchStr = "SELECT ActivityID, ActivityDescription FROM Activity WHERE (isInActive=0 OR isInActive IS NULL) ORDER BY ActivityID;"
 				End If
 				
 				DisplayHeader = "ActivityID"
