@@ -313,9 +313,9 @@ Partial Public Class frmReports
                     strFilename = ""
                 End Try
             End If
-            ' Only .rpt, .rpc and .rpl names are accepted, and EndsWith is case-sensitive, so
-            ' "Invoice.RPT" exits here and leaves the previous report and filters in place.
-            If strFilename.EndsWith(".rpt") Or strFilename.EndsWith(".rpc") Or strFilename.EndsWith(".rpl") Then
+            ' Only .rpt, .rpc and .rpl names are accepted, in any letter case; any other name
+            ' exits here and leaves the previous report and filters in place.
+            If strFilename.EndsWith(".rpt", StringComparison.OrdinalIgnoreCase) Or strFilename.EndsWith(".rpc", StringComparison.OrdinalIgnoreCase) Or strFilename.EndsWith(".rpl", StringComparison.OrdinalIgnoreCase) Then
                 fs_ReportWanted = strFilename
             Else
                 Exit Sub
