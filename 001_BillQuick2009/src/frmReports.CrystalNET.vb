@@ -59,9 +59,8 @@ Partial Public Class frmReports
                     dr.Item("ReportName") = dt_RptGrps.Rows(rCnt).Item(0).ToString
                     dr.Item("ReportGroup") = dt_Main.Rows(i).Item(0).ToString
                     dr.Item("ReportFileName") = dt_RptGrps.Rows(rCnt).Item(1).ToString
-                    ' CBool on the text of a NULL value receives an empty string and throws. The
-                    ' handler below then abandons the whole list.
-                    dr.Item("IsSystemReport") = CBool(dt_RptGrps.Rows(rCnt).Item(2).ToString)
+                    ' A NULL flag is read as False; other values go through CBool on their text.
+                    dr.Item("IsSystemReport") = Not IsDBNull(dt_RptGrps.Rows(rCnt).Item(2)) AndAlso CBool(dt_RptGrps.Rows(rCnt).Item(2).ToString)
                     dt_ReportRows.Rows.Add(dr)
                 Next
             Next
@@ -565,6 +564,10 @@ Partial Public Class frmReports
                 ' Fields whose table is not in the report are not offered as filters.
                 Continue For
             End If
+            ' A display name already listed at a lower index is offered only once.
+            If Array.IndexOf(DateFields, DateFields(lsFieldIndex)) < lsFieldIndex Then
+                Continue For
+            End If
             ' This only matches when lsReportWanted has the "folder\file" form, that is, when it
             ' came from fs_ReportWanted or from a list not loaded from the database.
             If lsReportWanted = "Billing\Account Transaction.rpt" And (DateFields(lsFieldIndex) = "Payment Client ID" Or DateFields(lsFieldIndex) = "Payment Date") Then
@@ -654,6 +657,7 @@ ErrorHandler:
         lRptEngine = New CrystalDecisions.CrystalReports.Engine.ReportDocument
 
 
+        Try
         lRptEngine.Load(ReportFile)
         lReportDefCon = lRptEngine.ReportClientDocument
         ' FieldName is ByRef, so the caller's variable loses its braces here. For example,
@@ -684,6 +688,11 @@ ErrorHandler:
         lRptEngine.Close()
         lRptEngine = Nothing
 
+        Finally
+            If lRptEngine IsNot Nothing Then
+                lRptEngine.Close()
+            End If
+        End Try
 
     End Function
 

@@ -104,6 +104,8 @@ Public Class ReportsTests
         File.Copy(Path.Combine(AppPath, "Reports", "Client", "Client List.rpt"), Path.Combine(sFolder, "Campaigns.rpt"))
         Try
             gp_UpdateReportListTable()
+            ' A report whose system flag is empty is listed, and so are all the others.
+            gf_ExecuteQuery("UPDATE ReportList SET IsSystemReport = NULL WHERE ReportName = 'Campaigns'", Nothing)
             Assert.EndsWith("Campaigns.rpt", Preview(OpenReport("Custom", "Campaigns")).FileName)
             Dim f As frmReports = frmReports.DefInstance
             Dim timeExpense = Function() f.gridFileList.Rows.First(Function(r) r.Cells(0).Text = "TimeExpense").ChildBands(0).Rows(0)
