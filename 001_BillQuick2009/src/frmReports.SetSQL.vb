@@ -299,7 +299,7 @@ Partial Public Class frmReports
                         "CASE ELBilled " &
                         "WHEN 'P' THEN 'Yes (Billed Expenses Only)' " &
                         "ELSE 'No (Un-Billed Expenses Only)' " &
-                        "END AS [Expense Items_Billed],ELBilled"
+                        "END AS [Expense Items Billed],ELBilled"
                         ls_SqlStr &= ",0 As Sel, " & pComboOrder &
                                     " as ComboOrder, " & li_CustomValues &
                                     " as CustomValues, " & li_IsNumericValue &
@@ -1120,7 +1120,7 @@ Partial Public Class frmReports
                         ' PayMethod is compared as text ('1' through '9' and 'A'), which is why
                         ' IsNumericValue stays 0. Switch returns NULL for any code it does not
                         ' list, so such codes appear with an empty label next to their raw value.
-                        ls_SqlStr = "Select DISTINCT SWITCH(PayMethod='1','Check',PayMethod='2','Cash',PayMethod='3','Credit '," &
+                        ls_SqlStr = "Select DISTINCT SWITCH(PayMethod='1','Check',PayMethod='2','Cash',PayMethod='3','Credit'," &
                                     "PayMethod='4','Write-Off',PayMethod='5','Other',"
                         ls_SqlStr &= "PayMethod='6','Debit',PayMethod='7','Credit-Card',PayMethod='8','EFT'," &
                                     "PayMethod='9','Money-Order',PayMethod='A','Used-Retainer') As  PaymentMethod,PayMethod "
