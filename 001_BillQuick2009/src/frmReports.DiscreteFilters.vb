@@ -85,7 +85,9 @@ Partial Public Class frmReports
             Else
                 ' On SQL the archive is a separate catalog named after the main one plus ARK; for
                 ' example, BQ becomes BQARK.
-                fs_connectstring2 = gs_ConnectString.Replace(gs_InitialCatalog, gs_InitialCatalog & "ARK")
+                Dim fs_Builder As New OleDbConnectionStringBuilder(gs_ConnectString)
+                fs_Builder("Initial Catalog") = gs_InitialCatalog & "ARK"
+                fs_connectstring2 = fs_Builder.ConnectionString
             End If
 
             cnAR3 = New OleDbConnection(fs_connectstring2) 'Initialize ADO connection library
@@ -202,7 +204,7 @@ Partial Public Class frmReports
             gridFileList.DataSource = Nothing
 
             ' Checked lists report files from gs_ReportDir and allows browsing; unchecked lists
-            ' reports from the database. Errors in either fill are swallowed.
+            ' reports from the database. Errors in either fill are reported.
             If chkLegacyView.Checked = True Then
                 g_ListfromDB = False ''Pushes the reportlist into grid from the file system
                 f_subFillReportGrps(gs_ReportDir)
@@ -219,7 +221,7 @@ Partial Public Class frmReports
             '       by finding out which report was processed last time
             f_subFindRow()
         Catch ex As Exception
-
+            gp_ErrHandler(Err.Number, ex.Message, "frmReports_chkLegacyView_CheckedChanged", False, True)
         End Try
     End Sub
 

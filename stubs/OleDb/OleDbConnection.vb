@@ -255,4 +255,13 @@ Namespace Global.System.Data.OleDb
         End Sub
     End Class
 
+    ''' <summary>The keys and values of a connection string; setting one rewrites only that key.</summary>
+    Public Class OleDbConnectionStringBuilder
+        Inherits DbConnectionStringBuilder
+
+        Public Sub New(ByVal connectionString As String)
+            Me.ConnectionString = connectionString
+        End Sub
+    End Class
+
 End Namespace
