@@ -46,6 +46,7 @@ Partial Class frmReports
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
             If Not (components Is Nothing) Then
+                components.Dispose()
             End If
         End If
         MyBase.Dispose(disposing)
