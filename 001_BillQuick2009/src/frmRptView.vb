@@ -33,6 +33,11 @@ Partial Public Class frmRptView
         Return Replace(pValue, "'", "''")
     End Function
 
+    Private Function fp_SqlLikeText(ByVal pValue As String) As String
+        ' Brackets LIKE wildcards so they match literally, then doubles the quotes
+        Return fp_SqlText(pValue.Replace("[", "[[]").Replace("_", "[_]").Replace("%", "[%]"))
+    End Function
+
     ''' <summary>
     ''' Joins the first column of every row with commas, skipping DBNull. For example, rows "P1",
     ''' NULL, "P2" give "P1,P2". With no rows, or only NULLs (as MIN/MAX give over no matches), the
@@ -83,6 +88,9 @@ Partial Public Class frmRptView
             Get_Record = retstr
 
         Catch ex As Exception
+            If rdr IsNot Nothing AndAlso Not rdr.IsClosed Then
+                rdr.Close()
+            End If
             gp_ExceptionHandler(ex, False, True)
             Exit Function
         End Try
@@ -429,7 +437,7 @@ Partial Public Class frmRptView
                     ' IN SPLIT turns the comma list into an array, e.g. SPLIT('P1,P2',','). The
                     ' date is written as Crystal Date arguments: 31 March 2009 gives
                     ' Date(2009,03,31).
-                    strSelFormula = "{TransactionTable.ProjectID} IN SPLIT('" & ProjId & "',',') AND {TransactionTable.InvoiceDate} <= Date(" & Format(endDate, "yyyy,MM,dd") & ")"
+                    strSelFormula = "{TransactionTable.ProjectID} IN SPLIT('" & Replace(ProjId, "'", "''") & "',',') AND {TransactionTable.InvoiceDate} <= Date(" & Format(endDate, "yyyy,MM,dd") & ")"
                     strPrinterName = "PV"
                     strReportName = gs_ReportDir & "Project\Account Transaction.rpt"
                     iReportDest = 0
@@ -529,7 +537,7 @@ Partial Public Class frmRptView
     ''' was never handed to the mail form.
     ''' </summary>
     Private Sub frmRptView_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        Dim objRptDoc As New ReportDocument
+        Dim objRptDoc As ReportDocument
         objRptDoc = CrystalReportViewer1.ReportSource
 
         If Not g_IsInMail Then
@@ -552,7 +560,7 @@ Partial Public Class frmRptView
         ' This function sort the report based on selected Index
 
         Try
-            Dim objRptDoc As New ReportDocument
+            Dim objRptDoc As ReportDocument
             objRptDoc = CrystalReportViewer1.ReportSource
 
             If pSrtDirection = "ASC" Then
@@ -639,7 +647,7 @@ ErrHandler:
 
             Select Case e.Tool.Key
                 Case "kCmbSort"
-                    Dim objRptDoc As New ReportDocument
+                    Dim objRptDoc As ReportDocument
                     objRptDoc = CrystalReportViewer1.ReportSource
                     cmb = New Infragistics.Win.UltraWinToolbars.ComboBoxTool("kCmbSort")
                     cmb = CType(TB.Tools("kCmbSort"), Infragistics.Win.UltraWinToolbars.ComboBoxTool)
@@ -706,7 +714,7 @@ ErrHandler:
         Try
 
 
-            Dim Report As New ReportDocument
+            Dim Report As ReportDocument
 
             Report = CrystalReportViewer1.ReportSource
 
@@ -889,7 +897,7 @@ ErrHandler:
 
 
         Catch ex As Exception
-
+            gp_ExceptionHandler(ex, False, True)
         End Try
 
 
@@ -987,7 +995,7 @@ ErrHandler:
     Public Sub fp_PrinterANDPageSetup()
         ' this function displays the pageSetup Dialog
         Try
-            Dim objRptDoc As New ReportDocument
+            Dim objRptDoc As ReportDocument
             Dim objPrintDoc As PrintDocument
             Dim objPrintSetting As PrinterSettings
             Dim objPageSetting As PageSettings
@@ -1039,7 +1047,7 @@ ErrHandler:
     Public Sub fp_PrinterANDPageSetup2()
         ' this function displays the Print Dialog
         Try
-            Dim objRptDoc As New ReportDocument
+            Dim objRptDoc As ReportDocument
             Dim objPrintDoc As PrintDocument
             Dim objPrintSetting As PrinterSettings
             Dim objPageSetting As PageSettings
@@ -1090,7 +1098,7 @@ ErrHandler:
 
         Try
 
-            Dim objRptDoc As New ReportDocument
+            Dim objRptDoc As ReportDocument
 
 
             objRptDoc = CrystalReportViewer1.ReportSource
@@ -1193,10 +1201,10 @@ ErrHandler:
         Dim Rpt2 As Integer
         Dim msg As System.Windows.Forms.DialogResult
         Dim fnt As Font
-        Dim oReportDocument As New ReportDocument
+        Dim oReportDocument As ReportDocument
         Dim ob As Object
         Dim oSubReportObject As SubreportObject
-        Dim sr As New ReportDocument
+        Dim sr As ReportDocument
         Dim oSR As Object
         FontDialog1.AllowScriptChange = False
         FontDialog1.ShowColor = True
@@ -1266,11 +1274,11 @@ ErrHandler:
                     End Try
                 Next f
             End If
+            ' This is reached only when the font dialog is confirmed, so the report then counts
+            ' as changed.
+            g_ReportModified = True
+            CrystalReportViewer1.RefreshReport()
         End If
-        ' This is reached even when the font dialog is cancelled, so the report then also counts
-        ' as changed.
-        g_ReportModified = True
-        CrystalReportViewer1.RefreshReport()
     End Sub
 
     ''' <summary>
@@ -1319,7 +1327,7 @@ ErrHandler:
                 If gs_DataProvider <> "SQL" Then
                     strSQL = "SELECT COUNT(*) FROM BQSTable WHERE ParamValue ='" & fp_SqlText(pTemplateName) & "'"
                 Else
-                    strSQL = "SELECT COUNT(*) FROM BQSTable WHERE ParamValue LIKE '" & fp_SqlText(pTemplateName) & "'"
+                    strSQL = "SELECT COUNT(*) FROM BQSTable WHERE ParamValue LIKE '" & fp_SqlLikeText(pTemplateName) & "'"
                 End If
                 strCount = gf_ExecuteQueryScalar(strSQL, Nothing)
                 If Not strCount = "" Then
@@ -1341,7 +1349,7 @@ ErrHandler:
                     If gs_DataProvider <> "SQL" Then
                         strSQL = "UPDATE BQSTable SET ParamValue='" & fp_SqlText(pNewTemplateName) & "'  WHERE ParamValue ='" & fp_SqlText(pTemplateName) & "'"
                     Else
-                        strSQL = "UPDATE BQSTable SET ParamValue='" & fp_SqlText(pNewTemplateName) & "'  WHERE ParamValue LIKE '" & fp_SqlText(pTemplateName) & "'"
+                        strSQL = "UPDATE BQSTable SET ParamValue='" & fp_SqlText(pNewTemplateName) & "'  WHERE ParamValue LIKE '" & fp_SqlLikeText(pTemplateName) & "'"
 
                     End If
                     gf_ExecuteQuery(strSQL, Nothing)
@@ -1425,7 +1433,7 @@ ErrHandler:
                 Exit Function
             Else
                 Try
-                    strSQL = "SELECT * FROM ReportControl WHERE ReportID = {" & pTempOrgID & "}"
+                    strSQL = "SELECT * FROM ReportControl WHERE ReportID = {guid {" & pTempOrgID & "}}"
                     Dim oCmd As OleDbCommand = New OleDbCommand(strSQL, cnGlobal)
                     rsTemp = oCmd.ExecuteReader()
                     oCmd.Dispose()
@@ -1451,6 +1459,8 @@ ErrHandler:
                     If Not rsTemp.IsClosed Then
                         rsTemp.Close()
                     End If
+                    fp_CopyReportSecurity = False
+                    Exit Function
                 End Try
             End If
         Catch ex As Exception

@@ -266,6 +266,18 @@ Namespace Global.System.Data.OleDb
                 Return Convert.ToString(args(1), CultureInfo.InvariantCulture)
             End Function
         End Class
+
+        ''' <summary>x LIKE pattern as Jet and SQL Server read it: % and _ are wildcards and [...] matches one character of
+        ''' a set, so [_] is an underscore itself; letter case is ignored.</summary>
+        <SqliteFunction(Name:="LIKE", Arguments:=2, FuncType:=FunctionType.Scalar)>
+        Friend Class LikeFunction
+            Inherits SqliteFunction
+            Public Overrides Function Invoke(ByVal args As Object()) As Object
+                If TypeOf args(0) Is DBNull OrElse TypeOf args(1) Is DBNull Then Return DBNull.Value
+                Dim pattern As String = Regex.Replace(CStr(args(0)), "\[[^\]]+\]|.", Function(m) If(m.Value = "%", ".*", If(m.Value = "_", ".", If(m.Length > 1, m.Value.Replace("\", "\\"), Regex.Escape(m.Value)))), RegexOptions.Singleline)
+                Return If(Regex.IsMatch(CStr(args(1)), "^" & pattern & "$", RegexOptions.IgnoreCase Or RegexOptions.Singleline), 1, 0)
+            End Function
+        End Class
     End Class
 
 End Namespace

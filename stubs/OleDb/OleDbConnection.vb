@@ -23,7 +23,7 @@ Namespace Global.System.Data.OleDb
         Friend Catalog As String
 
         Shared Sub New()
-            For Each t As Type In New Type() {GetType(JetSql.IsNullFunction), GetType(JetSql.SwitchFunction), GetType(JetSql.RightFunction), GetType(JetSql.NewIdFunction), GetType(JetSql.ConvertFunction)}
+            For Each t As Type In New Type() {GetType(JetSql.IsNullFunction), GetType(JetSql.SwitchFunction), GetType(JetSql.RightFunction), GetType(JetSql.NewIdFunction), GetType(JetSql.ConvertFunction), GetType(JetSql.LikeFunction)}
                 SqliteFunction.RegisterFunction(t)
             Next
         End Sub
