@@ -365,7 +365,7 @@ Public Class frmSSDB
             End If
             Return (True)
         Catch Exep As Exception
-            If Conn.State = ConnectionState.Open Then
+            If Conn IsNot Nothing AndAlso Conn.State = ConnectionState.Open Then
                 Conn.Close()
                 Conn = Nothing
             End If
@@ -429,10 +429,13 @@ Public Class frmSSDB
 
                 ConnectionString = ConnectionString.Trim
                 Cn = New OleDb.OleDbConnection(ConnectionString)
-                Cn.Open()
-                gf_CreateSQLAccounts(Cn)
-                Cn.Close()
-                Cn.Dispose()
+                Try
+                    Cn.Open()
+                    gf_CreateSQLAccounts(Cn)
+                Finally
+                    Cn.Close()
+                    Cn.Dispose()
+                End Try
 
                 Initial_Catalog = Initial_Catalog.Trim
                 Msg = Msg.Trim
@@ -506,8 +509,11 @@ Public Class frmSSDB
                 CN.ConnectionString = ConnectionString
                 CN.Open()
 
-                gf_CreateSQLAccounts(CN)
-                CN.Close()
+                Try
+                    gf_CreateSQLAccounts(CN)
+                Finally
+                    CN.Close()
+                End Try
                 CN = Nothing
 
                 gp_WritetoReg("SOFTWARE\BQE\BQ100\", "DataSource", cmbServerName.Text.Trim)
@@ -521,6 +527,8 @@ Public Class frmSSDB
                 gp_WritetoReg("SOFTWARE\BQE\BQ100\", "UseWinAuth", chkUseWinAuth.CheckState)
 
             Catch Exp As Exception
+                _success = False
+                gp_ExceptionHandler(Exp, False, True)
             End Try
         End If
         ' Unlike open and create, the upsize path closes the dialog on failure as well. The caller
@@ -682,8 +690,6 @@ Public Class frmSSDB
         populate = False
     End Sub
     Private Sub fp_populateDBNames()
-        Me.Cursor = Cursors.WaitCursor
-
         If cmbServerName.Text.Trim = "" Then
             Exit Sub
         End If
@@ -693,6 +699,7 @@ Public Class frmSSDB
                 Exit Sub
             End If
         End If
+        Me.Cursor = Cursors.WaitCursor
         Dim cn As New OleDb.OleDbConnection
         Dim dt As DataTable
         Dim SchemaTable As DataTable
@@ -713,6 +720,7 @@ Public Class frmSSDB
         If Err.Number <> 0 Then
             'this is an error in 2000 that may show when you try to access a database
             Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+            Me.Cursor = Cursors.Default
             MessageBox.Show("Error Occurred:" & Err.Number & vbCrLf & Err.Description, My.Resources.ApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             cn.Close()
             cn = Nothing
@@ -721,6 +729,7 @@ Public Class frmSSDB
 
         If cn.ServerVersion < "07" Then
             Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+            Me.Cursor = Cursors.Default
             MessageBox.Show(My.Resources.ApplicationName & " requires server version 7.0 or better", My.Resources.ApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             cn.Close()
             cn = Nothing
@@ -729,6 +738,7 @@ Public Class frmSSDB
 
         If gs_ProdFlavor <> "ENT" And gs_ProdFlavor <> "" Then
             If gf_GetSQLFlavor(cn) = "SQL" Then
+                Me.Cursor = Cursors.Default
                 MessageBox.Show("The sever name you provided is not a SQL Express server.", My.Resources.ApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 cn.Close()
                 cn = Nothing

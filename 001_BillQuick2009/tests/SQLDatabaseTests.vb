@@ -157,9 +157,9 @@ Public Class SQLDatabaseTests
         gf_ExecuteQuery("UPDATE Miscellaneous SET VersionNum = '9.00'", Nothing)
         Run("OFFICE", "Firm")
         ' Yes to the update: the dialog saves Old's connection, then fails to convert (here the converter is not found
-        ' beside the test host; for the user the converter answers Failed).
+        ' beside the test host; for the user the converter answers Failed) and says the database is not valid.
         Assert.False(Run("OFFICE", "Old", fromOpen:=True))
-        Assert.Equal(1, boxes)
+        Assert.Equal(2, boxes)
         gp_cnGlobal(False)
         Dim connect As String = "", password As String = "", message As String = "", regKey As String = ""
         Assert.Equal(0, GetDBConnectString("", dir, connect, password, message, regKey))
