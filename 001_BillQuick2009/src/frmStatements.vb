@@ -22,6 +22,11 @@ Public Class frmStatements
     ''' user's EmployeeControl rows.
     ''' </summary>
     Dim fb_SkipEmployeeControl As Boolean
+    ''' <summary>
+    ''' True while a date shortcut writes the from and to dates, so the date handlers leave the
+    ''' shortcut list as it is.
+    ''' </summary>
+    Dim fb_SettingShortcutDates As Boolean
 #End Region
 
 #Region "Form Initialization & Load"
@@ -171,8 +176,10 @@ Public Class frmStatements
         gp_selStaticDate(cmbDateShortCuts.Text, pStartDate, pEndDate)
 
         ' Assign the dates to the form
+        fb_SettingShortcutDates = True
         dateFrom1.Value = pStartDate
         dateTo1.Value = pEndDate
+        fb_SettingShortcutDates = False
     End Sub
 
     Private Sub fp_StatementTemplates()
@@ -308,7 +315,7 @@ Public Class frmStatements
         If optAllDates.Checked = False Then
             If optStatDate.Checked = True Then
                 If cmbStatDate.Value = Nothing Then
-                    cmbStatDate.Value = cmbStatDate.Value
+                    cmbStatDate.Value = Today
                 End If
                 ' A Crystal date literal, for example 2009-03-07 becomes "Date(2009,03,07) ". The
                 ' as-of option gives only an inclusive upper bound.
@@ -316,10 +323,10 @@ Public Class frmStatements
                 selectionformula = "({TransactionTable.InvoiceDate} <=(" & hold_DateFrom & "))"
             Else
                 If dateFrom1.Value = Nothing Then
-                    dateFrom1.Value = dateFrom1.Value
+                    dateFrom1.Value = Today
                 End If
                 If dateTo1.Value = Nothing Then
-                    dateTo1.Value = dateTo1.Value
+                    dateTo1.Value = Today
                 End If
                 hold_DateFrom = "Date(" & Format(dateFrom1.Value, "yyyy,MM,dd") & ") "
                 hold_DateTo = "Date(" & Format(dateTo1.Value, "yyyy,MM,dd") & ") "
@@ -360,22 +367,22 @@ Public Class frmStatements
 
 
         ' Filter for Balance greater than.
-        If chkBalanceCheck.Checked = True AndAlso CInt(txtBalance.Text) <> 0 Then
+        If chkBalanceCheck.Checked = True AndAlso CInt(Val(txtBalance.Text)) <> 0 Then
             If zw_formula <> "" Then
                 zw_formula = zw_formula & " AND (sum({@InvBillAmtMinusRetainage},{TransactionTable.TransactionInvNum}) - sum({TransactionTable.TransactionPayAmtApplied},{TransactionTable.TransactionInvNum}) > " _
-                                & CInt(txtBalance.Text) & ")"
+                                & CInt(Val(txtBalance.Text)) & ")"
             Else
                 zw_formula = zw_formula & "(sum({@InvBillAmtMinusRetainage},{TransactionTable.TransactionInvNum}) - sum({TransactionTable.TransactionPayAmtApplied},{TransactionTable.TransactionInvNum}) > " _
-                               & CInt(txtBalance.Text) & ")"
+                               & CInt(Val(txtBalance.Text)) & ")"
             End If
         End If
 
         ' Filter for Aging greater than.
         If chkAging.Checked = True Then
             If selectionformula <> "" Then
-                selectionformula = selectionformula & " AND ({@Age} > " & CInt(txtAging.Text) & " )"
+                selectionformula = selectionformula & " AND ({@Age} > " & CInt(Val(txtAging.Text)) & " )"
             Else
-                selectionformula = selectionformula & "({@Age} > " & CInt(txtAging.Text) & " )"
+                selectionformula = selectionformula & "({@Age} > " & CInt(Val(txtAging.Text)) & " )"
             End If
         End If
         ' Filter for Client -Is Active
@@ -502,10 +509,12 @@ Public Class frmStatements
 
     Private Sub dateFrom1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dateFrom1.TextChanged
         ' Any text change selects the last item, so "Custom" must stay last in the shortcut list.
+        If fb_SettingShortcutDates Then Exit Sub
         cmbDateShortCuts.SelectedIndex = cmbDateShortCuts.Items.Count - 1
     End Sub
 
     Private Sub dateTo1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dateTo1.TextChanged
+        If fb_SettingShortcutDates Then Exit Sub
         cmbDateShortCuts.SelectedIndex = cmbDateShortCuts.Items.Count - 1
     End Sub
 
@@ -790,7 +799,7 @@ ERROR_Renamed:
             End Select
 
             ' The table is named before it is added so that lookups by name find it. On any error
-            ' Grid1 keeps its previous DataSource.
+            ' the error is reported and the dropdown does not open.
             MyDataTable = gf_GetDataTable(lsql, cnGlobal)
             MyDataTable.TableName = DtName
             If ds_Filters Is Nothing Then
@@ -799,7 +808,9 @@ ERROR_Renamed:
             ds_Filters.Tables.Add(MyDataTable)
             Grid1.DataSource = ds_Filters.Tables(DtName)
 
-        Catch
+        Catch ex As Exception
+            e.Cancel = True
+            Call gp_ExceptionHandler(ex, False, True)
         End Try
     End Sub
 #End Region

@@ -98,6 +98,9 @@ Public Class StatementsTests
         f.ChkActiveClients.Checked = True
         f.ChkInActiveProjects.Checked = True
         f.optProjectStat.Checked = True
+        ' A ticked balance whose amount was cleared adds nothing.
+        f.chkBalanceCheck.Checked = True
+        f.txtBalance.Text = ""
         Assert.Equal({"Report: " & Path.Combine(gs_ReportDir, "Client", "Statement(by project).rpt"), "Tables: TransactionTable, Client, Project", _
                       "Record selection formula: ({TransactionTable.InvoiceDate} >=(Date(2009,01,01) ) AND {TransactionTable.InvoiceDate} <=(Date(2009,01,31) ))" & _
                       " AND ({TransactionTable.ProjectID} IN {?PARAM2}) AND ({Project.EmployeeID} IN {?PARAM3})" & _
