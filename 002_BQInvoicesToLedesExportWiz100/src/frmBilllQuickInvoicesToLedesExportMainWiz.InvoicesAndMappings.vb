@@ -108,7 +108,7 @@ Partial Public Class frmBilllQuickInvoicesToLedesExportMainWiz
                         ' literal.
                         sGetProjectName = "SELECT ProjectName FROM Project WHERE ProjectID='" & Replace(Convert.ToString(TransRow.Cells("ProjectID").Value), "'", "''") & "'"
 
-                        .INVOICE_DESCRIPTION = CStr(gf_genericScalarExecute(sGetProjectName, gs_ConnectString))
+                        .INVOICE_DESCRIPTION = Convert.ToString(gf_genericScalarExecute(sGetProjectName, gs_ConnectString))
 
                         ' Line item numbering restarts at 0 for each invoice.
                         .LINE_ITEM_NUMBER = "0"
@@ -229,6 +229,7 @@ Partial Public Class frmBilllQuickInvoicesToLedesExportMainWiz
                 Next
 
             Catch ex As Exception
+                Throw
             End Try
 
         Finally

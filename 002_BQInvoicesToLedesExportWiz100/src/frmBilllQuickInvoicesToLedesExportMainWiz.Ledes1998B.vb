@@ -216,7 +216,7 @@ Partial Public Class frmBilllQuickInvoicesToLedesExportMainWiz
 
     End Sub
     ''' <summary>
-    ''' Exceptions inside the inner Try are absorbed there and do not reach ExportLedes1998B. The
+    ''' Exceptions inside the inner Try are passed on to ExportLedes1998B. The
     ''' Finally still hides and closes the progress form.
     ''' </summary>
     Private Sub fp_SendDateSelected()
@@ -314,7 +314,7 @@ Partial Public Class frmBilllQuickInvoicesToLedesExportMainWiz
                     ' Set Bill End Date
                     ledesExport.BILLING_END_DATE = ledesExport.cf_PadDate(IIf(IsDBNull(adoRsBillMast.Rows(i)("TransactionInvDateTo")) = True, adoRsBillMast.Rows(i)("InvoiceDate"), adoRsBillMast.Rows(i)("TransactionInvDateTo")))
 
-                    ledesExport.INVOICE_DESCRIPTION = CStr(adoRsBillMast.Rows(i)("ProjectName"))
+                    ledesExport.INVOICE_DESCRIPTION = IIf(IsDBNull(adoRsBillMast.Rows(i)("ProjectName")) = True, "", adoRsBillMast.Rows(i)("ProjectName"))
 
                     ledesExport.LINE_ITEM_NUMBER = "0"
 
@@ -322,20 +322,23 @@ Partial Public Class frmBilllQuickInvoicesToLedesExportMainWiz
                     ledesExport.CLIENT_MATTER_ID = sClientMatterID
                     Try
                         ' Time entries and expenses are added separately. A failure in either is
-                        ' ignored, and the invoice is still counted.
+                        ' passed on and stops the export.
                         ledesExport.cp_AddTimeEntryData(adoRsBillMast.Rows(i)("TransactionID"), gs_ConnectString)
                     Catch ex As Exception
+                        Throw
 
                     End Try
                     Try
                         ledesExport.cp_AddExpense(adoRsBillMast.Rows(i)("TransactionID"), gs_ConnectString)
                     Catch ex As Exception
+                        Throw
 
                     End Try
 
                     iProg = iProg + 1
                 Next
             Catch ex As Exception
+                Throw
             End Try
 
         Finally

@@ -155,9 +155,11 @@ Public Class LedesExportTests
         w.chkInvDate.Checked = True
         w.ddtStartDate.DateTime = #1/1/2009#
         w.ddtEndDate.DateTime = #1/31/2009#
+        ' An invoice whose project has no name is exported with an empty description.
+        Run("UPDATE Project SET ProjectName = NULL WHERE ProjectID = 'ACME:LIT'")
         Finish(w)
 
-        Assert.Equal(invoice1001, ExportLines().Skip(1))
+        Assert.Equal(invoice1001.Select(Function(l) l.Replace("Acme v. Roadrunner", "")), ExportLines().Skip(1))
     End Sub
 
     <Fact>
