@@ -49,7 +49,8 @@ Partial Public Class frmBilllQuickInvoicesToLedesExportMainWiz
                 bValueChanged = False
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "BillQuick", MessageBoxButtons.OK, MessageBoxIcon.Stop)
+            e.Cancel = True
         End Try
     End Sub
 
@@ -134,13 +135,12 @@ Partial Public Class frmBilllQuickInvoicesToLedesExportMainWiz
     ''' Any key press in these editors marks the record as changed, including keys that edit
     ''' nothing. BeforeDropDown reads this flag.
     ''' </summary>
-    Private Sub txtAdjustmentAmount_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtUnits.KeyDown, txtAmount.KeyDown, txtAdjustmentAmount.KeyDown, txtTaskCode.KeyDown, txtTotalAmount.KeyDown, txtDescription.KeyDown, txtTimeKeeperID.KeyDown, txtTKName.KeyDown
+    Private Sub txtAdjustmentAmount_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtUnits.KeyDown, txtAmount.KeyDown, txtAdjustmentAmount.KeyDown, txtTaskCode.KeyDown, txtTotalAmount.KeyDown, txtDescription.KeyDown, txtTimeKeeperID.KeyDown, txtTKName.KeyDown, chkSuppressTE.KeyDown, chkSalesTax.KeyDown
         bValueChanged = True
     End Sub
 
     ''' <summary>
-    ''' Only mouse clicks mark the record here; toggling these boxes from the keyboard does not set
-    ''' the flag.
+    ''' Mouse clicks mark the record here; keyboard toggling is marked by the KeyDown handler above.
     ''' </summary>
     Private Sub chkSuppressTE_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles chkSuppressTE.MouseClick, chkSalesTax.MouseClick
         bValueChanged = True
