@@ -11,8 +11,8 @@ Partial Public Class clsSyncSettings
 
 
     ''' <summary>
-    ''' Load handler for the form. Any error is swallowed: the Catch only restores the cursor and
-    ''' leaves the rest of the setup where it stopped.
+    ''' Load handler for the form. On any error the Catch restores the cursor and passes the error
+    ''' on; the rest of the setup is left where it stopped.
     ''' </summary>
     Private Sub clsSyncSettings_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         'Bring up this screen
@@ -102,6 +102,7 @@ Partial Public Class clsSyncSettings
 
         Catch ex As Exception
             System.Windows.Forms.Cursor.Current = Cursors.Default
+            Throw
         End Try
 
     End Sub
@@ -485,13 +486,13 @@ Partial Public Class clsSyncSettings
         ' is rebuilt on each call.
         If dtAGLIncomeAcct Is Nothing Then
             Try
-                ' If fp_GetChartsOfAcct fails, the error is ignored and the view stays Nothing,
-                ' leaving all eight combos unbound. If only the sort fails, the view is kept
-                ' unsorted.
+                ' If fp_GetChartsOfAcct or the sort fails, the error is passed on to the
+                ' caller.
                 dtAGLIncomeAcct = New DataView(fp_GetChartsOfAcct().Tables(0))
                 dtAGLIncomeAcct.Sort = "Account ID"
                 'The account type column is 3 (the fourth column)
             Catch ex As Exception
+                Throw
             End Try
         End If
 
@@ -539,7 +540,7 @@ Partial Public Class clsSyncSettings
                 ' whose Account Type is 0 are listed.
                 dtPaymentCashAcct.RowFilter = "[Account Type]=0"
             Catch ex As Exception
-
+                Throw
             End Try
         End If
 
