@@ -14,8 +14,8 @@ Partial Public Class clsSyncSettings
 
     ''' <summary>
     ''' Exports the accounts through the Peachtree exporter to ChartsOfAcct.csv in the startup
-    ''' folder, reads that file back as a DataSet, then deletes it. Any exception is swallowed, so
-    ''' on failure this returns Nothing.
+    ''' folder, reads that file back as a DataSet, then deletes it. Any exception is shown to the
+    ''' user, and on failure this returns Nothing.
     ''' </summary>
     Private Function fp_GetChartsOfAcct() As DataSet
         Dim ls_Path As String
@@ -51,7 +51,7 @@ Partial Public Class clsSyncSettings
             ' file stays on disk until the next export replaces it.
             Kill(Application.StartupPath & "\ChartsOfAcct.csv")
         Catch Ex As Exception
-
+            MsgBox(Ex.Message, MsgBoxStyle.Exclamation, "Message")
         End Try
         Application.DoEvents()
         Return lds_Results
@@ -174,6 +174,7 @@ Partial Public Class clsSyncSettings
             ' The cursor is reset here too, so a failure in any loader does not leave the wait
             ' cursor showing.
             Cursor.Current = System.Windows.Forms.Cursors.Default
+            MsgBox(Ex.Message, MsgBoxStyle.Exclamation, "Message")
         End Try
     End Sub
 
@@ -258,8 +259,7 @@ Partial Public Class clsSyncSettings
 #Region "Account Tab"
 
     ''' <summary>
-    ''' On a company change the account combos are cleared, but the two vendor bill combos are set
-    ''' only in the Else branch and otherwise keep their current text.
+    ''' On a company change the account combos, including the two vendor bill combos, are cleared.
     ''' </summary>
     Private Sub fp_GetAccountSettings()
 
@@ -271,6 +271,8 @@ Partial Public Class clsSyncSettings
             cmbInvoiceArAcct.Text = ""
             cmbInvoiceGLAcct.Text = ""
             cmbPaymentCashAcct.Text = ""
+            cmbVendorBillAPAcc.Text = ""
+            cmbVendorBillSalesAcc.Text = ""
         Else
             cmbActivityGLIncomeAcct.Text = gf_GetSettings("PEACHT", "_ACT_GLINCOME", BQConn, "")
             cmbActivityInventoryAcct.Text = gf_GetSettings("PEACHT", "_ACT_GLINVENTORY", BQConn, "")
