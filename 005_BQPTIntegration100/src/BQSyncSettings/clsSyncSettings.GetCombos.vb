@@ -84,6 +84,7 @@ Partial Public Class clsSyncSettings
                         dtAccount = New DataView(fp_GetChartsOfAcct.Tables(0))
                         dtAccount.Sort = "Account ID"
                     Catch ex As Exception
+                        Throw
                     End Try
                 End If
 
@@ -113,6 +114,7 @@ Partial Public Class clsSyncSettings
                         ' here and all others to expense items, so the two lists never overlap.
                         dtGActivity.RowFilter = "[Item Class]=6"
                     Catch ex As Exception
+                        Throw
                     End Try
                 End If
 
@@ -486,6 +488,7 @@ Partial Public Class clsSyncSettings
         dtGClient = Nothing
         dtGProject = Nothing
 
+        MyBase.OnClosed(e)
     End Sub
     ''' <summary>
     ''' Shared by all three send option pairs. It recomputes every group whatever the sender, and
