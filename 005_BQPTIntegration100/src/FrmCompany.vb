@@ -60,7 +60,7 @@ Public Class frmCompany
 
 #Region "Controls Event"
     ''' <summary>
-    ''' Any failure here is ignored and Loading stays True, so later drive and folder changes never
+    ''' Any failure here is reported and Loading is still cleared, so later drive and folder changes
     ''' reload the list.
     ''' </summary>
     Private Sub frmCompany_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -70,6 +70,8 @@ Public Class frmCompany
             LoadCompanyList()
             Loading = False
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Loading = False
         End Try
     End Sub
 
