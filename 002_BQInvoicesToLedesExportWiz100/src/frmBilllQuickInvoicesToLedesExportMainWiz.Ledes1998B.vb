@@ -320,20 +320,10 @@ Partial Public Class frmBilllQuickInvoicesToLedesExportMainWiz
 
                     ledesExport.LAW_FIRM_ID = txtEmployerID.Text
                     ledesExport.CLIENT_MATTER_ID = sClientMatterID
-                    Try
-                        ' Time entries and expenses are added separately. A failure in either is
-                        ' passed on and stops the export.
-                        ledesExport.cp_AddTimeEntryData(adoRsBillMast.Rows(i)("TransactionID"), gs_ConnectString)
-                    Catch ex As Exception
-                        Throw
-
-                    End Try
-                    Try
-                        ledesExport.cp_AddExpense(adoRsBillMast.Rows(i)("TransactionID"), gs_ConnectString)
-                    Catch ex As Exception
-                        Throw
-
-                    End Try
+                    ' Time entries and expenses are added separately. A failure in either is
+                    ' passed on and stops the export.
+                    ledesExport.cp_AddTimeEntryData(adoRsBillMast.Rows(i)("TransactionID"), gs_ConnectString)
+                    ledesExport.cp_AddExpense(adoRsBillMast.Rows(i)("TransactionID"), gs_ConnectString)
 
                     iProg = iProg + 1
                 Next

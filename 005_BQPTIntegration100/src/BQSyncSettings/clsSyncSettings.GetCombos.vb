@@ -80,12 +80,8 @@ Partial Public Class clsSyncSettings
                 ' time this item is shown.
                 dtAccount = Nothing
                 If dtAccount Is Nothing Then
-                    Try
-                        dtAccount = New DataView(fp_GetChartsOfAcct.Tables(0))
-                        dtAccount.Sort = "Account ID"
-                    Catch ex As Exception
-                        Throw
-                    End Try
+                    dtAccount = New DataView(fp_GetChartsOfAcct.Tables(0))
+                    dtAccount.Sort = "Account ID"
                 End If
 
                 cmbG2a.DataSource = Nothing
@@ -107,15 +103,11 @@ Partial Public Class clsSyncSettings
 
                 dtGActivity = Nothing
                 If dtGActivity Is Nothing Then
-                    Try
-                        dtGActivity = New DataView(GetAct().Tables(0))
-                        dtGActivity.Sort = "Item ID"
-                        ' The same export feeds ACTIVITY and EXPENSEITEM. Item Class 6 rows go
-                        ' here and all others to expense items, so the two lists never overlap.
-                        dtGActivity.RowFilter = "[Item Class]=6"
-                    Catch ex As Exception
-                        Throw
-                    End Try
+                    dtGActivity = New DataView(GetAct().Tables(0))
+                    dtGActivity.Sort = "Item ID"
+                    ' The same export feeds ACTIVITY and EXPENSEITEM. Item Class 6 rows go
+                    ' here and all others to expense items, so the two lists never overlap.
+                    dtGActivity.RowFilter = "[Item Class]=6"
                 End If
 
                 cmbG2a.DataSource = Nothing

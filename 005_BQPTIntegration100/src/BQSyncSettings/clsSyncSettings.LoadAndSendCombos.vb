@@ -485,15 +485,11 @@ Partial Public Class clsSyncSettings
         ' The field is cleared just above, so this check is always true and the chart of accounts
         ' is rebuilt on each call.
         If dtAGLIncomeAcct Is Nothing Then
-            Try
-                ' If fp_GetChartsOfAcct or the sort fails, the error is passed on to the
-                ' caller.
-                dtAGLIncomeAcct = New DataView(fp_GetChartsOfAcct().Tables(0))
-                dtAGLIncomeAcct.Sort = "Account ID"
-                'The account type column is 3 (the fourth column)
-            Catch ex As Exception
-                Throw
-            End Try
+            ' If fp_GetChartsOfAcct or the sort fails, the error is passed on to the
+            ' caller.
+            dtAGLIncomeAcct = New DataView(fp_GetChartsOfAcct().Tables(0))
+            dtAGLIncomeAcct.Sort = "Account ID"
+            'The account type column is 3 (the fourth column)
         End If
 
         cmbActivityGLIncomeAcct.DataSource = Nothing
@@ -531,17 +527,13 @@ Partial Public Class clsSyncSettings
         dtPaymentCashAcct = Nothing
         If dtPaymentCashAcct Is Nothing Then
 
-            Try
-                ' A second DataView comes from its own call, so the row filter below does not
-                ' narrow the eight combos bound above.
-                dtPaymentCashAcct = New DataView(fp_GetChartsOfAcct().Tables(0))
-                dtPaymentCashAcct.Sort = "Account ID"
-                ' The brackets are needed because the column name contains a space. Only rows
-                ' whose Account Type is 0 are listed.
-                dtPaymentCashAcct.RowFilter = "[Account Type]=0"
-            Catch ex As Exception
-                Throw
-            End Try
+            ' A second DataView comes from its own call, so the row filter below does not
+            ' narrow the eight combos bound above.
+            dtPaymentCashAcct = New DataView(fp_GetChartsOfAcct().Tables(0))
+            dtPaymentCashAcct.Sort = "Account ID"
+            ' The brackets are needed because the column name contains a space. Only rows
+            ' whose Account Type is 0 are listed.
+            dtPaymentCashAcct.RowFilter = "[Account Type]=0"
         End If
 
         ' Unlike the combos above, this one is not cleared before binding.
