@@ -333,7 +333,8 @@ Partial Public Class frmBilllQuickInvoicesToLedesExportMainWiz
             dlgOpen.Filter = "Ledes Export File(*.LDS)|*.LDS"
             dlgOpen.CheckFileExists = False
             dlgOpen.AddExtension = True
-            dlgOpen.ShowDialog()
+            ' A cancelled dialog returns an empty name and leaves every file as it was.
+            If dlgOpen.ShowDialog() <> DialogResult.OK Then Return String.Empty
             ' File.CreateText creates the chosen file or empties an existing one before its path
             ' is returned.
             IO.File.CreateText(dlgOpen.FileName).Close()
@@ -412,9 +413,10 @@ Partial Public Class frmBilllQuickInvoicesToLedesExportMainWiz
                 End If
                 If gridInvoices.Rows.Item(i).Cells("TransactionInvNum").Value = (CStr(sTempString.GetValue(j))) Then
                     gridInvoices.Rows.Item(i).Selected = True
-                    ' The matching row is also deleted from lg_gridInvoices at the same index;
-                    ' False suppresses the delete prompt.
-                    lg_gridInvoices.Rows.Item(i).Delete(False)
+                    ' The matching row is also deleted from lg_gridInvoices, whose later rows each
+                    ' delete moves up one (iCounter counts them); False suppresses the delete prompt.
+                    lg_gridInvoices.Rows.Item(i - iCounter).Delete(False)
+                    iCounter = iCounter + 1
                 End If
             Next
         Next

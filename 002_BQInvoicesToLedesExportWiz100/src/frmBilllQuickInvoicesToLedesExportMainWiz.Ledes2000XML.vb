@@ -356,8 +356,9 @@ Partial Public Class frmBilllQuickInvoicesToLedesExportMainWiz
                     xmlDoc.Save(strPath)
                 Catch io As IO.IOException
 
-                    ' Only this exact path-not-found message leads to the prompt. Any other IO
-                    ' error is ignored, and the finish screen still reports success.
+                    ' Only this exact path-not-found message leads to the prompt. The document is
+                    ' saved at the path chosen there, as ".xml". Any other IO error, or no path
+                    ' chosen, goes on to the error screen.
                     If io.Message = "Could not find a part of the path '" & strPath & "'." Then
                         Dim msg1 As String = "The path you specified could not be found click " & vbNewLine
                         msg1 = msg1 & "yes to specify an alternate path or no to cancel."
@@ -365,14 +366,15 @@ Partial Public Class frmBilllQuickInvoicesToLedesExportMainWiz
                         If MessageBox.Show(msg1, "BillQuick", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then
                             Dim strPath1 As String = fnGetLedesExportDataFile()
                             If strPath1 <> String.Empty Then
-                                ' The path chosen here goes to strBQExpFile. The document is not
-                                ' saved again in this run.
                                 strBQExpFile = strPath1
+                                txtLedesExportDatafile.Text = strPath1.Replace(".lds", ".xml")
+                                xmlDoc.Save(txtLedesExportDatafile.Text)
+                                strPath = ""
                             End If
-                            strPath = ""
 
                         End If
                     End If
+                    If strPath <> "" Then Throw
                 End Try
 
 

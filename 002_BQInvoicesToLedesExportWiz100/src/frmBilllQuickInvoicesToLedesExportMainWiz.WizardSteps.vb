@@ -107,11 +107,13 @@ Partial Public Class frmBilllQuickInvoicesToLedesExportMainWiz
             ' A file name saved earlier in the registry replaces the default built above.
             strBQExpFile = gf_GetRegSetting("BQ100", "BQLEDES", "BQExportFileName", strBQExpFile)
 
-            ' Everything from the last "_" in the full path is replaced by "_", today's MMddyyyy
+            ' Everything from the last "_" in the file name is replaced by "_", today's MMddyyyy
             ' date and ".lds". For example, "X\Data_old.lds" becomes "X\Data_" + today + ".lds".
-            ' A stored name with no "_" makes Remove throw, and the catch shows the message without
-            ' showing the form.
-            strBQExpFile = strBQExpFile.Remove(strBQExpFile.LastIndexOf("_"), strBQExpFile.Length - strBQExpFile.LastIndexOf("_")) & "_" & Format(Now.Date, "MMddyyyy") & ".lds"
+            ' A file name with no "_" loses only its extension: "X_1\Data.lds" becomes
+            ' "X_1\Data_" + today + ".lds".
+            Dim iCut As Integer = strBQExpFile.LastIndexOf("_")
+            If iCut <= strBQExpFile.LastIndexOfAny(New Char() {"\"c, "/"c}) Then iCut = strBQExpFile.Length - IO.Path.GetExtension(strBQExpFile).Length
+            strBQExpFile = strBQExpFile.Remove(iCut, strBQExpFile.Length - iCut) & "_" & Format(Now.Date, "MMddyyyy") & ".lds"
             txtLedesExportDatafile.Text = strBQExpFile
 
             Me.Show()

@@ -191,6 +191,41 @@ Public Class LedesExportTests
     End Sub
 
     <Fact>
+    Public Sub Ledes2000Xml_ToAFolderThatIsGone_ShowsTheError()
+        AddInvoices()
+        Dim w As frmBilllQuickInvoicesToLedesExportMainWiz = OpenWizard("1001")
+        w.rd2kXML.Checked = True
+        w.txtLedesExportDatafile.Text = Path.Combine(dir, "gone", "export.lds")
+        Finish(w)
+
+        Assert.Equal("Error!", w.lblFinishMessage.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ExportFile_SavedNameTakesTodaysDate_CancelledBrowseKeepsTheFile()
+        ' The saved file's name has no "_", its folder's has.
+        gp_WritetoReg(REGKEY, "BQExportFileName", Path.Combine(dir, "my_docs", "export.lds"))
+        Dim w As New frmBilllQuickInvoicesToLedesExportMainWiz With {.gs_ConnectString = connect, .gs_DataProvider = "JET", .gs_DBDir = db}
+        w.StartWizard()
+        Dim today As String = Path.Combine(dir, "my_docs", "export_" & Format(Now.Date, "MMddyyyy") & ".lds")
+        Assert.Equal(today, w.txtLedesExportDatafile.Text)
+
+        Directory.CreateDirectory(Path.Combine(dir, "my_docs"))
+        File.WriteAllText(today, "LEDES1998B[]")
+        Using tClose As New Timer With {.Interval = 50}
+            AddHandler tClose.Tick, Sub()
+                                        For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                                            f.Close()
+                                        Next
+                                    End Sub
+            tClose.Start()
+            GetType(frmBilllQuickInvoicesToLedesExportMainWiz).GetMethod("cmdBrowse_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(w, {Nothing, Nothing})
+        End Using
+        Assert.Equal("LEDES1998B[]", File.ReadAllText(today))
+        Assert.Equal(today, w.txtLedesExportDatafile.Text)
+    End Sub
+
+    <Fact>
     Public Sub CodeMapping_IsSavedReadBackAndKeyedByCodeAndClient()
         AddInvoices()
         MapCodes(OpenWizard(Nothing))
