@@ -1082,20 +1082,19 @@ gp_ShowHelp_Err:
                         Case 2 'BiWeekly
                             EmpFindDate = dtFromDateEntry
                             ' The parity of the week number, counted from the configured begin
-                            ' day, decides which week opens the 14-day window. In even weeks, when
-                            ' the entry is not on the begin day, the start is moved back a further
-                            ' seven days.
+                            ' day, decides which week opens the 14-day window. In even weeks the
+                            ' start of the entry's week is moved back a further seven days.
                             WeekNum = DatePart(DateInterval.WeekOfYear, EmpFindDate, CType(strBeginDay, FirstDayOfWeek))
                             If WeekNum Mod 2 = 0 Then
                                 EmpFindDate = dtFromDateEntry
                                 If Weekday(EmpFindDate, FirstDayOfWeek.Sunday) <> CInt(strBeginDay) Then
                                     WeekNum = -1 * (Weekday(EmpFindDate) - CInt(strBeginDay))
-                                    WeekNum = WeekNum - 7
                                     EmpFindDate = DateAdd(DateInterval.Day, WeekNum, EmpFindDate)
                                     If WeekNum > 0 Then
                                         EmpFindDate = DateAdd(DateInterval.Day, -7, EmpFindDate)
                                     End If
                                 End If
+                                EmpFindDate = DateAdd(DateInterval.Day, -7, EmpFindDate)
                                 EmpFindWkDt = DateAdd("d", 13, EmpFindDate)
                             Else
                                 EmpFindDate = dtFromDateEntry
@@ -1262,12 +1261,12 @@ DefaultSplit:
                                 EmpFindDate = dtFromDateEntry
                                 If Weekday(EmpFindDate, FirstDayOfWeek.Sunday) <> CInt(strBeginDay) Then
                                     WeekNum = -1 * (Weekday(EmpFindDate) - CInt(strBeginDay))
-                                    WeekNum = WeekNum - 7
                                     EmpFindDate = DateAdd(DateInterval.Day, WeekNum, EmpFindDate)
                                     If WeekNum > 0 Then
                                         EmpFindDate = DateAdd(DateInterval.Day, -7, EmpFindDate)
                                     End If
                                 End If
+                                EmpFindDate = DateAdd(DateInterval.Day, -7, EmpFindDate)
                                 EmpFindWkDt = DateAdd("d", 13, EmpFindDate)
                             Else
                                 EmpFindDate = dtFromDateEntry

@@ -272,4 +272,21 @@ Public Class TimeAndExpenseTests
         Assert.False(otDay)
     End Sub
 
+    <Fact>
+    Public Sub SplitTimeEntry_BiweeklyCompTimeWindowOfAnEvenWeek()
+        ' Weeks begin on Monday; 3/16/2009 opens week 12, so its window is 3/9-3/22 on every day of it.
+        Sql("INSERT INTO Employee (EmployeeID, AutoOTCheck, CompTimeHours, CompTimeFreq) VALUES ('ANN', -1, 10, 2)")
+        AddTime("ANN", "DESIGN", "03/09/2009", 6)
+        For Each auto As Integer In {-1, 0}
+            Sql("UPDATE Employee SET AutoOTCheck = " & auto)
+            For Each day As Date In {#3/16/2009#, #3/22/2009#}
+                Dim selfSplit, otDay, otWeek, ct As Boolean
+                Dim split, dayHrs, weekHrs, compHrs As Double
+                gp_SplitTE(day, "ANN", False, 5, selfSplit, split, otDay, otWeek, ct, dayHrs, weekHrs, compHrs)
+                Assert.Equal(1.0, split)
+                Assert.True(ct)
+            Next
+        Next
+    End Sub
+
 End Class
