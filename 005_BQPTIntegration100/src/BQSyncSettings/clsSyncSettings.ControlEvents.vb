@@ -248,7 +248,7 @@ Partial Public Class clsSyncSettings
                     Me.Close()
             End Select
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Message")
         End Try
     End Sub
 
