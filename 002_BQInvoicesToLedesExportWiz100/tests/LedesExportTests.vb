@@ -110,6 +110,13 @@ Public Class LedesExportTests
     ''' The Finish tool; the dialogs the export opens (progress, open file) are closed as they show.
     ''' </summary>
     Private Sub Finish(ByVal w As frmBilllQuickInvoicesToLedesExportMainWiz)
+        Click(w, "cmdFinsh_Click", Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' Runs the wizard's handler; the dialogs it opens are closed (cancelled) as they show.
+    ''' </summary>
+    Private Sub Click(ByVal w As frmBilllQuickInvoicesToLedesExportMainWiz, ByVal handler As String, ByVal args As Object())
         Using tClose As New Timer With {.Interval = 50}
             AddHandler tClose.Tick, Sub()
                                         For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
@@ -117,7 +124,7 @@ Public Class LedesExportTests
                                         Next
                                     End Sub
             tClose.Start()
-            GetType(frmBilllQuickInvoicesToLedesExportMainWiz).GetMethod("cmdFinsh_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(w, Nothing)
+            GetType(frmBilllQuickInvoicesToLedesExportMainWiz).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(w, args)
         End Using
     End Sub
 
@@ -212,15 +219,7 @@ Public Class LedesExportTests
 
         Directory.CreateDirectory(Path.Combine(dir, "my_docs"))
         File.WriteAllText(today, "LEDES1998B[]")
-        Using tClose As New Timer With {.Interval = 50}
-            AddHandler tClose.Tick, Sub()
-                                        For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
-                                            f.Close()
-                                        Next
-                                    End Sub
-            tClose.Start()
-            GetType(frmBilllQuickInvoicesToLedesExportMainWiz).GetMethod("cmdBrowse_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(w, {Nothing, Nothing})
-        End Using
+        Click(w, "cmdBrowse_Click", {Nothing, Nothing})
         Assert.Equal("LEDES1998B[]", File.ReadAllText(today))
         Assert.Equal(today, w.txtLedesExportDatafile.Text)
     End Sub
